@@ -1,0 +1,54 @@
+Partial Class Frm제증명
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents MnuSub As ContextMenuStrip
+    Friend WithEvents cmbJinchal As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents dtpBalhang As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents cmbGubun As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents chkAll As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents txtSuname As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtChart As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents dtpEymd As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents StartDate As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents tT As System.Windows.Forms.ToolTip
+    Friend WithEvents sprForm As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprForm_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents sprFormList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprFormList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents iiMaesu As DevComponents.Editors.IntegerInput
+    Friend WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents grpInjuk As System.Windows.Forms.Panel
+    Friend WithEvents sprList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlAllHistory As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents sprAllHistory As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAllHistory_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents FormContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 서식내려받기 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TxtTextArea As System.Windows.Forms.TextBox
+    Friend WithEvents chkSamangTitle As DevComponents.DotNetBar.Controls.CheckBoxX
+    Public WithEvents txtRelationship As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents chkWonbon As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ChkJuminPrintchk As DevComponents.DotNetBar.Controls.CheckBoxX
+    Public WithEvents txtSinchungUser As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents sBtnDelete As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents dBtnSetting As DevExpress.XtraEditors.DropDownButton
+    Friend WithEvents popSetting As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents bBtn사용자별서식관리 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bBtn제증명발행대장 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bBtn서식다운로드 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bBtn기본값저장 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bBtn원본대조필인출력여부설정 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarHeaderItem1 As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents bChk병명과거력연속입력 As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+End Class

@@ -1,0 +1,4 @@
+Partial Class Frm서식편집
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+End Class
