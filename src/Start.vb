@@ -1,0 +1,4 @@
+Module Start
+    Sub Main()
+    End Sub
+End Module
