@@ -75,7 +75,7 @@ Public Class FrmSkcode
         Return result
     End Function
 
-    Public Function MakeSkCode(ByVal skCode As String) As String
+    Public Shared Function MakeSkCode(ByVal skCode As String) As String
         Dim result As String
 
         ' A dot goes after the third character, e.g. "a010" -> "A01.0". Codes of three or fewer

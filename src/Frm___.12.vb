@@ -551,11 +551,5 @@ Partial Public Class Frm제증명
         nDataTable = Nothing
     End Sub
 
-    ' SQL 문자열 리터럴용 이스케이프
-    Private Function SqlEscape(ByVal Value As String) As String
-        ' A null becomes "". Backslashes are doubled because MySQL treats them as escapes in
-        ' string literals, and quotes are doubled, e.g. a'b\c becomes a''b\\c.
-        Return Replace(Replace(Value & "", "\", "\\"), "'", "''")
-    End Function
 
 End Class

@@ -346,7 +346,7 @@ Partial Public Class Frm제증명
         '출력시트에 직인이미지를 그린다
         HospitalJikIn(sheet, True)
 
-        Form간편서식.bu(Nothing)
+        Form간편서식.PrintOut(Nothing)
 
         '출력후 다시 쉬트에서 직인 이미지 제거
         HospitalJikIn(sprForm, False)

@@ -71,11 +71,18 @@ Partial Public Class Frm제증명
                 ' no opinion setting.
                 Select Case mod제증명.CertAttrRecord.Form
                     Case "0201", "0202", "0206", "0215", "0501", "0503"
-                        SubSetting("ta의사소견")
+                        SubSetting("ta의사소견", TmpStr)
                     Case "0101", "0301", "0302", "0303", "0304", "0305", "0306", "0307", "0308", "0502"
-                        SubSetting("ta치료소견")
+                        SubSetting("ta치료소견", TmpStr)
                 End Select
         End Select
+    End Sub
+    ' Writes the period text that IbTeDaysAdd built into the named opinion field of the open form.
+    Private Sub SubSetting(AttrCode As String, PeriodText As String)
+        Dim Row As Integer, Col As Integer
+        If mod제증명.FormAttrSeek(mod제증명.CertAttrRecord.Form, mod제증명.CertAttrRecord.Version, AttrCode, "", Row, Col, "", False) Then
+            sprForm.Sheets(0).Cells(Row, Col).Value = PeriodText
+        End If
     End Sub
     Private Sub IbSearchAdd(IbDate As String, TeDate As String)
         Dim SheetX As SheetView = sprForm.Sheets(0)

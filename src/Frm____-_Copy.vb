@@ -143,7 +143,7 @@ Partial Public Class Frm제증명
     ''' </summary>
     ''' <param name="tagString"></param>
     ''' <returns>(행, 열, 해당 토글 될 행, 해당 토글 될 열) 로 이루어진 ValueTuple</returns>
-    Private Function GetSECellByTag(ByVal tagString As String) As (Integer, Integer, Integer, Integer)
+    Private Function GetSECellByTag(ByVal tagString As String) As (startRow As Integer, startCol As Integer, endRow As Integer, endCol As Integer)
         ' Same shape and -1 result as GetUnLockCellByTag, but with its own tag table. The same tag
         ' can select different cells here than in the Unlock table.
         Dim targetSheet As SheetView = Me.sprForm.Sheets(0)

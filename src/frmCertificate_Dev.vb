@@ -304,11 +304,6 @@ Partial Public Class Frm제증명
 
     End Function
 
-    Private Shared Function EscapeSqlText(ByVal Value As String) As String
-        ' MySQL string literals treat the backslash as an escape by default, so backslashes are
-        ' doubled along with single quotes.
-        Return Replace(Replace(Value & "", "\", "\\"), "'", "''")
-    End Function
 #End Region
 
 #Region "환자 토탈이력"
