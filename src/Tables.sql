@@ -5,6 +5,7 @@
 -- central form database (certification), see stubs/db/setup.sh.
 -- Dates are yyyyMMdd text, stamps yyyyMMddHHmmss text, flags '0'/'1'; text columns NOT NULL DEFAULT ''.
 
+-- Issued certificates. cl_auto comes back through LAST_INSERT_ID (the REPLACE passes NULL). Deleting sets cl_dc '1'.
 CREATE TABLE IF NOT EXISTS certificatelist (
   cl_auto        INT           NOT NULL AUTO_INCREMENT,
   cl_saup        VARCHAR(10)   NOT NULL DEFAULT '',
@@ -73,6 +74,7 @@ CREATE TABLE IF NOT EXISTS certificatelist (
   PRIMARY KEY (cl_auto)
 ) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
+-- One row per filled cell of a certificate (cla_clauto = cl_auto). cla_value plain or Encryptsql text.
 CREATE TABLE IF NOT EXISTS certificatelistattr (
   cla_auto      INT           NOT NULL AUTO_INCREMENT,
   cla_clauto    INT           NOT NULL DEFAULT 0,
@@ -105,6 +107,7 @@ CREATE TABLE IF NOT EXISTS certificatelistattr (
   PRIMARY KEY (cla_auto)
 ) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
+-- Print register, one REPLACE per print (cer_ymd = the print stamp).
 CREATE TABLE IF NOT EXISTS cerlist (
   cer_form      VARCHAR(20)   NOT NULL DEFAULT '',
   cer_num       VARCHAR(20)   NOT NULL DEFAULT '',
@@ -126,6 +129,7 @@ CREATE TABLE IF NOT EXISTS cerlist (
   PRIMARY KEY (cer_form, cer_num, cer_ymd)
 ) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
+-- Form templates (cf_file = the sheet's XML, read as Byte()). cf_jungji '99991231' = current.
 CREATE TABLE IF NOT EXISTS certificateform (
   cf_form      VARCHAR(20)   NOT NULL DEFAULT '',
   cf_version   VARCHAR(8)    NOT NULL DEFAULT '',
@@ -141,6 +145,7 @@ CREATE TABLE IF NOT EXISTS certificateform (
   PRIMARY KEY (cf_form, cf_version)
 ) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
+-- Cell map of a form version, keyed by cfa_seq (downloads REPLACE by it).
 CREATE TABLE IF NOT EXISTS certificateformattr (
   cfa_form         VARCHAR(20)   NOT NULL DEFAULT '',
   cfa_version      VARCHAR(8)    NOT NULL DEFAULT '',
@@ -165,6 +170,7 @@ CREATE TABLE IF NOT EXISTS certificateformattr (
   PRIMARY KEY (cfa_form, cfa_version, cfa_seq)
 ) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
+-- Rights per user and form (one row each, REPLACE revives a row marked cua_dc '1').
 CREATE TABLE IF NOT EXISTS ceruserauth (
   cua_form      VARCHAR(20)   NOT NULL DEFAULT '',
   cua_formname  VARCHAR(200)  NOT NULL DEFAULT '',
@@ -197,6 +203,7 @@ CREATE TABLE IF NOT EXISTS ceruserauth (
   PRIMARY KEY (cua_id, cua_form)
 ) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
+-- Attribute dictionary (ca_base '1' = base attribute).
 CREATE TABLE IF NOT EXISTS certificateattr (
   ca_attrcode   VARCHAR(100)  NOT NULL DEFAULT '',
   ca_attrname   VARCHAR(200)  NOT NULL DEFAULT '',
@@ -219,6 +226,7 @@ CREATE TABLE IF NOT EXISTS certificateattr (
   PRIMARY KEY (ca_attrcode)
 ) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
+-- Pick-list items of an attribute.
 CREATE TABLE IF NOT EXISTS certificateattrsitem (
   cai_attrcode  VARCHAR(100)  NOT NULL DEFAULT '',
   cai_seq       INT           NOT NULL DEFAULT 0,
