@@ -95,11 +95,12 @@ Namespace DevExpress.Utils.Layout
         BottomUp
     End Enum
 
-    ''' <summary>Lays its controls out in one row or column.</summary>
+    ''' <summary>Lays its controls out in one row or column; what doesn't fit is clipped (AutoScroll is only kept).</summary>
     Public Class StackPanel
         Inherits FlowLayoutPanel
         Implements ISupportInitialize
         Private _dir As StackPanelLayoutDirection
+        Public Shadows Property AutoScroll As Boolean
 
         Public Sub New()
             WrapContents = False
