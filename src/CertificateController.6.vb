@@ -1,18 +1,18 @@
-Imports cspModCommon.TableSql
+Imports pelnodexModCommon.TableSql
 Imports FarPoint.Win
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
 Imports System.Data.SqlClient
-Imports cspModCommon.modCommon
-Imports cspCalculateStructure.clsPrintData
-Imports cspControls
-Imports cspCalculateStructure
-Imports cspVarSetup
-Imports Check = cspCalculateStructure.clsCheck
-Imports ts = cspModComSpread.CSpreadModule
-Imports cspModComSpread
-Imports cspModCommon
-Imports cspModCommon.Common
+Imports pelnodexModCommon.modCommon
+Imports pelnodexCalculateStructure.clsPrintData
+Imports pelnodexControls
+Imports pelnodexCalculateStructure
+Imports pelnodexVarSetup
+Imports Check = pelnodexCalculateStructure.clsCheck
+Imports ts = pelnodexModComSpread.CSpreadModule
+Imports pelnodexModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModCommon.Common
 Imports System.IO
 Imports System.Security
 Imports GrapeCity.Spreadsheet

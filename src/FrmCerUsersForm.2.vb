@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 Imports MySql.Data.MySqlClient
 
 Partial Public Class FrmCerUsersForm

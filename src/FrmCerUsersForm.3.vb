@@ -1,7 +1,7 @@
 Imports FarPoint.Win.Spread
 Imports MySql.Data.MySqlClient
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 Partial Public Class FrmCerUsersForm
     Inherits DevComponents.DotNetBar.OfficeForm

@@ -1,4 +1,4 @@
-Imports cspModComSpread
+Imports pelnodexModComSpread
 
 Partial Public Class FrmCerUsersForm
     Inherits DevComponents.DotNetBar.OfficeForm

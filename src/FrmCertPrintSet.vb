@@ -1,8 +1,8 @@
 Imports vb = Microsoft.VisualBasic.Strings
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.Model
-Imports cspModCommon.modCommon
-Imports cspModComSpread.modComSpread
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread.modComSpread
 Imports MySql.Data.MySqlClient
 
 Public Class FrmCertPrintSet
@@ -20,7 +20,7 @@ Public Class FrmCertPrintSet
         ' This runs at most once per machine, only while the user setting is still set and no
         ' juminset row exists. It checks every resident-number box on screen and clears the
         ' setting, but it writes nothing to baselist itself.
-        If My.Settings.JuminCheck = True And Not cspModCommon.clsBaseList.Exists("JJM", "juminset") Then
+        If My.Settings.JuminCheck = True And Not pelnodexModCommon.clsBaseList.Exists("JJM", "juminset") Then
             With sprList.Sheets(0)
                 If .RowCount = 0 Then Exit Sub
                 For i As Integer = 0 To .RowCount - 1

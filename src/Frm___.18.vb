@@ -1,8 +1,8 @@
-Imports cspModCommon.modCommon
-Imports cspModCommon.BaseListData
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModCommon.BaseListData
 Imports ralrito.mod제증명
-Imports cspModCommon.WebserviceModel
-Imports cspModCommon.birthInfoListProcedure
+Imports pelnodexModCommon.WebserviceModel
+Imports pelnodexModCommon.birthInfoListProcedure
 Imports DevExpress.XtraBars
 
 Partial Public Class Frm제증명

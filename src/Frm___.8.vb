@@ -1,8 +1,8 @@
 Imports DevComponents.DotNetBar
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
-Imports cspCalculateStructure.clsCalculateStructure
-Imports cspModCommon
+Imports pelnodexCalculateStructure.clsCalculateStructure
+Imports pelnodexModCommon
 
 
 Partial Public Class Frm제증명

@@ -1,7 +1,7 @@
 Option Explicit On
 Imports Devcomponents.DotNetBar
 
-Imports cspCalculateStructure.clsCalculateStructure
+Imports pelnodexCalculateStructure.clsCalculateStructure
 
 Imports FarPoint.Win.Spread.DrawingSpace
 

@@ -5,8 +5,8 @@ Imports System.Drawing.Imaging
 Imports FarPoint.ExcelTabModel.ExcelFile.Save.ExcelSave
 Imports System.Data.OleDb
 Imports System.IO.File
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 Partial Public Class Frm서식편집
     Inherits DevComponents.DotNetBar.OfficeForm

@@ -1,7 +1,7 @@
-Imports cspCalculateStructure
-Imports cspModCommon
-Imports cspModCommon.JsData
-Imports cspModComSpread.modComSpread
+Imports pelnodexCalculateStructure
+Imports pelnodexModCommon
+Imports pelnodexModCommon.JsData
+Imports pelnodexModComSpread.modComSpread
 Imports FarPoint.Win.Spread
 
 
@@ -173,7 +173,7 @@ Public Class Frm병명과거력
             Case "선택이동"
                 ' With a block selection, every row selected at the active column is taken.
                 ' Otherwise only the active row is taken.
-                If cspModComSpread.IsBlockedSpread(spr, spr.ActiveSheetIndex) Then
+                If pelnodexModComSpread.IsBlockedSpread(spr, spr.ActiveSheetIndex) Then
                     Dim Y As Integer
                     For Y = 0 To SP.RowCount - 1
                         If SP.IsSelected(Y, SP.ActiveColumnIndex) = True Then

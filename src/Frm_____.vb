@@ -1,5 +1,5 @@
-Imports cspModComSpread.modComSpread
-Imports cspModCommon.modCommon
+Imports pelnodexModComSpread.modComSpread
+Imports pelnodexModCommon.modCommon
 Public Class Frm입원과거력
     ''' <summary>
     ''' Both stay Nothing if the form closes without a choice.

@@ -1,19 +1,19 @@
-Imports cspModComSpread.modComSpread
+Imports pelnodexModComSpread.modComSpread
 Imports FarPoint.Win.Spread
-Imports cspVarSetup.VarSetup
+Imports pelnodexVarSetup.VarSetup
 Imports DevExpress.Utils.Frames
 Imports DevExpress.XtraEditors.FontEdit
 Imports System.Security
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win.Spread.DrawingSpace
 Imports System.ComponentModel
-Imports cspControls
+Imports pelnodexControls
 Imports GrapeCity.Win.PluginInputMan
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Mask.MaskInfoParsers.UnicodeCategories
 Imports System.Data.SqlClient
-Imports cspCalculateStructure
-Imports cspModCommon
+Imports pelnodexCalculateStructure
+Imports pelnodexModCommon
 
 Partial Public Class Frm제증명
     Inherits DevComponents.DotNetBar.OfficeForm

@@ -1,6 +1,6 @@
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win.Spread
-Imports cspControls
+Imports pelnodexControls
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmSKcodeInput
@@ -41,7 +41,7 @@ Partial Class frmSKcodeInput
         Me.ctms = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.TsmDelete = New System.Windows.Forms.ToolStripMenuItem()
         Me.TsmAllDelete = New System.Windows.Forms.ToolStripMenuItem()
-        Me.UserSkSearch = New cspControls.UserSkSearch()
+        Me.UserSkSearch = New pelnodexControls.UserSkSearch()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
         Me.RtbMyung = New System.Windows.Forms.RichTextBox()
         Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx()
@@ -349,7 +349,7 @@ Partial Class frmSKcodeInput
     Friend WithEvents ctms As ContextMenuStrip
     Friend WithEvents TsmDelete As ToolStripMenuItem
     Friend WithEvents TsmAllDelete As ToolStripMenuItem
-    Friend WithEvents UserSkSearch As cspControls.UserSkSearch
+    Friend WithEvents UserSkSearch As pelnodexControls.UserSkSearch
     Friend WithEvents SplitContainer1 As SplitContainer
     Friend WithEvents RtbMyung As RichTextBox
     Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx

@@ -1,8 +1,8 @@
 Imports FarPoint.Win.Spread
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 Imports FarPoint.Win.Spread.Model
-Imports cspControls
+Imports pelnodexControls
 
 ''' <summary>
 ''' Dialog for editing the diagnosis code list and its name text. The result goes back through
@@ -190,7 +190,7 @@ Public Class frmSKcodeInput
         SS = Nothing
     End Sub
 
-    Private Sub UserSkSearch_CellDoubleClick(sk As cspControls.UserSkSearch.skStruct) Handles UserSkSearch.CellDoubleClick
+    Private Sub UserSkSearch_CellDoubleClick(sk As pelnodexControls.UserSkSearch.skStruct) Handles UserSkSearch.CellDoubleClick
         Dim SkCode As String = (Function(skCodeStr As String)
                                     Dim ReturnValue As String
                                     If sk.Code.Length > 3 Then

@@ -1,4 +1,4 @@
-Imports cspModCommon
+Imports pelnodexModCommon
 
 Public Class frm제증명설정
     Private Sub frm제증명설정_Load(sender As Object, e As EventArgs) Handles MyBase.Load

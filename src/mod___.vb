@@ -1,8 +1,8 @@
-Imports cspModCommon
-Imports cspModCommon.IbwonRegistry
-Imports cspModCommon.modCommon
-Imports cspModCommon.ItData
-Imports cspModComSpread.modComSpread
+Imports pelnodexModCommon
+Imports pelnodexModCommon.IbwonRegistry
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModCommon.ItData
+Imports pelnodexModComSpread.modComSpread
 Imports System.IO
 Imports System.Text
 Imports FarPoint.Win
@@ -84,7 +84,7 @@ Module mod제증명
     End Structure
     Public CerSetList As CerSetListRecord
 
-    Friend CerUserRecord As cspVarSetup.clsVarSetup.userRecord = New cspVarSetup.clsVarSetup.userRecord
+    Friend CerUserRecord As pelnodexVarSetup.clsVarSetup.userRecord = New pelnodexVarSetup.clsVarSetup.userRecord
 
     Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 
@@ -1239,7 +1239,7 @@ Module mod제증명
             cf_jungji = Trim(Rs("cf_jungji") & "")
             '; // 기존에 있던 파일 삭제.
 
-            MyFile = cspModCommon.modCommon.BasePath & "\temp\F" & Form & ".xml"
+            MyFile = pelnodexModCommon.modCommon.BasePath & "\temp\F" & Form & ".xml"
             ' Deleted first because the stream below opens with FileMode.OpenOrCreate, which does
             ' not truncate. Writing a shorter form over an existing file would leave the old
             ' file's tail bytes after the new content.
@@ -1247,7 +1247,7 @@ Module mod제증명
                 Kill(MyFile)
             End If
 
-            MyFile = cspModCommon.modCommon.BasePath & "\temp\F" & Form & ".xml"
+            MyFile = pelnodexModCommon.modCommon.BasePath & "\temp\F" & Form & ".xml"
 
             Dim aData As Byte() = Rs("cf_file")
             ' The blob is decoded with the machine's default ANSI code page. The StreamWriter
@@ -1414,18 +1414,18 @@ Module mod제증명
     End Sub
 
     Public Sub CreateTables()
-        Dim TBLREC As New List(Of cspVarSetup.clsVarSetup.CreateTableRecord)
+        Dim TBLREC As New List(Of pelnodexVarSetup.clsVarSetup.CreateTableRecord)
 
-        TBLREC.Add(New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateList", ""))
-        TBLREC.Add(New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateListAttr", ""))
+        TBLREC.Add(New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateList", ""))
+        TBLREC.Add(New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateListAttr", ""))
 
-        TBLREC.Add(New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CerList", ""))
-        TBLREC.Add(New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateForm", ""))
-        TBLREC.Add(New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateFormAttr", ""))
-        TBLREC.Add(New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CerUserAuth", ""))
-        TBLREC.Add(New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateAttr", ""))
-        TBLREC.Add(New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateAttrsItem", ""))
-        TBLREC.Add(New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateSo", ""))
+        TBLREC.Add(New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CerList", ""))
+        TBLREC.Add(New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateForm", ""))
+        TBLREC.Add(New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateFormAttr", ""))
+        TBLREC.Add(New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CerUserAuth", ""))
+        TBLREC.Add(New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateAttr", ""))
+        TBLREC.Add(New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateAttrsItem", ""))
+        TBLREC.Add(New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "CertificateSo", ""))
 
         TableCreate(DbConnection, TBLREC)
     End Sub
@@ -1624,7 +1624,7 @@ Module mod제증명
         ' "" when none matches.
         sql &= " ORDER BY dd_ymd DESC "
 
-        rec = cspModCommon.modCommon.MyReader(DbConnection, sql, WSREC.DBDir)
+        rec = pelnodexModCommon.modCommon.MyReader(DbConnection, sql, WSREC.DBDir)
         If rec.HasRows Then
             rec.Read()
 
