@@ -22,38 +22,47 @@ Namespace pelnodexModCommon
             If TypeOf m Is FieldInfo Then CType(m, FieldInfo).SetValue(o, v) Else CType(m, PropertyInfo).SetValue(o, v)
         End Sub
 
+        ' A boxed Structure is held as ValueType: VB copies a boxed value whenever it is passed on as Object,
+        ' which would lose the fields set on it.
+        Private Sub Assign(m As MemberInfo, obj As Object, box As ValueType, v As Object)
+            If box IsNot Nothing Then CType(m, FieldInfo).SetValue(box, v) Else SetMember(m, obj, v)
+        End Sub
+
         ''' <summary>A new model whose String members are "".</summary>
         Public Function Empty(Of T As New)() As T
-            Dim o As Object = New T
-            For Each m In Members(GetType(T))
-                If MemberType(m) Is GetType(String) Then SetMember(m, o, "")
-            Next
-            Return CType(o, T)
+            Return Fill(Of T)(Nothing)
         End Function
 
+        ''' <summary>A model from row (Nothing gives the empty model).</summary>
         Public Function Fill(Of T As New)(row As DataRow) As T
-            Dim o As Object = Empty(Of T)()
+            Dim box As ValueType = Nothing, obj As Object = Nothing
+            If GetType(T).IsValueType Then box = CType(CObj(New T), ValueType) Else obj = New T
             Dim ms = Members(GetType(T)).ToList()
-            For Each col As DataColumn In row.Table.Columns
-                Dim name = col.ColumnName
-                Dim m = ms.FirstOrDefault(Function(x) String.Equals(x.Name, name, StringComparison.OrdinalIgnoreCase))
-                If m Is Nothing AndAlso name.Contains("_") Then
-                    Dim shortName = name.Substring(name.IndexOf("_"c) + 1)
-                    m = ms.FirstOrDefault(Function(x) String.Equals(x.Name, shortName, StringComparison.OrdinalIgnoreCase))
-                End If
-                If m Is Nothing Then Continue For
-                Dim v = row(col)
-                Dim mt = MemberType(m)
-                If mt Is GetType(String) Then
-                    If TypeOf v Is Byte() Then Continue For
-                    SetMember(m, o, If(IsDBNull(v), "", Convert.ToString(v)))
-                ElseIf mt Is GetType(Byte()) Then
-                    SetMember(m, o, TryCast(v, Byte()))
-                ElseIf Not IsDBNull(v) Then
-                    SetMember(m, o, Convert.ChangeType(v, mt))
-                End If
+            For Each m In ms
+                If MemberType(m) Is GetType(String) Then Assign(m, obj, box, "")
             Next
-            Return CType(o, T)
+            If row IsNot Nothing Then
+                For Each col As DataColumn In row.Table.Columns
+                    Dim name = col.ColumnName
+                    Dim m = ms.FirstOrDefault(Function(x) String.Equals(x.Name, name, StringComparison.OrdinalIgnoreCase))
+                    If m Is Nothing AndAlso name.Contains("_") Then
+                        Dim shortName = name.Substring(name.IndexOf("_"c) + 1)
+                        m = ms.FirstOrDefault(Function(x) String.Equals(x.Name, shortName, StringComparison.OrdinalIgnoreCase))
+                    End If
+                    If m Is Nothing Then Continue For
+                    Dim v = row(col)
+                    Dim mt = MemberType(m)
+                    If mt Is GetType(String) Then
+                        If TypeOf v Is Byte() Then Continue For
+                        Assign(m, obj, box, If(IsDBNull(v), "", Convert.ToString(v)))
+                    ElseIf mt Is GetType(Byte()) Then
+                        Assign(m, obj, box, TryCast(v, Byte()))
+                    ElseIf Not IsDBNull(v) Then
+                        Assign(m, obj, box, Convert.ChangeType(v, mt))
+                    End If
+                Next
+            End If
+            Return If(box IsNot Nothing, CType(CObj(box), T), CType(obj, T))
         End Function
 
         Public Function FillList(Of T As New)(dt As DataTable) As List(Of T)
