@@ -64,13 +64,17 @@ Namespace pelnodexModCommon
                 If _wsrec Is Nothing Then
                     Dim r As New clsVarSetup.SuRec With {.DBDir = ConfigValue("DbName"), .JinryoDir = ConfigValue("JinryoDir"), .MisDir = ConfigValue("MisDir")}
                     _wsrec = r
-                    If TableExists(r.DBDir, "surec") Then
-                        Dim dt = My_SELECT(DbConnection, "SELECT su_name, su_value FROM surec", r.DBDir)
-                        For Each row As DataRow In dt.Rows
-                            Dim f = GetType(clsVarSetup.SuRec).GetField(Trim(row("su_name") & ""), BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
-                            If f IsNot Nothing AndAlso f.Name <> "DBDir" AndAlso f.Name <> "JinryoDir" AndAlso f.Name <> "MisDir" Then f.SetValue(r, row("su_value") & "")
-                        Next
-                    End If
+                    Try
+                        If TableExists(r.DBDir, "surec") Then
+                            Dim dt = My_SELECT(DbConnection, "SELECT su_name, su_value FROM surec", r.DBDir)
+                            For Each row As DataRow In dt.Rows
+                                Dim f = GetType(clsVarSetup.SuRec).GetField(Trim(row("su_name") & ""), BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+                                If f IsNot Nothing AndAlso f.Name <> "DBDir" AndAlso f.Name <> "JinryoDir" AndAlso f.Name <> "MisDir" Then f.SetValue(r, row("su_value") & "")
+                            Next
+                        End If
+                    Catch ex As Exception
+                        Report("WSREC", "surec", ex)
+                    End Try
                 End If
                 Return _wsrec
             End Get
@@ -85,8 +89,12 @@ Namespace pelnodexModCommon
                 If _wksrec Is Nothing Then
                     Dim rows As DataTable = Nothing
                     Dim n = 1
-                    If TableExists(WSREC.DBDir, "kwasurec") Then
-                        rows = My_SELECT(DbConnection, "SELECT * FROM kwasurec ORDER BY ks_saup", WSREC.DBDir)
+                    Try
+                        If TableExists(WSREC.DBDir, "kwasurec") Then rows = My_SELECT(DbConnection, "SELECT * FROM kwasurec ORDER BY ks_saup", WSREC.DBDir)
+                    Catch ex As Exception
+                        Report("WKSREC", "kwasurec", ex)
+                    End Try
+                    If rows IsNot Nothing Then
                         For Each row As DataRow In rows.Rows
                             n = Math.Max(n, CInt(Val(row("ks_saup") & "")))
                         Next
