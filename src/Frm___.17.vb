@@ -302,7 +302,7 @@ Partial Public Class Frm제증명
 
             ' After a successful save, the history is refreshed and the form attributes and
             ' patient info are reset.
-            History(Left(cmbGubun.Text, 4), False)
+            History(Microsoft.VisualBasic.Left(cmbGubun.Text, 4), False)
             Attrinit(CertAttrRecord.Form, CertAttrRecord.Version, "0", True, False)
             InfoSet("", "", False, True)
         End If
@@ -486,7 +486,7 @@ Partial Public Class Frm제증명
         ' 1-8, 9-10 and 11 onward; a 12-character tag gives 8, 2 and 2 characters.
         If juminInfo <> "" Then
             Dim jumin1, jumin2, JuminChk As String
-            jumin1 = Left(juminInfo, 8)
+            jumin1 = Microsoft.VisualBasic.Left(juminInfo, 8)
             jumin2 = Mid(juminInfo, 9, 2)
             JuminChk = Mid(juminInfo, 11)
             InjukSetting(jumin1, jumin2, JuminChk, False)
@@ -552,7 +552,7 @@ ORDER BY cf_version DESC LIMIT 1
 
                 If juminInfo <> "" Then
                     Dim jumin1, jumin2, JuminChk As String
-                    jumin1 = Left(juminInfo, 8)
+                    jumin1 = Microsoft.VisualBasic.Left(juminInfo, 8)
                     jumin2 = Mid(juminInfo, 9, 2)
                     JuminChk = Mid(juminInfo, 11)
                     InjukSetting(jumin1, jumin2, JuminChk, False)

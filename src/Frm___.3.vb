@@ -210,7 +210,7 @@ Partial Public Class Frm제증명
 
                 ' Fields whose code starts with "ta" are converted by GcTextBoxConvert before the
                 ' font and value steps below.
-                If Left(Attrtext, 2) = "ta" Then
+                If Microsoft.VisualBasic.Left(Attrtext, 2) = "ta" Then
                     GcTextBoxConvert(sprForm, Rowi, Coli)
 
                 End If

@@ -214,7 +214,7 @@ Partial Public Class Frm제증명
                     If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "tx진단년", "", iRow, iCol, "", False, "") Then
                         ' The date text is yyyyMMdd, so characters 1-4 are the year, 5-6 the month
                         ' and 7-8 the day.
-                        If JinryoYmd <> "" Then .Cells(iRow, iCol).Value = Left(JinryoYmd, 4)
+                        If JinryoYmd <> "" Then .Cells(iRow, iCol).Value = Microsoft.VisualBasic.Left(JinryoYmd, 4)
                     End If
 
                     If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "tx진단월", "", iRow, iCol, "", False, "") Then
@@ -237,7 +237,7 @@ Partial Public Class Frm제증명
                     End If
                 Case "0302", "0303", "0307"
                     If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "tx진단년", "", iRow, iCol, "", False, "") Then
-                        If JRecord.JindanYmd <> "" Then .Cells(iRow, iCol).Value = Left(JRecord.JindanYmd, 4)
+                        If JRecord.JindanYmd <> "" Then .Cells(iRow, iCol).Value = Microsoft.VisualBasic.Left(JRecord.JindanYmd, 4)
                     End If
 
                     If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "tx진단월", "", iRow, iCol, "", False, "") Then
@@ -263,7 +263,7 @@ Partial Public Class Frm제증명
             ' Only the first 7 characters are used. Val drops a leading zero and the 000000
             ' padding restores it. Digits after the hyphen's first digit are replaced by
             ' asterisks.
-            If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "lb주민번호", "", iRow, iCol, "", False, "") Then .Cells(iRow, iCol).Value = Format(Val(Left(JRecord.Jumin, 7)), "000000-0******")
+            If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "lb주민번호", "", iRow, iCol, "", False, "") Then .Cells(iRow, iCol).Value = Format(Val(Microsoft.VisualBasic.Left(JRecord.Jumin, 7)), "000000-0******")
             If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "tx수진자명", "", iRow, iCol, "", False, "") Then
                 typeText = New TextCellType
                 ' Long patient names shrink to fit the cell instead of being cut off.

@@ -99,7 +99,7 @@ Partial Public Class Frm제증명
         Dim RowIndex As Integer
         Dim ColIndex As Integer
 
-        Dim MaxYeonNo As String = maxYeonNO(Replace(dtpBalhang.Text, "-", ""), CertAttrRecord.Form)
+        Dim MaxYeonNo As String = Me.maxYeonNO(Replace(dtpBalhang.Text, "-", ""), CertAttrRecord.Form)
 
         Dim YeonNo As String = ""
 

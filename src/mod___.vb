@@ -547,7 +547,7 @@ Module mod제증명
     ''' non-blank. On False, the ByRef outputs are left untouched. IndexExist is True when the row's
     ''' cfa_index is non-blank.
     ''' </summary>
-    Function FormAttrSeek(ByVal Form As String, ByVal Version As String, ByVal AttrCode As String, ByRef AttrName As String, ByRef Row As Integer, ByRef Col As Integer, ByRef dtype As String, ByRef IndexExist As Boolean, Optional AttrIndex As String = "") As Boolean
+    Function FormAttrSeek(ByVal Form As String, ByVal Version As String, ByVal AttrCode As String, ByRef AttrName As String, ByRef Row As Integer, ByRef Col As Integer, Optional ByRef dtype As String = "", Optional ByRef IndexExist As Boolean = False, Optional AttrIndex As String = "") As Boolean
         '//check해야 할 변수 form, version, attrcode indexexist   =>  attrname row col dtype
         Dim Tb As DataTable = Nothing
         Dim Rs As DataRow
