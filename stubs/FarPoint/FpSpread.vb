@@ -187,6 +187,13 @@ Namespace FarPoint.Win.Spread
             Return New RectangleF(geo.OriginX + (s.Location.X - sx) * z, geo.OriginY + (s.Location.Y - sy) * z, s.Size.Width * z, s.Size.Height * z)
         End Function
 
+        ''' <summary>The part of the client area where cells (and shapes) show.</summary>
+        Friend Function CellArea() As RectangleF
+            If ActiveSheet Is Nothing Then Return RectangleF.Empty
+            Dim vr = ViewRect
+            Return RectangleF.FromLTRB(HeaderWidth, HeaderHeight, vr.Width, vr.Height)
+        End Function
+
         Friend Sub ActivateShape(s As RectangleShape)
             EndEdit(True)
             If _activeShape Is s Then Return
@@ -395,10 +402,10 @@ Namespace FarPoint.Win.Spread
             g.SetClip(New RectangleF(geo.OriginX, geo.OriginY, vr.Width - geo.OriginX, vr.Height - geo.OriginY), Drawing2D.CombineMode.Intersect)
             If sh.RowCount > 0 AndAlso sh.ColumnCount > 0 Then
                 Dim lastR = LastVisible(geo, True, vr.Height), lastC = LastVisible(geo, False, vr.Width)
-                Dim fy = geo.Y(geo.FrozenRows), fx = geo.X(geo.FrozenCols)
+                Dim fy = geo.OriginY + geo.RowTop(geo.FrozenRows) * geo.Zoom, fx = geo.OriginX + geo.ColLeft(geo.FrozenCols) * geo.Zoom
                 ' Scrolling part, then the frozen rows and columns over it.
                 Dim s2 = g.Save()
-                g.SetClip(New RectangleF(fx, fy, vr.Width, vr.Height), Drawing2D.CombineMode.Intersect)
+                g.SetClip(RectangleF.FromLTRB(fx, fy, vr.Width, vr.Height), Drawing2D.CombineMode.Intersect)
                 If _topRow <= lastR AndAlso _leftCol <= lastC Then SheetPainter.PaintCells(g, geo, _topRow, lastR, _leftCol, lastC, True, True, sh.ActiveRowIndex, sh.ActiveColumnIndex)
                 g.Restore(s2)
                 If geo.FrozenRows > 0 Then SheetPainter.PaintCells(g, geo, 0, geo.FrozenRows - 1, _leftCol, lastC, True, True, -1, -1)

@@ -173,44 +173,54 @@ Namespace FarPoint.Win.Spread
             _pages = Nothing : _pageIndex = 0
         End Sub
 
+        Private Const Dpi As Single = 150
+
+        ''' <summary>Draws the page into a bitmap the way the screen draws (pixels, zoom), then puts it on the page.</summary>
         Private Sub PrintPage(sender As Object, e As PrintPageEventArgs)
             If _pages Is Nothing Then Layout(e) : _pageIndex = _first
             Dim pg = _pages(_pageIndex)
             Dim a = Area(e)
-            Dim g = e.Graphics
-            g.PageUnit = GraphicsUnit.Display
-            Dim w = (_geo.ColLeft(pg.X + pg.Width) - _geo.ColLeft(pg.X)) * _scale
-            Dim h = (_geo.RowTop(pg.Y + pg.Height) - _geo.RowTop(pg.Y)) * _scale
-            Dim ox = a.X + If(_pi.Centering = Centering.Horizontal OrElse _pi.Centering = Centering.Both, Math.Max(0, (a.Width - w) / 2), 0)
-            Dim oy = a.Y + If(_pi.Centering = Centering.Vertical OrElse _pi.Centering = Centering.Both, Math.Max(0, (a.Height - h) / 2), 0)
-            Dim st = g.Save()
-            g.TranslateTransform(ox, oy)
-            g.ScaleTransform(_scale, _scale)
-            _geo.OriginX = 0 : _geo.OriginY = 0 : _geo.TopRow = pg.Y : _geo.LeftCol = pg.X
-            g.SetClip(New RectangleF(0, 0, w / _scale + 1, h / _scale + 1))
-            SheetPainter.PrintMode = True
-            Try
-                If pg.Height > 0 AndAlso pg.Width > 0 Then
-                    SheetPainter.PaintCells(g, _geo, pg.Y, pg.Y + pg.Height - 1, pg.X, pg.X + pg.Width - 1, _pi.ShowGrid, _pi.ShowColor, -1, -1)
-                End If
-                For Each s In _sheet.Shapes
-                    Dim r As New RectangleF(s.Location.X - _geo.ColLeft(pg.X), s.Location.Y - _geo.RowTop(pg.Y), s.Size.Width, s.Size.Height)
-                    If r.IntersectsWith(New RectangleF(0, 0, w / _scale, h / _scale)) Then s.DrawShape(g, r)
-                Next
-                If _pi.ShowBorder Then g.DrawRectangle(Pens.Black, 0, 0, w / _scale, h / _scale)
-            Finally
-                SheetPainter.PrintMode = False
-            End Try
-            g.Restore(st)
-            Dim pageNo = _pageIndex + 1, pageCount = _pages.Count
-            If Not String.IsNullOrEmpty(_pi.Header) Then DrawCodes(g, _pi.Header, New RectangleF(e.MarginBounds.X, e.MarginBounds.Y, e.MarginBounds.Width, HeaderHeight()), pageNo, pageCount)
-            If Not String.IsNullOrEmpty(_pi.Footer) Then DrawCodes(g, _pi.Footer, New RectangleF(e.MarginBounds.X, e.MarginBounds.Bottom - FooterHeight(), e.MarginBounds.Width, FooterHeight()), pageNo, pageCount)
+            Dim px = Dpi / 100.0F
+            Dim pb = e.PageBounds
+            Using bmp As New Bitmap(CInt(pb.Width * px), CInt(pb.Height * px)), g = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
+                Dim f = _scale * px
+                Dim w = (_geo.ColLeft(pg.X + pg.Width) - _geo.ColLeft(pg.X)) * f
+                Dim h = (_geo.RowTop(pg.Y + pg.Height) - _geo.RowTop(pg.Y)) * f
+                Dim ox = a.X * px + If(_pi.Centering = Centering.Horizontal OrElse _pi.Centering = Centering.Both, Math.Max(0, (a.Width * px - w) / 2), 0)
+                Dim oy = a.Y * px + If(_pi.Centering = Centering.Vertical OrElse _pi.Centering = Centering.Both, Math.Max(0, (a.Height * px - h) / 2), 0)
+                _geo.Zoom = f
+                _geo.OriginY = oy
+                _geo.TopRow = pg.Y : _geo.LeftCol = pg.X
+                _geo.OriginX = ox
+                g.SetClip(New RectangleF(ox, oy, w + 1, h + 1))
+                SheetPainter.PrintMode = True
+                Try
+                    If pg.Height > 0 AndAlso pg.Width > 0 Then
+                        SheetPainter.PaintCells(g, _geo, pg.Y, pg.Y + pg.Height - 1, pg.X, pg.X + pg.Width - 1, _pi.ShowGrid, _pi.ShowColor, -1, -1)
+                    End If
+                    For Each s In _sheet.Shapes
+                        Dim r As New RectangleF(ox + (s.Location.X - _geo.ColLeft(pg.X)) * f, oy + (s.Location.Y - _geo.RowTop(pg.Y)) * f, s.Size.Width * f, s.Size.Height * f)
+                        If r.IntersectsWith(New RectangleF(ox, oy, w, h)) Then s.DrawShape(g, r)
+                    Next
+                    If _pi.ShowBorder Then g.DrawRectangle(Pens.Black, ox, oy, w, h)
+                Finally
+                    SheetPainter.PrintMode = False
+                End Try
+                g.ResetClip()
+                Dim pageNo = _pageIndex + 1, pageCount = _pages.Count
+                If Not String.IsNullOrEmpty(_pi.Header) Then DrawCodes(g, _pi.Header, New RectangleF(e.MarginBounds.X * px, e.MarginBounds.Y * px, e.MarginBounds.Width * px, HeaderHeight() * px), pageNo, pageCount, px * 100 / 96)
+                If Not String.IsNullOrEmpty(_pi.Footer) Then DrawCodes(g, _pi.Footer, New RectangleF(e.MarginBounds.X * px, (e.MarginBounds.Bottom - FooterHeight()) * px, e.MarginBounds.Width * px, FooterHeight() * px), pageNo, pageCount, px * 100 / 96)
+                e.Graphics.PageUnit = GraphicsUnit.Display
+                e.Graphics.DrawImage(bmp, New RectangleF(0, 0, pb.Width, pb.Height))
+            End Using
             _pageIndex += 1
             e.HasMorePages = _pageIndex <= _last
         End Sub
 
         ''' <summary>Draws header/footer text with its codes: /l /c /r, /n, /fn"font" /fz"size" /fb1 /fi1 /fu1, /p, /pc.</summary>
-        Private Shared Sub DrawCodes(g As Graphics, text As String, rc As RectangleF, page As Integer, pages As Integer)
+        Private Shared Sub DrawCodes(g As Graphics, text As String, rc As RectangleF, page As Integer, pages As Integer, fontScale As Single)
             Dim lines = text.Split(New String() {"/n"}, StringSplitOptions.None)
             Dim lh = rc.Height / lines.Length
             Dim fontName = "Gulim", fontSize = 10.0F, bold = False, italic = False, under = False
@@ -222,7 +232,7 @@ Namespace FarPoint.Win.Spread
                                 If buf.Length = 0 Then Return
                                 If Not segs.ContainsKey(align) Then segs(align) = New List(Of Tuple(Of String, Font))
                                 Dim fs = If(bold, FontStyle.Bold, FontStyle.Regular) Or If(italic, FontStyle.Italic, FontStyle.Regular) Or If(under, FontStyle.Underline, FontStyle.Regular)
-                                segs(align).Add(Tuple.Create(buf.ToString(), New Font(fontName, fontSize, fs)))
+                                segs(align).Add(Tuple.Create(buf.ToString(), New Font(fontName, fontSize * fontScale, fs)))
                                 buf.Clear()
                             End Sub
                 Dim quoted = Function() As String

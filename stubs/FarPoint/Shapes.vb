@@ -26,6 +26,7 @@ Namespace FarPoint.Win.Spread.DrawingSpace
         Private _size As New Size(100, 50)
         Private _visible As Boolean = True
         Private _spread As FpSpread
+        Private _full As Rectangle
         Private _drag As Integer ' 0 none, 1 move, 2 size
         Private _start As Point, _startLoc As Point, _startSize As Size, _changed As Boolean
 
@@ -148,13 +149,33 @@ Namespace FarPoint.Win.Spread.DrawingSpace
         Friend Sub Relayout()
             If _spread Is Nothing Then Return
             Dim r = _spread.ShapeScreenRect(Me)
-            MyBase.Visible = _visible AndAlso r.Width > 0 AndAlso _spread.ActiveSheetHas(Me)
-            If MyBase.Visible Then
-                MyBase.Bounds = Rectangle.Round(r)
-                BringToFront()
-                Invalidate()
+            Dim show = _visible AndAlso r.Width > 0 AndAlso _spread.ActiveSheetHas(Me)
+            MyBase.Visible = show
+            If show Then
+                ' Only the part over the cell area shows (not over headers or scroll bars).
+                _full = Rectangle.Round(r)
+                Dim vis = Rectangle.Intersect(Rectangle.Round(_spread.CellArea()), _full)
+                If vis.Width <= 0 OrElse vis.Height <= 0 Then
+                    MyBase.Visible = False
+                Else
+                    MyBase.Bounds = vis
+                    BringToFront()
+                    Invalidate()
+                End If
             End If
         End Sub
+
+        ''' <summary>The shape's full rectangle in this control's coordinates.</summary>
+        Private ReadOnly Property FullLocal As Rectangle
+            Get
+                Return New Rectangle(_full.X - MyBase.Left, _full.Y - MyBase.Top, _full.Width, _full.Height)
+            End Get
+        End Property
+
+        Private Function AtCorner(p As Point) As Boolean
+            Dim f = FullLocal
+            Return CanSize <> Sizing.None AndAlso p.X >= f.Right - 8 AndAlso p.Y >= f.Bottom - 8
+        End Function
 
         Friend Function CloneShape() As RectangleShape
             Dim s As New RectangleShape With {.Name = Name, .CanMove = CanMove, .CanSize = CanSize, .CanRotate = CanRotate,
@@ -192,12 +213,13 @@ Namespace FarPoint.Win.Spread.DrawingSpace
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            DrawShape(e.Graphics, New RectangleF(0, 0, MyBase.Width, MyBase.Height))
+            Dim f = FullLocal
+            DrawShape(e.Graphics, f)
             If _spread IsNot Nothing AndAlso _spread.ActiveShape Is Me Then
                 Using p As New Pen(Color.RoyalBlue, 1) With {.DashStyle = Drawing2D.DashStyle.Dash}
-                    e.Graphics.DrawRectangle(p, 0, 0, MyBase.Width - 1, MyBase.Height - 1)
+                    e.Graphics.DrawRectangle(p, f.X, f.Y, f.Width - 1, f.Height - 1)
                 End Using
-                If CanSize <> Sizing.None Then e.Graphics.FillRectangle(Brushes.RoyalBlue, MyBase.Width - 6, MyBase.Height - 6, 6, 6)
+                If CanSize <> Sizing.None Then e.Graphics.FillRectangle(Brushes.RoyalBlue, f.Right - 6, f.Bottom - 6, 6, 6)
             End If
         End Sub
 
@@ -205,8 +227,8 @@ Namespace FarPoint.Win.Spread.DrawingSpace
             MyBase.OnMouseDown(e)
             _spread?.ActivateShape(Me)
             If e.Button <> MouseButtons.Left Then Return
-            _start = Control.MousePosition : _startLoc = _loc : _startSize = _size : _changed = False
-            If CanSize <> Sizing.None AndAlso e.X >= MyBase.Width - 8 AndAlso e.Y >= MyBase.Height - 8 Then
+            _start = PointToScreen(e.Location) : _startLoc = _loc : _startSize = _size : _changed = False
+            If AtCorner(e.Location) Then
                 _drag = 2
             ElseIf CanMove <> Moving.None Then
                 _drag = 1
@@ -218,11 +240,12 @@ Namespace FarPoint.Win.Spread.DrawingSpace
             MyBase.OnMouseMove(e)
             Dim z = If(_spread Is Nothing, 1.0F, _spread.Zoom)
             If _drag = 0 Then
-                Cursor = If(CanSize <> Sizing.None AndAlso e.X >= MyBase.Width - 8 AndAlso e.Y >= MyBase.Height - 8, Cursors.SizeNWSE,
+                Cursor = If(AtCorner(e.Location), Cursors.SizeNWSE,
                             If(CanMove <> Moving.None, Cursors.SizeAll, Cursors.Default))
                 Return
             End If
-            Dim dx = CInt((Control.MousePosition.X - _start.X) / z), dy = CInt((Control.MousePosition.Y - _start.Y) / z)
+            Dim mp = PointToScreen(e.Location)
+            Dim dx = CInt((mp.X - _start.X) / z), dy = CInt((mp.Y - _start.Y) / z)
             If _drag = 1 Then
                 Location = New Point(If(CanMove = Moving.Vertical, _startLoc.X, Math.Max(0, _startLoc.X + dx)),
                                      If(CanMove = Moving.Horizontal, _startLoc.Y, Math.Max(0, _startLoc.Y + dy)))
