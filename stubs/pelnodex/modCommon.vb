@@ -16,6 +16,10 @@ Namespace pelnodexModCommon
         Public BasePath As String = Application.StartupPath
         ''' <summary>Name of the running program, written in the logs.</summary>
         Public ProgName As String = ""
+        ''' <summary>Query errors are also shown in a message box while the program's message loop runs.</summary>
+        Public ShowSqlErrors As Boolean = True
+        ''' <summary>When set, Msg asks this instead of showing a message box (text, buttons, icon, caption → answer), e.g. in tests.</summary>
+        Public MsgAnswer As Func(Of String, MessageBoxButtons, Integer, String, DialogResult)
         ''' <summary>The last error a query helper reported ("" if none).</summary>
         Public LastError As String = ""
 
@@ -129,7 +133,7 @@ Namespace pelnodexModCommon
             Dim text = where & ": " & ex.Message & vbCrLf & sql
             Trace.WriteLine(text)
             Console.Error.WriteLine(text)
-            If Environment.UserInteractive AndAlso Application.OpenForms.Count > 0 Then Msg(text, MessageBoxButtons.OK, 2, where)
+            If ShowSqlErrors AndAlso Application.MessageLoop Then Msg(text, MessageBoxButtons.OK, 2, where)
         End Sub
 
         Private Function Ready(conn As MySqlConnection) As MySqlConnection
@@ -429,6 +433,7 @@ Namespace pelnodexModCommon
 #Region "ui"
         ''' <summary>Message box: icon 1 = information (question with Yes/No), 2 = warning with the second button as default.</summary>
         Public Function Msg(text As String, Optional buttons As MessageBoxButtons = MessageBoxButtons.OK, Optional icon As Integer = 1, Optional caption As String = "") As DialogResult
+            If MsgAnswer IsNot Nothing Then Return MsgAnswer(text, buttons, icon, caption)
             Dim ic = If(icon = 2, MessageBoxIcon.Warning, If(buttons = MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxIcon.Question))
             Dim def = If(icon = 2 AndAlso buttons <> MessageBoxButtons.OK, MessageBoxDefaultButton.Button2, MessageBoxDefaultButton.Button1)
             Return MessageBox.Show(text, If(caption = "", If(ProgName = "", "알림", ProgName), caption), buttons, ic, def)
