@@ -87,12 +87,12 @@ Namespace pelnodexModCommon
             End Set
         End Property
 
-        ''' <summary>The business sites, 1-based by site number (ks_saup), from the table kwasurec. Index 0 is empty.</summary>
+        ''' <summary>The business sites, 1-based by site number (ks_saup), from the table kwasurec; index 0 and sites not in the table are empty records.</summary>
         Public Property WKSREC As clsVarSetup.KwaSuRec()
             Get
                 If _wksrec Is Nothing Then
                     Dim rows As DataTable = Nothing
-                    Dim n = 1
+                    Dim n = 99 ' every two-digit site number has a record (empty when kwasurec lacks it)
                     Try
                         If TableExists(WSREC.DBDir, "kwasurec") Then rows = My_SELECT(DbConnection, "SELECT * FROM kwasurec ORDER BY ks_saup", WSREC.DBDir)
                     Catch ex As Exception
