@@ -30,71 +30,61 @@ Friend Class KtDialog
     Inherits Form
     Private ReadOnly db, group As String
     Private ReadOnly conn As MySqlConnection
-    Private ReadOnly grid As New DataGridView With {.Dock = DockStyle.Fill, .RowHeadersWidth = 24, .BackgroundColor = SystemColors.Window,
-        .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
-    Private table As DataTable
+    Private ReadOnly grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False,
+        .AllowUserToDeleteRows = False, .MultiSelect = False, .RowHeadersVisible = False, .BackgroundColor = SystemColors.Window,
+        .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+    Private ReadOnly code As New TextBox With {.Width = 80}, name As New TextBox With {.Width = 250}
 
     Friend Sub New(db As String, conn As MySqlConnection, group As String)
         Me.db = db : Me.conn = conn : Me.group = group
         Text = "기초코드 관리 (" & group & ")" : Font = New Font("NanumGothic", 9) : Size = New Size(520, 520)
         StartPosition = FormStartPosition.CenterScreen : MinimizeBox = False : MaximizeBox = False : ShowInTaskbar = False
+        Dim edit As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .AutoSize = True}
+        Dim label = Function(t As String) New Label With {.Text = t, .AutoSize = True, .Padding = New Padding(0, 5, 0, 0)}
+        edit.Controls.AddRange({label("코드"), code, label("명칭"), name})
         Dim bar As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .AutoSize = True, .FlowDirection = FlowDirection.RightToLeft}
-        Dim closeBtn As New Button With {.Text = "닫기"}, saveBtn As New Button With {.Text = "저장"}, delBtn As New Button With {.Text = "삭제"}
-        bar.Controls.AddRange({closeBtn, saveBtn, delBtn, New Label With {.AutoSize = True, .Padding = New Padding(0, 8, 0, 0),
-            .Text = "코드는 " & group & "으로 시작합니다 (" & group & "00은 제목)."}})
-        Controls.Add(grid) : Controls.Add(bar)
+        Dim closeBtn As New Button With {.Text = "닫기", .DialogResult = DialogResult.Cancel}
+        Dim saveBtn As New Button With {.Text = "저장"}, delBtn As New Button With {.Text = "삭제"}, newBtn As New Button With {.Text = "신규"}
+        bar.Controls.AddRange({closeBtn, saveBtn, delBtn, newBtn, label("코드는 " & group & "으로 시작합니다 (" & group & "00은 제목).")})
+        Controls.Add(grid) : Controls.Add(edit) : Controls.Add(bar)
+        CancelButton = closeBtn
+        AddHandler grid.SelectionChanged, Sub()
+                                              If grid.SelectedRows.Count = 0 Then Return
+                                              code.Text = grid.SelectedRows(0).Cells(0).Value & "" : name.Text = grid.SelectedRows(0).Cells(1).Value & ""
+                                          End Sub
+        AddHandler newBtn.Click, Sub()
+                                     code.Text = group : name.Text = "" : code.Focus() : code.SelectionStart = code.TextLength
+                                 End Sub
         AddHandler saveBtn.Click, Sub() Save()
-        AddHandler closeBtn.Click, Sub() Me.Close()
-        AddHandler delBtn.Click, Sub()
-                                  For Each r As DataGridViewRow In grid.SelectedRows
-                                      If Not r.IsNewRow Then grid.Rows.Remove(r)
-                                  Next
-                              End Sub
-        AddHandler FormClosing, AddressOf AskSave
-        LoadRows()
+        AddHandler delBtn.Click, Sub() Delete()
+        LoadRows("")
     End Sub
 
-    Private Sub LoadRows()
-        table = KichoDb.Rows(conn, "SELECT kt_code AS `코드`, kt_myung AS `명칭` FROM " & db & "kt WHERE kt_code LIKE @p0 ORDER BY kt_code", group & "%")
-        grid.DataSource = table
-        grid.Columns("코드").FillWeight = 25
+    ' Lists the group's codes and puts the cursor on current.
+    Private Sub LoadRows(current As String)
+        grid.DataSource = KichoDb.Rows(conn, "SELECT kt_code AS `코드`, kt_myung AS `명칭` FROM " & db & "kt WHERE kt_code LIKE @p0 ORDER BY kt_code", group & "%")
+        grid.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
+        grid.ClearSelection()
+        For Each r As DataGridViewRow In grid.Rows
+            If r.Cells(0).Value & "" = current Then r.Selected = True : grid.CurrentCell = r.Cells(0)
+        Next
     End Sub
 
-    Private Function Pending() As Boolean
-        grid.EndEdit() : BindingContext(table).EndCurrentEdit()
-        Return table.GetChanges() IsNot Nothing
-    End Function
-
-    Private Sub AskSave(sender As Object, e As FormClosingEventArgs)
-        If Not Pending() Then Return
-        Select Case MessageBox.Show("바뀐 내용을 저장하시겠습니까?", Text, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-            Case DialogResult.Yes : e.Cancel = Not Save()
-            Case DialogResult.Cancel : e.Cancel = True
-        End Select
+    ' Writes the code and name in the boxes (a new code, or a new name for one there).
+    Private Sub Save()
+        Dim c = Trim(code.Text), n = Trim(name.Text)
+        If c.Length <= group.Length OrElse Not c.StartsWith(group) Then MessageBox.Show(group & "으로 시작하는 코드를 넣으세요.", Text) : Return
+        If n = "" Then MessageBox.Show("명칭을 넣으세요.", Text) : Return
+        KichoDb.Execute(conn, "REPLACE INTO " & db & "kt (kt_code, kt_myung) VALUES (@p0, @p1)", c, n)
+        LoadRows(c)
     End Sub
 
-    ' Writes the added, changed and deleted codes; False (with a message) when a code is missing, outside the group or twice.
-    Private Function Save() As Boolean
-        If Not Pending() Then Return True
-        Dim live = table.Rows.Cast(Of DataRow).Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
-        For Each r In live
-            r("코드") = Trim(r("코드") & "") : r("명칭") = Trim(r("명칭") & "")
-            Dim c = CStr(r("코드"))
-            If c.Length <= group.Length OrElse Not c.StartsWith(group) Then
-                MessageBox.Show("코드 '" & c & "': " & group & "으로 시작하는 코드를 넣으세요.", Text) : Return False
-            End If
-        Next
-        Dim twice = live.GroupBy(Function(r) CStr(r("코드")).ToUpper()).FirstOrDefault(Function(g) g.Count() > 1)
-        If twice IsNot Nothing Then MessageBox.Show("코드 '" & twice.Key & "'가 두 번 있습니다.", Text) : Return False
-        Dim del = "DELETE FROM " & db & "kt WHERE kt_code = @p0", put = "REPLACE INTO " & db & "kt (kt_code, kt_myung) VALUES (@p0, @p1)"
-        For Each r In table.Rows.Cast(Of DataRow).Where(Function(x) x.RowState = DataRowState.Deleted OrElse x.RowState = DataRowState.Modified)
-            Dim before = CStr(r("코드", DataRowVersion.Original))
-            If r.RowState = DataRowState.Deleted OrElse before <> CStr(r("코드")) Then KichoDb.Execute(conn, del, before)
-        Next
-        For Each r In live.Where(Function(x) x.RowState <> DataRowState.Unchanged)
-            KichoDb.Execute(conn, put, r("코드"), r("명칭"))
-        Next
-        LoadRows()
-        Return True
-    End Function
+    Private Sub Delete()
+        Dim c = Trim(code.Text)
+        If c = "" OrElse Not c.StartsWith(group) Then Return
+        If MessageBox.Show("코드 " & c & "를 삭제하시겠습니까?", Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return
+        KichoDb.Execute(conn, "DELETE FROM " & db & "kt WHERE kt_code = @p0", c)
+        code.Text = "" : name.Text = ""
+        LoadRows("")
+    End Sub
 End Class

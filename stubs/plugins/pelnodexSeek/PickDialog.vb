@@ -24,19 +24,19 @@ End Module
 Friend Class PickDialog
     Inherits Form
     Private ReadOnly search As Func(Of String, DataTable)
+    Private ReadOnly multi As Boolean
     Friend ReadOnly Box As New TextBox With {.Dock = DockStyle.Fill}
     Friend ReadOnly Grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False,
-        .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .RowHeadersVisible = False,
-        .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells, .BackgroundColor = SystemColors.Window}
+        .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .RowHeadersVisible = False, .BackgroundColor = SystemColors.Window}
     ' A strip under the list for what a search asks besides the pick (the detail address, …).
     Friend ReadOnly Extra As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .AutoSize = True, .Visible = False}
     Private ReadOnly status As New Label With {.AutoSize = True, .Padding = New Padding(0, 8, 0, 0)}
 
     Friend Sub New(title As String, hint As String, search As Func(Of String, DataTable), Optional multi As Boolean = False, Optional text As String = "")
-        Me.search = search
+        Me.search = search : Me.multi = multi
         Me.Text = title : Font = New Font("NanumGothic", 9) : Size = New Size(720, 480)
         StartPosition = FormStartPosition.CenterScreen : MinimizeBox = False : MaximizeBox = False : ShowInTaskbar = False
-        Grid.MultiSelect = multi
+        Grid.MultiSelect = False
         Box.Text = text
         Dim top As New TableLayoutPanel With {.Dock = DockStyle.Top, .Height = 30, .ColumnCount = 3, .Padding = New Padding(3)}
         top.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
@@ -53,17 +53,11 @@ Friend Class PickDialog
         CancelButton = cancel
         AddHandler findBtn.Click, Sub() Find()
         AddHandler ok.Click, Sub() Accept()
+        AddHandler Grid.CurrentCellDirtyStateChanged, Sub() If Grid.IsCurrentCellDirty Then Grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
         AddHandler Grid.CellDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then Accept()
-        AddHandler Box.KeyDown, Sub(s, e)
-                                    If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : Find()
-                                    If e.KeyCode = Keys.Down AndAlso Grid.Rows.Count > 0 Then Grid.Focus()
-                                End Sub
-        AddHandler Grid.KeyDown, Sub(s, e)
-                                     If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : Accept()
-                                 End Sub
         AddHandler Shown, Sub()
                               Find()
-                              Box.Focus()
+                              If Box.Enabled Then Box.Focus() Else Grid.Focus()
                           End Sub
     End Sub
 
@@ -76,23 +70,46 @@ Friend Class PickDialog
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End Try
+        ' With multi, a tick column picks several rows.
+        If multi Then
+            Dim tick As New DataColumn("선택", GetType(Boolean)) With {.DefaultValue = False}
+            dt.Columns.Add(tick) : tick.SetOrdinal(0)
+            For Each r As DataRow In dt.Rows : r("선택") = False : Next
+        End If
+        Grid.ReadOnly = Not multi
         Grid.DataSource = dt
         For Each c As DataGridViewColumn In Grid.Columns
             c.Visible = Not c.Name.StartsWith("_")
+            c.ReadOnly = c.Name <> "선택"
         Next
+        Grid.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         status.Text = dt.Rows.Count & "건"
         Grid.ClearSelection()
         If Grid.Rows.Count > 0 Then Grid.Rows(0).Selected = True : Grid.CurrentCell = Grid.Rows(0).Cells(Grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
     End Sub
+
+    ' In the search box Enter searches and Down goes to the list (on the row already chosen); in the list Enter picks.
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+        If keyData = Keys.Enter AndAlso Box.Focused Then Find() : Return True
+        If keyData = Keys.Down AndAlso Box.Focused AndAlso Grid.Rows.Count > 0 Then Grid.Focus() : Return True
+        If keyData = Keys.Enter AndAlso Grid.ContainsFocus Then Accept() : Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
 
     Private Sub Accept()
         If Picked.Count = 0 Then Return
         DialogResult = DialogResult.OK
     End Sub
 
-    ' The rows the user picked, in list order.
+    ' The rows the user picked (with multi, the ticked ones if any), in list order.
     Friend ReadOnly Property Picked As List(Of DataRow)
         Get
+            If multi Then
+                Grid.EndEdit()
+                Dim ticked = Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, DataRowView).Row).
+                    Where(Function(r) CBool(r("선택"))).ToList()
+                If ticked.Count > 0 Then Return ticked
+            End If
             Return Grid.SelectedRows.Cast(Of DataGridViewRow).OrderBy(Function(r) r.Index).
                 Select(Function(r) CType(r.DataBoundItem, DataRowView).Row).ToList()
         End Get

@@ -122,6 +122,7 @@ Public Class clsSeek
                            Catch ex As MySqlException ' no history table for this chart range
                            End Try
                        Next
+                       dt.DefaultView.Sort = "시작일 DESC"
                        Return dt
                    End Function
             If find("").Rows.Count = 0 Then Return False
