@@ -1,7 +1,7 @@
 ' Stand-in for the maker's plug-in DLL pelnodexKicho.dll, class clsKicho: the hospital system's basic-code functions.
 ' Kt is the code-table (kt) maintenance the program opens late-bound through DllReflection("pelnodexKicho.dll",
 ' "clsKicho"). The doctor look-ups the program names directly (clsKicho.GetDoctorInfo/getDoctorSign/getDoctorJik) live in
-' the shared library's stand-in (stubs/services/clsKicho.vb) and are inherited here.
+' the shared library's stand-in (pelnodexModCommon.clsKicho, stubs/pelnodex) and are inherited here.
 Public Class clsKicho
     Inherits pelnodexModCommon.clsKicho
 

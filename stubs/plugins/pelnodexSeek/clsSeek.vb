@@ -51,9 +51,9 @@ Public Class clsSeek
         code = If(rows.Count = 0, "", CStr(rows(0)("코드")))
     End Sub
 
-    ' Medical-institution search: the hospital's business sites (kwasurec). The pick goes into dp.yoyangkiho and dp.myung;
-    ' True when one was picked.
-    Public Function DpSearch(text As String, kind As String, ByRef dp As Object) As Boolean
+    ' Medical-institution search: the hospital's business sites (kwasurec). The pick goes into dp (code, name, address,
+    ' telephone); True when one was picked.
+    Public Function DpSearch(text As String, kind As String, ByRef dp As pelnodexModCommon.DpModel) As Boolean
         Dim conn = pelnodexModCommon.modCommon.DbConnection
         Dim db = SeekDb.Db(pelnodexModCommon.modCommon.WSREC)
         Dim find = Function(t As String) SeekDb.Rows(conn,
@@ -62,8 +62,10 @@ Public Class clsSeek
             t & "%", "%" & t & "%")
         Dim rows = New PickDialog("요양기관 검색", "기관기호/기관명", find, False, text).Pick()
         If rows.Count = 0 Then Return False
+        If dp Is Nothing Then dp = New pelnodexModCommon.DpModel
         dp.yoyangkiho = CStr(rows(0)("요양기관기호"))
         dp.myung = CStr(rows(0)("기관명"))
+        dp.address = CStr(rows(0)("주소")) : dp.telno = CStr(rows(0)("전화"))
         Return True
     End Function
 
