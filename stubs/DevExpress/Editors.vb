@@ -205,9 +205,14 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>A label with a transparent background.</summary>
     Public Class LabelControl
         Inherits Label
         Public Property ImageAlignToText As ImageAlignToText
+
+        Public Sub New()
+            BackColor = Color.Transparent
+        End Sub
 
         Public ReadOnly Property Appearance As AppearanceObject
             Get

@@ -102,7 +102,7 @@ Namespace DevComponents.DotNetBar
         End Property
     End Class
 
-    ''' <summary>A label whose text is vertically centred; BackgroundStyle can give it a border.</summary>
+    ''' <summary>A transparent label whose text is vertically centred; BackgroundStyle can give it a border.</summary>
     Public Class LabelX
         Inherits Label
         Public ReadOnly Property BackgroundStyle As New ElementStyle
@@ -111,6 +111,7 @@ Namespace DevComponents.DotNetBar
         Public Property SymbolSize As Single
 
         Public Sub New()
+            BackColor = Color.Transparent
             TextAlign = ContentAlignment.MiddleLeft
         End Sub
 
