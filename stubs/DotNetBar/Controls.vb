@@ -74,6 +74,14 @@ Namespace DevComponents.DotNetBar
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
+            If Text = "" AndAlso Symbol <> "" Then
+                ' No icon font here: a button with only a symbol shows a look-alike of its glyph
+                ' (&HF061 is an arrow to the right).
+                Dim glyph = If(Symbol = ChrW(&HF061), "→", "•")
+                Using b As New SolidBrush(If(SymbolColor.IsEmpty, ForeColor, SymbolColor)), sf As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}, f As New Font(Font.FontFamily, 14)
+                    e.Graphics.DrawString(glyph, f, b, ClientRectangle, sf)
+                End Using
+            End If
             If Not HasMenu Then Return
             Dim x = Width - ArrowWidth
             Using p As New Pen(SystemColors.ControlDark)
