@@ -181,12 +181,50 @@ End Namespace
 
 Namespace DevComponents.DotNetBar.Controls
 
+    ''' <summary>A text box; while it is empty and not focused it shows WatermarkText in grey.</summary>
     Public Class TextBoxX
         Inherits TextBox
+        Private _cue As Label
+        Private _watermark As String = ""
         Public ReadOnly Property Border As New ElementStyle
         Public Property DisabledBackColor As Color
         Public Property PreventEnterBeep As Boolean
-        Public Property WatermarkText As String = ""
+
+        Public Property WatermarkText As String
+            Get
+                Return _watermark
+            End Get
+            Set(value As String)
+                _watermark = If(value, "")
+                ShowCue()
+            End Set
+        End Property
+
+        Private Sub ShowCue()
+            Dim show = _watermark <> "" AndAlso TextLength = 0 AndAlso Not Focused
+            If show AndAlso _cue Is Nothing Then
+                _cue = New Label With {.Dock = DockStyle.Fill, .ForeColor = SystemColors.GrayText, .BackColor = BackColor, .TextAlign = ContentAlignment.MiddleLeft}
+                AddHandler _cue.Click, Sub() Focus()
+                Controls.Add(_cue)
+            End If
+            If _cue Is Nothing Then Return
+            _cue.Text = _watermark
+            _cue.Font = Font
+            _cue.Visible = show
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            ShowCue()
+        End Sub
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            MyBase.OnGotFocus(e)
+            ShowCue()
+        End Sub
+        Protected Overrides Sub OnLostFocus(e As EventArgs)
+            MyBase.OnLostFocus(e)
+            ShowCue()
+        End Sub
     End Class
 
     Public Class CheckBoxX
