@@ -106,12 +106,7 @@ Namespace DevExpress.Utils.Layout
             WrapContents = False
         End Sub
 
-        Public ReadOnly Property Appearance As AppearanceObject
-            Get
-                Static a As New AppearanceObject(Me)
-                Return a
-            End Get
-        End Property
+        Public ReadOnly Property Appearance As New AppearanceObject(Me)
 
         Public Property LayoutDirection As StackPanelLayoutDirection
             Get
@@ -149,19 +144,9 @@ Namespace DevExpress.XtraEditors
     Public Class SimpleButton
         Inherits Button
 
-        Public ReadOnly Property Appearance As AppearanceObject
-            Get
-                Static a As New AppearanceObject(Me)
-                Return a
-            End Get
-        End Property
+        Public ReadOnly Property Appearance As New AppearanceObject(Me)
 
-        Public ReadOnly Property ImageOptions As ImageOptions
-            Get
-                Static o As New ImageOptions(AddressOf SetImage)
-                Return o
-            End Get
-        End Property
+        Public ReadOnly Property ImageOptions As New ImageOptions(AddressOf SetImage)
 
         Private Sub SetImage(img As Image)
             Image = img
@@ -214,19 +199,9 @@ Namespace DevExpress.XtraEditors
             BackColor = Color.Transparent
         End Sub
 
-        Public ReadOnly Property Appearance As AppearanceObject
-            Get
-                Static a As New AppearanceObject(Me)
-                Return a
-            End Get
-        End Property
+        Public ReadOnly Property Appearance As New AppearanceObject(Me)
 
-        Public ReadOnly Property ImageOptions As ImageOptions
-            Get
-                Static o As New ImageOptions(Sub(img) Image = img)
-                Return o
-            End Get
-        End Property
+        Public ReadOnly Property ImageOptions As New ImageOptions(Sub(img) Image = img)
     End Class
 
     ''' <summary>A panel with a single-line border unless BorderStyle is NoBorder.</summary>
@@ -240,12 +215,7 @@ Namespace DevExpress.XtraEditors
             MyBase.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         End Sub
 
-        Public ReadOnly Property Appearance As AppearanceObject
-            Get
-                Static a As New AppearanceObject(Me)
-                Return a
-            End Get
-        End Property
+        Public ReadOnly Property Appearance As New AppearanceObject(Me)
 
         Public Shadows Property BorderStyle As XtraEditors.Controls.BorderStyles
             Get
