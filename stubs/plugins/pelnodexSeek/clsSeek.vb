@@ -13,7 +13,7 @@ Public Class clsSeek
             "SELECT w.wj_chart AS `차트번호`, IFNULL(b.bh_yuhyung, '') AS `유형`, w.wj_suname AS `수진자명`, w.wj_birthday AS `생년월일`," &
             " IFNULL(MAX(b.bh_chymd), '') AS `자격일자`, w.wj_hptel AS `연락처` FROM " & db & "wj w LEFT JOIN " & db & "bh b ON b.bh_chart = w.wj_chart" &
             " WHERE (w.wj_suname LIKE @p0 OR w.wj_chart LIKE @p1) AND (@p2 = '' OR b.bh_yuhyung = @p2)" &
-            " GROUP BY w.wj_chart, b.bh_yuhyung ORDER BY w.wj_suname, w.wj_chart LIMIT 500", "%" & t & "%", t & "%", kind)
+            " GROUP BY w.wj_chart, b.bh_yuhyung ORDER BY w.wj_suname, w.wj_chart, MAX(b.bh_chymd) DESC LIMIT 500", "%" & t & "%", t & "%", kind)
         Dim title = If(kind = "", "수진자 검색", "수진자 검색 (보험유형 " & kind & ")")
         Dim rows = New PickDialog(title, "수진자명/차트번호", find, False, text).Pick()
         result = ""
@@ -69,7 +69,8 @@ Public Class clsSeek
         Return True
     End Function
 
-    ' Post-code and address search over the addresses the hospital database knows (patients' and the hospital's own).
+    ' Post-code and address search over the addresses the hospital database knows (patients' and the hospital's own; a
+    ' patient's address that ends with its detail part wj_bunji is listed without it).
     ' post gets the post code, addr the address and addr2 the detail the user may still edit, led by a space (the caller
     ' writes addr & addr2). All three are "" when cancelled.
     Public Sub PTSearch(wsrec As Object, conn As MySqlConnection, text As String, ByRef post As String, kind As String,
@@ -77,7 +78,8 @@ Public Class clsSeek
         Dim db = SeekDb.Db(wsrec)
         Dim find = Function(t As String) SeekDb.Rows(conn,
             "SELECT `우편번호`, `주소`, MIN(`상세`) AS `상세주소` FROM (" &
-            "SELECT wj_post AS `우편번호`, wj_juso AS `주소`, wj_bunji AS `상세` FROM " & db & "wj WHERE wj_juso <> ''" &
+            "SELECT wj_post AS `우편번호`, IF(wj_bunji <> '' AND RIGHT(wj_juso, CHAR_LENGTH(wj_bunji)) = wj_bunji," &
+            " TRIM(LEFT(wj_juso, CHAR_LENGTH(wj_juso) - CHAR_LENGTH(wj_bunji))), wj_juso) AS `주소`, wj_bunji AS `상세` FROM " & db & "wj WHERE wj_juso <> ''" &
             " UNION ALL SELECT ks_postno, ks_address, '' FROM " & db & "kwasurec WHERE ks_address <> '') a" &
             " WHERE `주소` LIKE @p0 OR `우편번호` LIKE @p1 GROUP BY `우편번호`, `주소` ORDER BY `주소` LIMIT 500", "%" & t & "%", t & "%")
         Dim dlg As New PickDialog("우편번호 검색", "주소/우편번호", find, False, text)
