@@ -81,8 +81,22 @@ Namespace DevExpress.StandIn
 End Namespace
 
 Namespace DevExpress.Utils.Svg
-    ''' <summary>A vector image from the resources; only carried (not drawn).</summary>
+    ''' <summary>A vector image from the resources (its SVG bytes); only carried (not drawn).</summary>
+    <System.ComponentModel.TypeConverter(GetType(SvgImageConverter))>
     Public Class SvgImage
+        Public Property Data As Byte()
+    End Class
+
+    ''' <summary>Makes an SvgImage from the bytes a .resx stores for it.</summary>
+    Public Class SvgImageConverter
+        Inherits System.ComponentModel.TypeConverter
+        Public Overrides Function CanConvertFrom(context As System.ComponentModel.ITypeDescriptorContext, sourceType As Type) As Boolean
+            Return sourceType Is GetType(Byte()) OrElse MyBase.CanConvertFrom(context, sourceType)
+        End Function
+        Public Overrides Function ConvertFrom(context As System.ComponentModel.ITypeDescriptorContext, culture As Globalization.CultureInfo, value As Object) As Object
+            If TypeOf value Is Byte() Then Return New SvgImage With {.Data = DirectCast(value, Byte())}
+            Return MyBase.ConvertFrom(context, culture, value)
+        End Function
     End Class
 End Namespace
 
