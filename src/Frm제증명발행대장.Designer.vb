@@ -32,9 +32,13 @@ Partial Class Frm제증명발행대장
         Me.BtnClose = New DevComponents.DotNetBar.ButtonX()
         Me.sprList = New FarPoint.Win.Spread.FpSpread()
         Me.sprList_Sheet1 = New FarPoint.Win.Spread.SheetView()
+        Me.sprView = New FarPoint.Win.Spread.FpSpread()
+        Me.sprView_Sheet1 = New FarPoint.Win.Spread.SheetView()
         Me.PanelEx1.SuspendLayout()
         CType(Me.sprList, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.sprList_Sheet1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sprView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sprView_Sheet1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dtiSymd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dtiEymd, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -57,7 +61,7 @@ Partial Class Frm제증명발행대장
         Me.PanelEx1.Dock = System.Windows.Forms.DockStyle.Top
         Me.PanelEx1.Location = New System.Drawing.Point(0, 0)
         Me.PanelEx1.Name = "PanelEx1"
-        Me.PanelEx1.Size = New System.Drawing.Size(1000, 35)
+        Me.PanelEx1.Size = New System.Drawing.Size(1100, 35)
         Me.PanelEx1.Style.BackColor1.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground
         Me.PanelEx1.Style.BackColor2.ColorSchemePart = DevComponents.DotNetBar.eColorSchemePart.PanelBackground2
         Me.PanelEx1.Style.Border = DevComponents.DotNetBar.eBorderType.Etched
@@ -155,7 +159,7 @@ Partial Class Frm제증명발행대장
         Me.BtnPrint.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.BtnPrint.ColorTable = DevComponents.DotNetBar.eButtonColor.Orange
         Me.BtnPrint.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.BtnPrint.Location = New System.Drawing.Point(853, 3)
+        Me.BtnPrint.Location = New System.Drawing.Point(953, 3)
         Me.BtnPrint.Name = "BtnPrint"
         Me.BtnPrint.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
         Me.BtnPrint.Size = New System.Drawing.Size(69, 29)
@@ -171,7 +175,7 @@ Partial Class Frm제증명발행대장
         Me.BtnClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.BtnClose.ColorTable = DevComponents.DotNetBar.eButtonColor.Orange
         Me.BtnClose.Font = New System.Drawing.Font("돋움", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.BtnClose.Location = New System.Drawing.Point(928, 3)
+        Me.BtnClose.Location = New System.Drawing.Point(1028, 3)
         Me.BtnClose.Name = "BtnClose"
         Me.BtnClose.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
         Me.BtnClose.Size = New System.Drawing.Size(69, 29)
@@ -185,11 +189,11 @@ Partial Class Frm제증명발행대장
         'sprList
         '
         Me.sprList.AccessibleDescription = ""
-        Me.sprList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.sprList.Dock = System.Windows.Forms.DockStyle.Top
         Me.sprList.Location = New System.Drawing.Point(0, 35)
         Me.sprList.Name = "sprList"
         Me.sprList.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprList_Sheet1})
-        Me.sprList.Size = New System.Drawing.Size(1000, 565)
+        Me.sprList.Size = New System.Drawing.Size(1100, 250)
         Me.sprList.TabIndex = 0
         '
         'sprList_Sheet1
@@ -280,11 +284,34 @@ Partial Class Frm제증명발행대장
         Me.sprList_Sheet1.SelectionPolicy = FarPoint.Win.Spread.Model.SelectionPolicy.Single
         Me.sprList_Sheet1.SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
         '
+        'sprView
+        '
+        Me.sprView.AccessibleDescription = ""
+        Me.sprView.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.sprView.Location = New System.Drawing.Point(0, 285)
+        Me.sprView.Name = "sprView"
+        Me.sprView.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprView_Sheet1})
+        Me.sprView.Size = New System.Drawing.Size(1100, 475)
+        Me.sprView.TabIndex = 7
+        '
+        'sprView_Sheet1
+        '
+        Me.sprView_Sheet1.Reset()
+        Me.sprView_Sheet1.SheetName = "Sheet1"
+        Me.sprView_Sheet1.ColumnCount = 0
+        Me.sprView_Sheet1.RowCount = 0
+        Me.sprView_Sheet1.ActiveColumnIndex = -1
+        Me.sprView_Sheet1.ActiveRowIndex = -1
+        Me.sprView_Sheet1.OperationMode = FarPoint.Win.Spread.OperationMode.SingleSelect
+        Me.sprView_Sheet1.SelectionPolicy = FarPoint.Win.Spread.Model.SelectionPolicy.Single
+        Me.sprView_Sheet1.SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
+        '
         'Frm제증명발행대장
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 600)
+        Me.ClientSize = New System.Drawing.Size(1100, 760)
+        Me.Controls.Add(Me.sprView)
         Me.Controls.Add(Me.sprList)
         Me.Controls.Add(Me.PanelEx1)
         Me.DoubleBuffered = True
@@ -295,6 +322,8 @@ Partial Class Frm제증명발행대장
         Me.PanelEx1.ResumeLayout(False)
         CType(Me.sprList, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.sprList_Sheet1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sprView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sprView_Sheet1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dtiSymd, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dtiEymd, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
@@ -313,4 +342,6 @@ Partial Class Frm제증명발행대장
     Friend WithEvents BtnClose As DevComponents.DotNetBar.ButtonX
     Friend WithEvents sprList As FarPoint.Win.Spread.FpSpread
     Friend WithEvents sprList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprView As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprView_Sheet1 As FarPoint.Win.Spread.SheetView
 End Class

@@ -3,9 +3,10 @@ Imports pelnodexModCommon.modCommon
 Imports pelnodexModComSpread.modComSpread
 
 ''' <summary>
-''' 제증명 발행대장 (issue register): the certificates handed out in a period, one row per print job from cerlist
-''' (written by CertificateController.Print.CerListSave) and from jindanlist (the same record, columns jl_*, which
-''' cls제증명.CertificationList creates before opening this), searchable by chart or name, printable.
+''' 제증명 발행대장 (issue register): the certificates handed out in a period, one row per print job of cerlist
+''' (written by CertificateController.Print.CerListSave), searchable by chart or name, printable; a double-click
+''' shows the saved certificate below the list and logs the look-up in jindanlist (which cls제증명.CertificationList
+''' creates for this).
 ''' Opened by cls제증명.CertificationList (bUsrR, Show, Logauto) and by Frm제증명.CerlistLoad (Show).
 ''' </summary>
 Public Class Frm제증명발행대장
@@ -42,43 +43,66 @@ Public Class Frm제증명발행대장
             Exit Sub
         End If
         Dim key As String = Trim(txtSearch.Text)
-        Dim cols = Function(p As String) $"{p}_ymd ymd, {p}_balhang balhang, {p}_form form, {p}_num num, {p}_chart chart, {p}_suname suname, {p}_maesu maesu, " &
-                                         $"{p}_jinchal jinchal, {p}_etc1 yongdo, {p}_etc2 jumin, {p}_etc3 sinchung, {p}_etc4 gwangye, {p}_username username, {p}_comname comname"
         ' Rows are listed by the moment they were printed (cer_ymd, yyyyMMddHHmmss); the search text is a chart
-        ' number or part of a name.
+        ' number or part of a name. clauto is the saved certificate (0 when it was deleted since).
         Dim dt = ParamSelect(DbConnection, WSREC.DBDir,
-            "SELECT x.*, (SELECT cf_formname FROM certificateform WHERE cf_form = x.form ORDER BY cf_version DESC LIMIT 1) formname, " &
-            "(SELECT doctor_name FROM doctor WHERE doctor_code = x.jinchal ORDER BY doctor_ymd DESC LIMIT 1) doctorname " &
-            $"FROM (SELECT {cols("cer")} FROM cerlist WHERE LEFT(cer_ymd, 8) BETWEEN @p0 AND @p1 " &
-            $"UNION ALL SELECT {cols("jl")} FROM jindanlist WHERE LEFT(jl_ymd, 8) BETWEEN @p0 AND @p1) x " &
-            "WHERE (@p2 = '' OR x.chart = @p2 OR x.suname LIKE @p3) ORDER BY x.ymd DESC, x.form, x.num",
+            "SELECT c.*, IFNULL((SELECT MAX(cl_auto) FROM certificatelist WHERE cl_form = c.cer_form AND cl_num = c.cer_num AND cl_dc <> '1'), 0) clauto, " &
+            "(SELECT cf_formname FROM certificateform WHERE cf_form = c.cer_form ORDER BY cf_version DESC LIMIT 1) formname, " &
+            "(SELECT doctor_name FROM doctor WHERE doctor_code = c.cer_jinchal ORDER BY doctor_ymd DESC LIMIT 1) doctorname " &
+            "FROM cerlist c WHERE LEFT(c.cer_ymd, 8) BETWEEN @p0 AND @p1 AND (@p2 = '' OR c.cer_chart = @p2 OR c.cer_suname LIKE @p3) " &
+            "ORDER BY c.cer_ymd DESC, c.cer_form, c.cer_num",
             sYmd, eYmd, key, "%" & key & "%")
         Dim maesu As Integer = 0
         With sprList.ActiveSheet
             .RowCount = dt.Rows.Count
             For i = 0 To dt.Rows.Count - 1
                 Dim dr = dt.Rows(i)
-                Dim ymd As String = dr("ymd") & ""
-                .Cells(i, 0).Value = If(Len(ymd) >= 12, Format(Val(Left(ymd, 8)), "0000-00-00") & " " & Mid(ymd, 9, 2) & ":" & Mid(ymd, 11, 2), ymd)
-                .Cells(i, 1).Value = Format(Val(dr("balhang") & ""), "0000-00-00")
-                .Cells(i, 2).Value = dr("form") & ""
+                Dim ymd As String = dr("cer_ymd") & ""
+                .Cells(i, 0).Value = If(Len(ymd) >= 12, Format(Val(Strings.Left(ymd, 8)), "0000-00-00") & " " & Mid(ymd, 9, 2) & ":" & Mid(ymd, 11, 2), ymd)
+                .Cells(i, 0).Tag = CLng(dr("clauto"))
+                .Cells(i, 1).Value = Format(Val(dr("cer_balhang") & ""), "0000-00-00")
+                .Cells(i, 2).Value = dr("cer_form") & ""
                 .Cells(i, 3).Value = dr("formname") & ""
-                .Cells(i, 4).Value = dr("num") & ""
-                .Cells(i, 5).Value = dr("chart") & ""
-                .Cells(i, 6).Value = dr("suname") & ""
-                .Cells(i, 7).Value = Val(dr("maesu") & "")
-                .Cells(i, 8).Value = dr("yongdo") & ""
-                .Cells(i, 9).Value = dr("sinchung") & ""
-                .Cells(i, 10).Value = dr("gwangye") & ""
-                .Cells(i, 11).Value = If(dr("jumin") & "" = "1", "출력", "")
+                .Cells(i, 4).Value = dr("cer_num") & ""
+                .Cells(i, 5).Value = dr("cer_chart") & ""
+                .Cells(i, 6).Value = dr("cer_suname") & ""
+                .Cells(i, 7).Value = Val(dr("cer_maesu") & "")
+                .Cells(i, 8).Value = dr("cer_etc1") & ""
+                .Cells(i, 9).Value = dr("cer_etc3") & ""
+                .Cells(i, 10).Value = dr("cer_etc4") & ""
+                .Cells(i, 11).Value = If(dr("cer_etc2") & "" = "1", "출력", "")
                 .Cells(i, 12).Value = dr("doctorname") & ""
-                .Cells(i, 13).Value = dr("username") & ""
-                .Cells(i, 14).Value = dr("comname") & ""
-                maesu += Val(dr("maesu") & "")
+                .Cells(i, 13).Value = dr("cer_username") & ""
+                .Cells(i, 14).Value = dr("cer_comname") & ""
+                maesu += Val(dr("cer_maesu") & "")
             Next
         End With
         dt.Dispose()
         lblCount.Text = $"{sprList.ActiveSheet.RowCount}건 / {maesu}매"
+    End Sub
+
+    ''' <summary>
+    ''' Shows the saved certificate of a row below the list (CertificateController.GetSheetView) and logs the
+    ''' look-up in jindanlist.
+    ''' </summary>
+    Private Sub CertificateView(ByVal Row As Integer)
+        With sprList.ActiveSheet
+            Dim clAuto As Long = CLng(.Cells(Row, 0).Tag)
+            If clAuto = 0 OrElse New CertificateController().GetSheetView(clAuto, False, sprView) Is Nothing Then
+                Msg("저장된 제증명을 찾을 수 없습니다. (삭제된 제증명)", MessageBoxButtons.OK, 1, "")
+                Exit Sub
+            End If
+            ParamExecute(DbConnection, WSREC.DBDir,
+                "INSERT INTO jindanlist (jl_clauto, jl_form, jl_num, jl_chart, jl_suname, jl_id, jl_comname, jl_ymd) " &
+                "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, DATE_FORMAT(now(), '%Y%m%d%H%i%s'))",
+                clAuto, .Cells(Row, 2).Value & "", .Cells(Row, 4).Value & "", .Cells(Row, 5).Value & "", .Cells(Row, 6).Value & "",
+                User.ID & "", My.Computer.Name)
+        End With
+    End Sub
+
+    Private Sub sprList_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprList.CellDoubleClick
+        If e.ColumnHeader Or e.Row < 0 Then Exit Sub
+        CertificateView(e.Row)
     End Sub
 
     Private Sub BtnSeek_Click(sender As Object, e As EventArgs) Handles BtnSeek.Click
