@@ -70,7 +70,7 @@ Public Class FrmJindanLoad
                 ' The column jumin is the alias that Decryptsql adds to the query. Only the first
                 ' seven characters are kept, so 1234561 shows as "123456-1******". The padding
                 ' restores a leading zero that Val drops.
-                .Cells(iRow, .Columns("주민등록번호").Index).Value = Format(Val(Left(DecryptValue(Trim(dr("jumin") & ""), ""), 7)), "000000-0******")
+                .Cells(iRow, .Columns("주민등록번호").Index).Value = Format(Val(Strings.Left(DecryptValue(Trim(dr("jumin") & ""), ""), 7)), "000000-0******")
                 .Cells(iRow, .Columns("진단여부").Index).Value = JindanValueRead(dr("cl_auto"))
 
                 iRow = iRow + 1

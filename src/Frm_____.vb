@@ -63,7 +63,7 @@ ORDER BY it_ibymd "
                 .Cells(i, .Columns("입원일자").Index).Value = sFormat(strIBY, "0000-00-00")
                 .Cells(i, .Columns("퇴원일자").Index).Value = sFormat(strTE, "0000-00-00")
                 ' Room code is split 3/4/2, e.g. "ABC1234XY" becomes "ABC/1234/XY".
-                .Cells(i, .Columns("병실").Index).Value = If(strBSC = "", "", Left(strBSC, 3) & "/" & Mid(strBSC, 4, 4) & "/" & Mid(strBSC, 8, 2))
+                .Cells(i, .Columns("병실").Index).Value = If(strBSC = "", "", Strings.Left(strBSC, 3) & "/" & Mid(strBSC, 4, 4) & "/" & Mid(strBSC, 8, 2))
 
                 i += 1
             Next
