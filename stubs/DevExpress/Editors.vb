@@ -95,11 +95,12 @@ Namespace DevExpress.Utils.Layout
         BottomUp
     End Enum
 
-    ''' <summary>Lays its controls out in one row or column.</summary>
+    ''' <summary>Lays its controls out in one row or column; what doesn't fit is clipped (AutoScroll is only kept).</summary>
     Public Class StackPanel
         Inherits FlowLayoutPanel
         Implements ISupportInitialize
         Private _dir As StackPanelLayoutDirection
+        Public Shadows Property AutoScroll As Boolean
 
         Public Sub New()
             WrapContents = False
@@ -204,9 +205,14 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>A label with a transparent background.</summary>
     Public Class LabelControl
         Inherits Label
         Public Property ImageAlignToText As ImageAlignToText
+
+        Public Sub New()
+            BackColor = Color.Transparent
+        End Sub
 
         Public ReadOnly Property Appearance As AppearanceObject
             Get
