@@ -82,7 +82,22 @@ End Namespace
 
 Namespace DevExpress.Utils.Svg
     ''' <summary>A vector image from the resources; only carried (not drawn).</summary>
+    <System.ComponentModel.TypeConverter(GetType(SvgImageConverter))>
     Public Class SvgImage
+        ''' <summary>The SVG text as the designer's .resx stores it.</summary>
+        Public Property Data As Byte()
+    End Class
+
+    ''' <summary>Reads an SvgImage from the bytes of a .resx entry (resources.GetObject("….SvgImage")).</summary>
+    Public Class SvgImageConverter
+        Inherits System.ComponentModel.TypeConverter
+        Public Overrides Function CanConvertFrom(context As System.ComponentModel.ITypeDescriptorContext, sourceType As Type) As Boolean
+            Return sourceType Is GetType(Byte()) OrElse MyBase.CanConvertFrom(context, sourceType)
+        End Function
+        Public Overrides Function ConvertFrom(context As System.ComponentModel.ITypeDescriptorContext, culture As Globalization.CultureInfo, value As Object) As Object
+            If TypeOf value Is Byte() Then Return New SvgImage With {.Data = CType(value, Byte())}
+            Return MyBase.ConvertFrom(context, culture, value)
+        End Function
     End Class
 End Namespace
 
