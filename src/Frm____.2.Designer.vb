@@ -1,5 +1,5 @@
 Partial Class Frm서식편집
     Inherits DevComponents.DotNetBar.OfficeForm
 
-    Friend WithEvents separatorItem As System.Windows.Forms.ToolStripSeparator
+    Friend separatorItem As System.Windows.Forms.ToolStripSeparator
 End Class

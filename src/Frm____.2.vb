@@ -123,10 +123,9 @@ Partial Public Class Frm서식편집
     End Function
 
     ''' <summary>
-    ''' A call with only the record picks this overload, so the other one is reached only when a row
-    ''' or column is passed.
+    ''' Places a field of the attribute catalog (sprAttr) at the active cell; called by sprAttr_CellDoubleClick.
     ''' </summary>
-    Private Function AttrAdd(ByRef faR As FAttrRecord) As Boolean
+    Private Function AttrAddCatalog(ByRef faR As FAttrRecord) As Boolean
         Dim Row, Col As Integer, sRow As Integer : Dim IndexExist As Boolean
 
         ' This overload always works on sheet 0 at its active cell, whatever sheet is active.
@@ -219,7 +218,7 @@ Partial Public Class Frm서식편집
                     .Cells(Row, Col).Tag = faR.AttrCode
             End Select
             faR.Row = Row : faR.Col = Col
-            AttrAdd = True
+            AttrAddCatalog = True
         End With
     End Function
 

@@ -336,5 +336,149 @@ Partial Public Class Frm서식편집
         CRFormListLoad(e.SheetTabIndex)
     End Sub
 
+    ' Opens the template double-clicked in the list (name, code, version) with its seal box.
+    Private Sub sprFormList_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprFormList.CellDoubleClick
+        If e.ColumnHeader Or e.RowHeader Then Exit Sub
+        With sprFormList.ActiveSheet
+            Dim Form As String = Trim(.GetText(e.Row, 1)), Version As String = Trim(.GetText(e.Row, 2))
+            FormClear()
+            If OneFormLoad(Form, Trim(.GetText(e.Row, 0)), Version) Then HospitalJikLoad(Form, Version)
+        End With
+    End Sub
+
+    ' 불러오기: a layout from an .xml file or an Excel sheet.
+    Private Sub btnOpen_Click(sender As Object, e As EventArgs) Handles btnOpen.Click
+        oflgXML.Filter = "서식 (*.xml;*.xls;*.xlsx)|*.xml;*.xls;*.xlsx"
+        oflgXML.FileName = ""
+        If oflgXML.ShowDialog() = DialogResult.OK Then LoadXMLFile(oflgXML.FileName)
+    End Sub
+
+    ' The form code is padded as FormSave stores it: 4 digits for 제증명, 10 for 기타.
+    Private Sub txtForm_Leave(sender As Object, e As EventArgs) Handles txtForm.Leave
+        If Not IsNumeric(Trim(txtForm.Text)) Then Exit Sub
+        Select Case cmbLClass.SelectedIndex
+            Case 0 : txtForm.Text = Format(Val(txtForm.Text), "0000")
+            Case 1 : txtForm.Text = Format(Val(txtForm.Text), "0000000000")
+        End Select
+    End Sub
+
+    Private Sub txtForm_KeyDown(sender As Object, e As KeyEventArgs) Handles txtForm.KeyDown
+        If e.KeyCode = Keys.Enter Then txtFormName.Focus()
+    End Sub
+
+    ' Places the double-clicked catalog field (명칭, 코드, Type, 크기, MultiLine, enc, BaseText) at the active layout cell.
+    Private Sub sprAttr_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprAttr.CellDoubleClick
+        If e.ColumnHeader Or e.RowHeader Then Exit Sub
+        Dim faR As New FAttrRecord
+        FAttrRecordClear(faR)
+        With sprAttr.ActiveSheet
+            faR.AttrName = Trim(.GetText(e.Row, 0)) : faR.AttrCode = Trim(.GetText(e.Row, 1)) : faR.Type = Trim(.GetText(e.Row, 2))
+            faR.Size = Val(.GetText(e.Row, 3)) : faR.MultiLine = Trim(.GetText(e.Row, 4)) : faR.Enc = Trim(.GetText(e.Row, 5)) : faR.BaseText = .GetText(e.Row, 6)
+        End With
+        If AttrAddCatalog(faR) Then AttributeSpreadAdd(faR)
+    End Sub
+
+    Private Sub sprAttr_CellClick(sender As Object, e As CellClickEventArgs) Handles sprAttr.CellClick
+        If e.Button = MouseButtons.Left And e.ColumnHeader Then
+            pelnodexModComSpread.modComSpread.SpreadSort(sprAttr, e)
+        ElseIf e.Button = MouseButtons.Right And e.ColumnHeader Then
+            pelnodexModComSpread.modComSpread.SprSearchShow(sprAttr, sprAttr.ActiveSheetIndex, e.Column, sprAttr.ActiveSheet.ColumnHeader.Cells(0, e.Column).Text)
+        End If
+    End Sub
+
+    ' A placed field as the grid sprAttribute holds it (항목, Type, Row, Col, 크기, 코드, Items, Idx, enc, 줄, X, Y, Width, Height).
+    Private Function AttrRecordRead(Row As Integer) As FAttrRecord
+        Dim faR As New FAttrRecord
+        FAttrRecordClear(faR)
+        With sprAttribute.ActiveSheet
+            faR.AttrName = Trim(.GetText(Row, 0)) : faR.Type = Trim(.GetText(Row, 1)) : faR.Row = Val(.GetText(Row, 2)) : faR.Col = Val(.GetText(Row, 3))
+            faR.Size = Val(.GetText(Row, 4)) : faR.AttrCode = Trim(.GetText(Row, 5)) : faR.Items = .GetText(Row, 6) : faR.Idx = Trim(.GetText(Row, 7))
+            faR.Enc = Trim(.GetText(Row, 8)) : faR.MaxRows = Val(.GetText(Row, 9)) : faR.Xpoint = Trim(.GetText(Row, 10))
+            faR.YPoint = Trim(.GetText(Row, 11)) : faR.Width = Trim(.GetText(Row, 12)) : faR.Height = Trim(.GetText(Row, 13))
+        End With
+        Return faR
+    End Function
+
+    Private Sub sprAttribute_CellClick(sender As Object, e As CellClickEventArgs) Handles sprAttribute.CellClick
+        If e.ColumnHeader Or e.RowHeader Then Exit Sub
+        AttrInProperty(AttrRecordRead(e.Row), e.Row)
+    End Sub
+
+    ' Delete removes the field of the active row from the grid and from its layout cell.
+    Private Sub sprAttribute_KeyDown(sender As Object, e As KeyEventArgs) Handles sprAttribute.KeyDown
+        If e.KeyCode <> Keys.Delete Then Exit Sub
+        With sprAttribute.ActiveSheet
+            Dim Row As Integer = .ActiveRowIndex
+            If Row < 0 Or Trim(.GetText(Row, 0)) = "" Then Exit Sub
+            AttributeDelete(Val(.GetText(Row, 2)), Val(.GetText(Row, 3)), Row)
+        End With
+    End Sub
+
+    Private Sub sprForm_KeyDown(sender As Object, e As KeyEventArgs) Handles sprForm.KeyDown
+        If e.KeyCode = Keys.Delete Then AttributeClear()
+    End Sub
+
+    ' Left click: in formula mode the cell's A1 reference goes to txtFormulaPoint, otherwise its field is shown.
+    ' Right click: the cell menu, with the items that fit the cell's type.
+    Private Sub sprForm_CellClick(sender As Object, e As CellClickEventArgs) Handles sprForm.CellClick
+        If e.ColumnHeader Or e.RowHeader Then Exit Sub
+        Dim sprRow As Integer = -1
+        With sprForm.Sheets(0)
+            If e.Button = MouseButtons.Right Then
+                .SetActiveCell(e.Row, e.Column)
+                Dim ct As Object = .Cells(e.Row, e.Column).CellType
+                Dim isCheck As Boolean = TypeOf ct Is CheckBoxCellType, isImage As Boolean = TypeOf ct Is ImageCellType
+                AttributeCheck(e.Row, e.Column, "", sprRow)
+                Label.Text = If(sprRow >= 0, sprAttribute.ActiveSheet.GetText(sprRow, 0), "R" & e.Row + 1 & "C" & e.Column + 1)
+                For Each item As ToolStripItem In {이미지추가_Normal, 이미지추가_Stretch, 이미지추가_StretchAndScale, 이미지추가_Tile}
+                    item.Visible = Not isCheck
+                Next
+                이미지초기화.Visible = isImage
+                체크이미지변경.Visible = isCheck : 체크박스캡션추가.Visible = isCheck
+                체크이미지변경.Tag = If(isCheck, ct, Nothing)
+                ctmsSub.Show(MousePosition)
+            ElseIf btnFormula.Checked Then
+                txtFormulaPoint.Text = If(e.Column >= 26, Chr(64 + e.Column \ 26), "") & Chr(65 + e.Column Mod 26) & (e.Row + 1)
+            ElseIf AttributeCheck(e.Row, e.Column, "", sprRow) <> 1 Then
+                AttrInProperty(AttrRecordRead(sprRow), sprRow)
+            End If
+        End With
+    End Sub
+
+    Private Sub 계산식등록_Click(sender As Object, e As EventArgs) Handles 계산식등록.Click
+        btnFormula.Checked = True
+    End Sub
+
+    ' The style is the part of the item's name after "_" (Normal, Stretch, StretchAndScale, Tile).
+    Private Sub 이미지추가_Click(sender As Object, e As EventArgs) Handles 이미지추가_Normal.Click, 이미지추가_Stretch.Click, 이미지추가_StretchAndScale.Click, 이미지추가_Tile.Click
+        With sprForm.Sheets(0)
+            ImageAdd(.ActiveRowIndex, .ActiveColumnIndex, Split(CType(sender, ToolStripItem).Name, "_")(1))
+        End With
+    End Sub
+
+    Private Sub 이미지초기화_Click(sender As Object, e As EventArgs) Handles 이미지초기화.Click
+        With sprForm.Sheets(0)
+            .Cells(.ActiveRowIndex, .ActiveColumnIndex).Value = Nothing
+            .Cells(.ActiveRowIndex, .ActiveColumnIndex).CellType = Nothing
+        End With
+    End Sub
+
+    Private Sub cmbFormula_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFormula.SelectedIndexChanged
+        If cmbFormula.SelectedIndex <= 0 Then Exit Sub
+        txtFormula.Text = RTrim(txtFormula.Text) & cmbFormula.Text & "("
+        txtFormula.Focus()
+        txtFormula.SelectionStart = txtFormula.TextLength
+    End Sub
+
+    ' 여백설정: print margins (left, right, top, bottom) of the layout, kept in mod제증명's tLMargin..tBMargin.
+    Private Sub btnMargin_Click(sender As Object, e As EventArgs) Handles btnMargin.Click
+        With sprForm.Sheets(0).PrintInfo.Margin
+            Dim m() As String = Split(InputBox("여백 (왼쪽,오른쪽,위,아래)", "여백설정", .Left & "," & .Right & "," & .Top & "," & .Bottom), ",")
+            If m.Length <> 4 Then Exit Sub
+            tLMargin = Val(m(0)) : tRMargin = Val(m(1)) : tTMargin = Val(m(2)) : tBMargin = Val(m(3))
+            .Left = tLMargin : .Right = tRMargin : .Top = tTMargin : .Bottom = tBMargin
+        End With
+    End Sub
+
 
 End Class
