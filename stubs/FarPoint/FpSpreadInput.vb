@@ -52,6 +52,11 @@ Namespace FarPoint.Win.Spread
 
         Private Sub SelectCell(r As Integer, c As Integer, extend As Boolean, add As Boolean)
             Dim sh = ActiveSheet
+            ' Row mode and single select keep one row; the other modes take blocks and (Ctrl) more ranges.
+            If sh.OperationMode = OperationMode.RowMode OrElse sh.OperationMode = OperationMode.SingleSelect OrElse
+               sh.OperationMode = OperationMode.ReadOnly OrElse sh.SelectionPolicy = SelectionPolicy.Single Then
+                extend = False : add = False
+            End If
             If extend AndAlso sh.ActiveRowIndex >= 0 Then
                 Dim ar = If(_dragAnchor.X >= 0, _dragAnchor.X, sh.ActiveRowIndex), ac = If(_dragAnchor.Y >= 0, _dragAnchor.Y, sh.ActiveColumnIndex)
                 Dim r0 = Math.Min(ar, r), r1 = Math.Max(ar, r), c0 = Math.Min(ac, c), c1 = Math.Max(ac, c)
@@ -409,6 +414,12 @@ Namespace FarPoint.Win.Spread
             If hadFocus Then Focus()
             ed.Dispose()
             Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            ' Focus went to another control (a button, say): keep what was typed.
+            EndEdit(True)
+            MyBase.OnLeave(e)
         End Sub
 
         Public Sub StopCellEditing()
