@@ -381,7 +381,9 @@ Namespace FarPoint.Win.Spread.Model
             e.SetAttributeValue("activeRow", sh.ActiveRowIndex)
             e.SetAttributeValue("activeColumn", sh.ActiveColumnIndex)
             e.Add(GridToXml("HorizontalGridLine", sh.HorizontalGridLine), GridToXml("VerticalGridLine", sh.VerticalGridLine))
-            e.Add(StyleToXml("DefaultStyle", sh.DefaultStyle, types))
+            Dim ds = StyleToXml("DefaultStyle", sh.DefaultStyle, types)
+            If sh.DefaultStyle.Font Is Nothing Then ds.SetAttributeValue("font", FontToText(sh.EffFont(-1, -1)))
+            e.Add(ds)
             Dim pi As New XElement("PrintInfo")
             PutProps(pi, sh.PrintInfo)
             Dim m = sh.PrintInfo.Margin

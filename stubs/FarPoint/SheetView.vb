@@ -725,6 +725,8 @@ Namespace FarPoint.Win.Spread
             s.ZoomFactor = ZoomFactor : s.FrozenRowCount = FrozenRowCount : s.FrozenColumnCount = FrozenColumnCount
             s.PrintInfo = PrintInfo.Clone()
             CopyStyle(DefaultStyle, s.DefaultStyle)
+            ' The copy keeps the font its cells showed with, even in a spread with another font.
+            If s.DefaultStyle.Font Is Nothing AndAlso HeaderOwner Is Nothing Then s.DefaultStyle.Font = EffFont(-1, -1)
             If _colHeader IsNot Nothing AndAlso s._colHeader IsNot Nothing Then
                 _colHeader.HeaderSheet.CopyTo(s._colHeader.HeaderSheet)
                 s._colHeader.Visible = _colHeader.Visible : s._colHeader.AutoText = _colHeader.AutoText
