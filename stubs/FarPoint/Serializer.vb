@@ -333,11 +333,12 @@ Namespace FarPoint.Win.Spread.Model
             Next
         End Sub
 
-        Private Shared Function StyleToXml(name As String, s As StyleInfo, types As Dictionary(Of ICellType, Integer)) As XElement
+        Private Shared Function StyleToXml(name As String, s As StyleInfo, types As Dictionary(Of ICellType, Integer), Optional font As Font = Nothing) As XElement
             Dim e As New XElement(name)
             If Not s.BackColor.IsEmpty Then e.SetAttributeValue("back", ColorToText(s.BackColor))
             If Not s.ForeColor.IsEmpty Then e.SetAttributeValue("fore", ColorToText(s.ForeColor))
-            If s.Font IsNot Nothing Then e.SetAttributeValue("font", FontToText(s.Font))
+            font = If(s.Font, font)
+            If font IsNot Nothing Then e.SetAttributeValue("font", FontToText(font))
             e.SetAttributeValue("halign", s.HorizontalAlignment.ToString())
             e.SetAttributeValue("valign", s.VerticalAlignment.ToString())
             e.SetAttributeValue("locked", If(s.Locked, "1", "0"))
@@ -381,9 +382,7 @@ Namespace FarPoint.Win.Spread.Model
             e.SetAttributeValue("activeRow", sh.ActiveRowIndex)
             e.SetAttributeValue("activeColumn", sh.ActiveColumnIndex)
             e.Add(GridToXml("HorizontalGridLine", sh.HorizontalGridLine), GridToXml("VerticalGridLine", sh.VerticalGridLine))
-            Dim ds = StyleToXml("DefaultStyle", sh.DefaultStyle, types)
-            If sh.DefaultStyle.Font Is Nothing Then ds.SetAttributeValue("font", FontToText(sh.EffFont(-1, -1)))
-            e.Add(ds)
+            e.Add(StyleToXml("DefaultStyle", sh.DefaultStyle, types, sh.EffFont(-1, -1)))
             Dim pi As New XElement("PrintInfo")
             PutProps(pi, sh.PrintInfo)
             Dim m = sh.PrintInfo.Margin
