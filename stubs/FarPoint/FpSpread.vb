@@ -387,6 +387,10 @@ Namespace FarPoint.Win.Spread
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             If _layoutDirty Then UpdateScrollBars()
+            ' A shape shared with an off-screen spread (printing) comes back to this one.
+            If ActiveSheet IsNot Nothing AndAlso ActiveSheet.Shapes.Any(Function(s) s.AttachedSpread IsNot Me AndAlso (s.AttachedSpread Is Nothing OrElse s.AttachedSpread.Parent Is Nothing)) Then
+                BeginInvoke(New Action(AddressOf ShapesChanged))
+            End If
             PaintSheet(e.Graphics, e.ClipRectangle, True)
             MyBase.OnPaint(e)
         End Sub

@@ -130,6 +130,12 @@ Namespace FarPoint.Win.Spread.DrawingSpace
             End Set
         End Property
 
+        Friend ReadOnly Property AttachedSpread As FpSpread
+            Get
+                Return _spread
+            End Get
+        End Property
+
         Friend Sub AttachTo(sp As FpSpread)
             If _spread Is sp Then Relayout() : Return
             DetachFrom(_spread)
