@@ -174,6 +174,8 @@ Namespace FarPoint.Win.Spread
                 If i >= RowList.Count AndAlso HeaderOwner._rowHeader IsNot Nothing AndAlso HeaderOwner._rowHeader.HeaderSheet Is Me Then Return HeaderOwner.RowData(i)
                 While RowList.Count <= i : RowList.Add(New AxisData) : End While
             End If
+            ' Past the last row: a detached default (settings on it are dropped).
+            If i >= RowList.Count Then Return New AxisData With {.Size = DefRow.Size}
             Return RowList(i)
         End Function
 
@@ -182,6 +184,7 @@ Namespace FarPoint.Win.Spread
             If HeaderOwner IsNot Nothing Then
                 While ColList.Count <= i : ColList.Add(New AxisData) : End While
             End If
+            If i >= ColList.Count Then Return New AxisData With {.Size = DefCol.Size}
             Return ColList(i)
         End Function
 
