@@ -34,6 +34,24 @@ Namespace FarPoint.Win.Spread
             Return HitArea.Cell
         End Function
 
+        Private _resizeCol As Integer = -1, _resizeStartX As Integer, _resizeStartW As Single
+
+        ''' <summary>The column whose right edge in the column header is under the point, or -1.</summary>
+        Private Function ColumnEdgeAt(p As Point) As Integer
+            Dim sh = ActiveSheet
+            If sh Is Nothing OrElse Not sh.ColumnHeader.Visible Then Return -1
+            Dim geo = MakeGeometry()
+            If p.Y >= geo.OriginY OrElse p.X < geo.OriginX Then Return -1
+            For c = 0 To sh.ColumnCount - 1
+                If c >= geo.FrozenCols AndAlso c < _leftCol Then Continue For
+                If Not sh.ColList(c).Visible Then Continue For
+                Dim x = geo.X(c + 1)
+                If Math.Abs(p.X - x) <= 3 Then Return If(sh.ColList(c).Resizable, c, -1)
+                If x > p.X + 3 Then Exit For
+            Next
+            Return -1
+        End Function
+
         Private Function CanEditText(r As Integer, c As Integer) As Boolean
             Dim sh = ActiveSheet
             If sh Is Nothing OrElse r < 0 OrElse c < 0 OrElse r >= sh.RowCount OrElse c >= sh.ColumnCount Then Return False
@@ -106,6 +124,14 @@ Namespace FarPoint.Win.Spread
                 Next
                 Return
             End If
+            If e.Button = MouseButtons.Left Then
+                _resizeCol = ColumnEdgeAt(e.Location)
+                If _resizeCol >= 0 Then
+                    _resizeStartX = e.X : _resizeStartW = sh.GetColumnWidth(_resizeCol)
+                    Capture = True
+                    Return
+                End If
+            End If
             Dim r, c As Integer
             Dim area = HitTest(e.Location, r, c)
             If area = HitArea.None Then Return
@@ -161,6 +187,12 @@ Namespace FarPoint.Win.Spread
 
         Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
             MyBase.OnMouseMove(e)
+            If _resizeCol >= 0 Then
+                ActiveSheet.SetColumnWidth(_resizeCol, Math.Max(0, _resizeStartW + (e.X - _resizeStartX) / Zoom))
+                RelayoutChildren()
+                Return
+            End If
+            If e.Button = MouseButtons.None Then Cursor = If(ColumnEdgeAt(e.Location) >= 0, Cursors.VSplit, Cursors.Default)
             If Not _dragging OrElse e.Button <> MouseButtons.Left Then Return
             Dim r, c As Integer
             If HitTest(e.Location, r, c) <> HitArea.Cell Then Return
@@ -175,6 +207,7 @@ Namespace FarPoint.Win.Spread
         Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
             MyBase.OnMouseUp(e)
             _dragging = False
+            If _resizeCol >= 0 Then _resizeCol = -1 : Capture = False
         End Sub
 
         Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
