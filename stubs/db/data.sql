@@ -38,22 +38,22 @@ REPLACE INTO doctor (doctor_code, doctor_ymd, doctor_jungji, doctor_saup, doctor
 
 -- Users: admin (user_part '9'), a clerk, doctor 01.
 REPLACE INTO member (user_id, user_name, user_bu, user_jinchal, user_jungji, user_part) VALUES
- ('admin', '정미경', '09', '', '99991231', '9'),
+ ('ADMINISTRATOR', '정미경', '09', '', '99991231', '9'),
  ('clerk01', '한수진', '01', '', '99991231', '1'),
  ('doc01', '김민수', '06', '01', '99991231', '2');
 
 -- Rights per form (the form templates themselves come from the template editor).
 REPLACE INTO ceruserauth (cua_form, cua_formname, cua_id, cua_seq, cua_auth, cua_read, cua_insert, cua_delete, cua_print,
   cua_certyn, cua_dc, cua_inuser, cua_indate) VALUES
- ('0101', '진단서', 'admin', 1, '1', '1', '1', '1', '1', '0', '0', 'admin', '20261201090000'),
- ('0103', '상해진단서', 'admin', 2, '1', '1', '1', '1', '1', '0', '0', 'admin', '20261201090000'),
- ('0105', '사망진단서', 'admin', 3, '1', '1', '1', '1', '1', '0', '0', 'admin', '20261201090000'),
- ('0201', '진료확인서', 'admin', 4, '1', '1', '1', '1', '1', '0', '0', 'admin', '20261201090000'),
- ('0101', '진단서', 'doc01', 1, '0', '1', '1', '1', '1', '0', '0', 'admin', '20261201090000'),
- ('0103', '상해진단서', 'doc01', 2, '0', '1', '1', '1', '1', '0', '0', 'admin', '20261201090000'),
- ('0105', '사망진단서', 'doc01', 3, '0', '1', '1', '1', '1', '0', '0', 'admin', '20261201090000'),
- ('0101', '진단서', 'clerk01', 1, '0', '1', '0', '0', '1', '0', '0', 'admin', '20261201090000'),
- ('0201', '진료확인서', 'clerk01', 2, '0', '1', '1', '0', '1', '0', '0', 'admin', '20261201090000');
+ ('0101', '진단서', 'ADMINISTRATOR', 1, '1', '1', '1', '1', '1', '0', '0', 'ADMINISTRATOR', '20261201090000'),
+ ('0103', '상해진단서', 'ADMINISTRATOR', 2, '1', '1', '1', '1', '1', '0', '0', 'ADMINISTRATOR', '20261201090000'),
+ ('0105', '사망진단서', 'ADMINISTRATOR', 3, '1', '1', '1', '1', '1', '0', '0', 'ADMINISTRATOR', '20261201090000'),
+ ('0201', '진료확인서', 'ADMINISTRATOR', 4, '1', '1', '1', '1', '1', '0', '0', 'ADMINISTRATOR', '20261201090000'),
+ ('0101', '진단서', 'doc01', 1, '0', '1', '1', '1', '1', '0', '0', 'ADMINISTRATOR', '20261201090000'),
+ ('0103', '상해진단서', 'doc01', 2, '0', '1', '1', '1', '1', '0', '0', 'ADMINISTRATOR', '20261201090000'),
+ ('0105', '사망진단서', 'doc01', 3, '0', '1', '1', '1', '1', '0', '0', 'ADMINISTRATOR', '20261201090000'),
+ ('0101', '진단서', 'clerk01', 1, '0', '1', '0', '0', '1', '0', '0', 'ADMINISTRATOR', '20261201090000'),
+ ('0201', '진료확인서', 'clerk01', 2, '0', '1', '1', '0', '1', '0', '0', 'ADMINISTRATOR', '20261201090000');
 
 -- The same rights in the host system's table (gubun 'C'), and the right to run the program itself.
 REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_gubun, auth_proseq, auth_auth,
@@ -62,9 +62,9 @@ REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_g
  FROM ceruserauth;
 REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_gubun, auth_proseq, auth_auth,
   auth_select, auth_insert, auth_update, auth_delete, auth_print, auth_inuser) VALUES
- ('1', 'admin', '제증명', '제증명', '', 1, '1', '1', '1', '1', '1', '1', 'admin'),
- ('1', 'doc01', '제증명', '제증명', '', 1, '1', '1', '1', '1', '1', '1', 'admin'),
- ('1', 'clerk01', '제증명', '제증명', '', 1, '1', '1', '1', '1', '0', '1', 'admin');
+ ('1', 'ADMINISTRATOR', '제증명', '제증명', '', 1, '1', '1', '1', '1', '1', '1', 'ADMINISTRATOR'),
+ ('1', 'doc01', '제증명', '제증명', '', 1, '1', '1', '1', '1', '1', '1', 'ADMINISTRATOR'),
+ ('1', 'clerk01', '제증명', '제증명', '', 1, '1', '1', '1', '1', '0', '1', 'ADMINISTRATOR');
 
 -- Settings of this program (JJM): search period 30 days, doctor's signature and seal, mobile number,
 -- the patient's diagnoses, hospital seal; per-form lists empty.
