@@ -22,4 +22,5 @@ db cs2002 < src/Tables.sql
 } | db certification
 db cs2002 < stubs/db/hospital.sql
 db cs2002 < stubs/db/data.sql
+db < stubs/db/form0101.sql
 echo "databases ready: cs2002, jinryo01, mis01, certification (user ralrito)"
