@@ -174,6 +174,8 @@ Namespace FarPoint.Win.Spread
                 If i >= RowList.Count AndAlso HeaderOwner._rowHeader IsNot Nothing AndAlso HeaderOwner._rowHeader.HeaderSheet Is Me Then Return HeaderOwner.RowData(i)
                 While RowList.Count <= i : RowList.Add(New AxisData) : End While
             End If
+            ' Past the last row: a detached default (settings on it are dropped).
+            If i >= RowList.Count Then Return New AxisData With {.Size = DefRow.Size}
             Return RowList(i)
         End Function
 
@@ -182,6 +184,7 @@ Namespace FarPoint.Win.Spread
             If HeaderOwner IsNot Nothing Then
                 While ColList.Count <= i : ColList.Add(New AxisData) : End While
             End If
+            If i >= ColList.Count Then Return New AxisData With {.Size = DefCol.Size}
             Return ColList(i)
         End Function
 
@@ -725,6 +728,8 @@ Namespace FarPoint.Win.Spread
             s.ZoomFactor = ZoomFactor : s.FrozenRowCount = FrozenRowCount : s.FrozenColumnCount = FrozenColumnCount
             s.PrintInfo = PrintInfo.Clone()
             CopyStyle(DefaultStyle, s.DefaultStyle)
+            ' The copy keeps the font its cells showed with, even in a spread with another font.
+            If s.DefaultStyle.Font Is Nothing AndAlso HeaderOwner Is Nothing Then s.DefaultStyle.Font = EffFont(-1, -1)
             If _colHeader IsNot Nothing AndAlso s._colHeader IsNot Nothing Then
                 _colHeader.HeaderSheet.CopyTo(s._colHeader.HeaderSheet)
                 s._colHeader.Visible = _colHeader.Visible : s._colHeader.AutoText = _colHeader.AutoText
