@@ -419,7 +419,7 @@ Namespace pelnodexModCommon
         ''' <summary>Loads the plug-in dllFile from the program folder and creates its class whose name ends with className.</summary>
         Public Function DllReflection(dllFile As String, className As String) As Object
             Try
-                Dim asm = Assembly.LoadFrom(Path.Combine(Application.StartupPath, dllFile))
+                Dim asm = Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, dllFile))
                 Dim t = asm.GetTypes().FirstOrDefault(Function(x) x.Name = className OrElse x.FullName.EndsWith("." & className) OrElse x.FullName.EndsWith(className))
                 If t Is Nothing Then Throw New TypeLoadException(className & " not found in " & dllFile)
                 Return Activator.CreateInstance(t)
