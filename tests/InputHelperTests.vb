@@ -46,7 +46,12 @@ Public Class InputHelperTests
                                Dim W = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = TypeName AndAlso x.Visible)
                                If W Is Nothing Then Return
                                T.Stop()
-                               Answer(W)
+                               Try
+                                   Answer(W)
+                               Catch ex As Exception
+                                   Console.WriteLine(TypeName & ": " & ex.ToString())
+                                   W.Close()
+                               End Try
                            End Sub
         T.Start()
     End Sub
@@ -208,6 +213,93 @@ Public Class InputHelperTests
             Assert.Equal("42", Cell(F, "tx나이").Value & "")
             Assert.Equal(New Date(2027, 3, 12), CDate(Cell(F, "dt발행일").Value).Date)
         Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' A menu item of the cell menu MnuSub, as a click on it hands it to MnuSub_ItemClicked.
+    Friend Shared Sub MenuClick(F As Frm제증명, Text As String)
+        Fire(F, "MnuSub_ItemClicked", F.MnuSub, New ToolStripItemClickedEventArgs(New ToolStripMenuItem(Text)))
+    End Sub
+
+    ' M14: the phrase picked in the phrase-code window goes in at the overlay's caret.
+    <Fact>
+    Public Sub PhraseCodeIsInsertedAtTheCaret()
+        Dim F = Open0101()
+        Try
+            Dim C = Cell(F, "ta치료소견")
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+            F.TxtTextArea.Text = "상기 환자는 요함"
+            F.TxtTextArea.SelectionStart = 7
+            WhenShown("Frm약속코드등록", Sub(W)
+                                           Dim P As Object = W
+                                           P.soCode = "01" : P.soText = "안정 가료 "
+                                           W.Close()
+                                       End Sub)
+            MenuClick(F, "약속코드조회")
+            Assert.Equal("상기 환자는 안정 가료 요함", F.TxtTextArea.Text)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M15: the doctor's signature picture is put behind the sign cell, and "지우기" takes it away.
+    <Fact>
+    Public Sub DoctorSignPictureIsSetAndCleared()
+        Dim F = Open0101()
+        Try
+            Dim C = Cell(F, "txDocSign")
+            F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
+            MenuClick(F, "의사 사인 가져오기")
+            Assert.NotNull(DirectCast(C.CellType, CellType.TextCellType).BackgroundImage)
+            MenuClick(F, "지우기")
+            Assert.Null(DirectCast(C.CellType, CellType.TextCellType).BackgroundImage)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M16: a click on a cb용도 combo fills its list with the usages of kt (42xx, not 4200).
+    <Fact>
+    Public Sub UsageComboIsFilledOnClick()
+        Dim F = Open0101()
+        Try
+            Dim C = Cell(F, "tx비고")
+            C.CellType = New CellType.ComboBoxCellType
+            C.Tag = "cb용도"
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+            Dim Items = DirectCast(C.CellType, CellType.ComboBoxCellType).Items
+            Assert.Equal(7, Items.Length)
+            Assert.Equal("보험회사 제출용", Items(0))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M26: a 0101 issued earlier, double-clicked in FrmJindanLoad, fills the patient fields of the open form.
+    <Fact>
+    Public Sub EarlierDiagnosisCertificateIsCopied()
+        Dim F = Open0101()
+        Dim Auto = ""
+        Try
+            My_EXECUTE(DbConnection, "INSERT INTO certificatelist (cl_saup, cl_form, cl_version, cl_formname, cl_num, cl_chart, cl_yuhyung, cl_suname, cl_jumin, cl_age, cl_sex, cl_ymd, cl_balhang, cl_dc, cl_etc10) " &
+                       "VALUES ('01', '0101', '20260101', '진단서', '2026999999', '00001235', '05', '최동현', " & Encryptsql("5811021073526") & ", '68', '남', '20261201', '20261201', '0', 'inputtest')", WSREC.DBDir)
+            Auto = Scalar("SELECT cl_auto FROM certificatelist WHERE cl_etc10 = 'inputtest'")
+            For Each A In {"lb차트번호|00001235", "tx유형|05", "tx수진자명|최동현", "ta상병코드|J18.9", "ta상병명칭|상세불명의 폐렴"}
+                ParamExecute(DbConnection, WSREC.DBDir, "INSERT INTO certificatelistattr (cla_clauto, cla_attrcode, cla_value, cla_dc) VALUES (@p0, @p1, @p2, '0')", Auto, Split(A, "|")(0), Split(A, "|")(1))
+            Next
+            WhenShown("FrmJindanLoad", Sub(W)
+                                           Dim L = DirectCast(W, FrmJindanLoad).SprList
+                                           Dim Row = ColumnValues(L.Sheets(0), L.Sheets(0).Columns("차트번호").Index).IndexOf("00001235")
+                                           L.Sheets(0).SetActiveCell(Row, 0)
+                                           Fire(W, "SprList_CellDoubleClick", L, New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False))
+                                       End Sub)
+            Fire(F, "sBtnJindan_Click", F.sBtnJindan, EventArgs.Empty)
+            Assert.Equal("00001235", Cell(F, "lb차트번호").Value & "")
+            Assert.Equal("최동현", Cell(F, "tx수진자명").Value & "")
+        Finally
+            If Auto <> "" Then My_EXECUTE(DbConnection, "DELETE FROM certificatelistattr WHERE cla_clauto = " & Val(Auto), WSREC.DBDir)
+            If Auto <> "" Then My_EXECUTE(DbConnection, "DELETE FROM certificatelist WHERE cl_auto = " & Val(Auto), WSREC.DBDir)
             F.Close()
         End Try
     End Sub
