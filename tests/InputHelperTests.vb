@@ -304,6 +304,122 @@ Public Class InputHelperTests
         End Try
     End Sub
 
+    ' M34: the admin moves the hospital seal and saves its place; the form opens with it there; "초기화" puts it back.
+    <Fact>
+    Public Sub HospitalSealPlaceIsSavedAndReset()
+        Dim F = Open0101()
+        Dim Saved = Scalar("SELECT cfa_etc2 FROM certificateformattr WHERE cfa_form = '0101' AND cfa_version = '20260101' AND cfa_attrcode = 'tx병원직인'")
+        Try
+            Dim Start = F.Jikshape.Location
+            Fire(F, "JikinEvent", F.Jikshape, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+            Assert.True(F.SealContextMenu.Visible)
+            F.SealContextMenu.Close()
+            F.Jikshape.Location = New Drawing.Point(Start.X - 40, Start.Y - 30)
+            Fire(F, "직인저장_Click", Nothing, EventArgs.Empty)
+            F.Close()
+            F = Open0101()
+            Assert.Equal(New Drawing.Point(Start.X - 40, Start.Y - 30), F.Jikshape.Location)
+            Fire(F, "직인초기화_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(Start, F.Jikshape.Location)
+        Finally
+            ParamExecute(DbConnection, WSREC.DBDir, "UPDATE certificateformattr SET cfa_etc2 = @p0 WHERE cfa_form = '0101' AND cfa_version = '20260101' AND cfa_attrcode = 'tx병원직인'", Saved)
+            F.Close()
+        End Try
+    End Sub
+
+    ' M34 (rights): for a clerk the seal is hidden and a right click on it opens no menu.
+    <Fact>
+    Public Sub ClerkCannotMoveTheSeal()
+        Dim F = Open0101("clerk01")
+        Try
+            Assert.False(F.Jikshape.Visible)
+            Fire(F, "JikinEvent", F.Jikshape, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+            Assert.False(F.SealContextMenu.Visible)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M35: each item of the settings menu opens its screen (modal ones are closed again).
+    <Fact>
+    Public Sub SettingsMenuOpensItsScreens()
+        Dim F = Open0101()
+        Try
+            For Each Item In {"bBtn제증명발행대장|Frm제증명발행대장", "bBtn사용자별서식관리|FrmCerUsersForm", "bBtn서식다운로드|Frm서식다운로드",
+                              "bBtn기본값저장|Frm기본값저장", "bBtn서식별출력설정|FrmCertPrintSet", "bBtn기본프린터설정|frm제증명설정"}
+                Dim Btn = Split(Item, "|")(0), Screen = Split(Item, "|")(1)
+                Dim Seen = False
+                WhenShown(Screen, Sub(W)
+                                      Seen = True
+                                      W.Close()
+                                  End Sub)
+                Dim BarItem = DirectCast(GetType(Frm제증명).GetProperty(Btn, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(F), DevExpress.XtraBars.BarItem)
+                Fire(F, "BarManager1_ItemClick", F.BarManager1, New DevExpress.XtraBars.ItemClickEventArgs(BarItem))
+                If Not Seen Then
+                    Dim W = Application.OpenForms(Screen)
+                    Assert.True(W IsNot Nothing, Screen)
+                    W.Close()
+                End If
+                Application.DoEvents()
+            Next
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M36: the options are kept: user settings in My.Settings, hospital options as baselist JJM rows.
+    <Fact>
+    Public Sub OptionsAreKept()
+        Dim F = Open0101()
+        Dim Jumin = CBool(My.Settings.JuminCheck)
+        Try
+            F.bChk주민번호뒷자리출력설정.Checked = Not Jumin
+            Fire(F, "BarManager1_ItemClick", F.BarManager1, New DevExpress.XtraBars.ItemClickEventArgs(F.bChk주민번호뒷자리출력설정))
+            Assert.Equal(Not Jumin, CBool(My.Settings.JuminCheck))
+            Assert.Equal(Not Jumin, F.ChkJuminPrintchk.Checked)
+            F.bChk서식컬러출력하기.Checked = True
+            Fire(F, "BarManager1_ItemClick", F.BarManager1, New DevExpress.XtraBars.ItemClickEventArgs(F.bChk서식컬러출력하기))
+            Assert.Equal("1", Scalar("SELECT COUNT(*) FROM baselist WHERE bl_gubun = 'JJM' AND bl_code = 'colorprint'"))
+            F.bChk서식컬러출력하기.Checked = False
+            Fire(F, "BarManager1_ItemClick", F.BarManager1, New DevExpress.XtraBars.ItemClickEventArgs(F.bChk서식컬러출력하기))
+            Assert.Equal("0", Scalar("SELECT COUNT(*) FROM baselist WHERE bl_gubun = 'JJM' AND bl_code = 'colorprint'"))
+        Finally
+            My.Settings.JuminCheck = Jumin : My.Settings.Save()
+            F.Close()
+        End Try
+    End Sub
+
+    ' M37: the layout is saved and reset; 종료 closes the screen and writes the sign-out time.
+    <Fact>
+    Public Sub LayoutIsSavedAndResetAndExitCloses()
+        Dim F = Open0101()
+        Dim File = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "pelnodex", "layout")
+        Fire(F, "Btn화면저장_ItemClick", Nothing, New DevExpress.XtraBars.ItemClickEventArgs(Nothing))
+        Assert.True(IO.Directory.GetFiles(File, "*20250707*").Length > 0)
+        Fire(F, "Btn화면초기화_ItemClick", Nothing, New DevExpress.XtraBars.ItemClickEventArgs(Nothing))
+        Assert.Empty(IO.Directory.GetFiles(File, "*20250707*"))
+        Fire(F, "sBtnExit_Click", F.sBtnExit, EventArgs.Empty)
+        Assert.True(F.IsDisposed)
+        Assert.Null(Application.OpenForms("Frm제증명"))
+    End Sub
+
+    ' M38: the template editor opens from the main screen; its button is there for the super-user only.
+    <Fact>
+    Public Sub TemplateEditorOpensForTheAdminOnly()
+        Dim F = Open0101("clerk01")
+        Assert.False(F.sBtnCerEdit.Visible)
+        F.Close()
+        F = Open0101()
+        Try
+            Assert.True(F.sBtnCerEdit.Visible)
+            Fire(F, "sBtnCerEdit_Click", F.sBtnCerEdit, EventArgs.Empty)
+            Assert.NotNull(Application.OpenForms("Frm서식편집"))
+        Finally
+            Application.OpenForms("Frm서식편집")?.Close()
+            F.Close()
+        End Try
+    End Sub
+
     ' M10: a left click on a "ta" cell opens the overlay over it; Tab (focus back to the sheet) writes the text into the cell.
     <Fact>
     Public Sub LongTextIsEditedInTheOverlayAndWrittenBack()
