@@ -33,7 +33,7 @@ Public Class InputHelperTests
     End Function
 
     ' The sheet cell of an attribute of the loaded form.
-    Friend Shared Function Cell(F As Frm제증명, AttrCode As String) As FarPoint.Win.Spread.Cell
+    Friend Shared Function AttrCell(F As Frm제증명, AttrCode As String) As FarPoint.Win.Spread.Cell
         Dim R, C As Integer
         Assert.True(mod제증명.FormAttrSeek(mod제증명.CertAttrRecord.Form, mod제증명.CertAttrRecord.Version, AttrCode, "", R, C, "", False, ""), AttrCode)
         Return F.sprForm.Sheets(0).Cells(R, C)
@@ -80,7 +80,7 @@ Public Class InputHelperTests
         Dim F = Open0101()
         Try
             Dim Sh = F.sprForm.Sheets(0)
-            Dim Name = Cell(F, "tx수진자명"), Jumin = Cell(F, "lb주민번호")
+            Dim Name = AttrCell(F, "tx수진자명"), Jumin = AttrCell(F, "lb주민번호")
             Sh.SetActiveCell(Name.Row.Index, Name.Column.Index)
             Fire(F, "sprForm_KeyUp", F.sprForm, New KeyEventArgs(Keys.Tab))
             Assert.Equal({Jumin.Row.Index, Jumin.Column.Index}, {Sh.ActiveRowIndex, Sh.ActiveColumnIndex})
@@ -96,13 +96,13 @@ Public Class InputHelperTests
     Public Sub F9ReplacesTheTypedCodeAndAddsItsName()
         Dim F = Open0101()
         Try
-            Dim C = Cell(F, "ta상병코드")
+            Dim C = AttrCell(F, "ta상병코드")
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
             F.TxtTextArea.Text = "j069"
             F.TxtTextArea.SelectionStart = 4
             Fire(F, "TxtTextArea_KeyDown", F.TxtTextArea, New KeyEventArgs(Keys.F9))
             Assert.Equal("J06.9" & vbCrLf, F.TxtTextArea.Text)
-            Assert.Equal("상세불명의 급성 상기도감염", Cell(F, "ta상병명칭").Value & "")
+            Assert.Equal("상세불명의 급성 상기도감염", AttrCell(F, "ta상병명칭").Value & "")
         Finally
             F.Close()
         End Try
@@ -115,8 +115,8 @@ Public Class InputHelperTests
         Try
             WhenShown("PickDialog", Sub(W) PickFirst(W, "I10"))
             Fire(F, "sBtnSkSearch_Click", F.sBtnSkSearch, EventArgs.Empty)
-            Assert.Equal("I10", Cell(F, "ta상병코드").Value & "")
-            Assert.Equal("본태성(원발성) 고혈압", Cell(F, "ta상병명칭").Value & "")
+            Assert.Equal("I10", AttrCell(F, "ta상병코드").Value & "")
+            Assert.Equal("본태성(원발성) 고혈압", AttrCell(F, "ta상병명칭").Value & "")
         Finally
             F.Close()
         End Try
@@ -127,7 +127,7 @@ Public Class InputHelperTests
     Public Sub CtrlFOpensTheListEditorWithTheSheetCodes()
         Dim F = Open0101()
         Try
-            Dim C = Cell(F, "ta상병코드")
+            Dim C = AttrCell(F, "ta상병코드")
             C.Value = "J00" & vbCrLf & "I10"
             F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
             Dim Seen As Boolean
@@ -153,7 +153,7 @@ Public Class InputHelperTests
             Assert.NotNull(H)
             H.spr.ActiveSheet.SetActiveCell(0, 1)
             Fire(F, "SkSet_Event")
-            Assert.NotEqual("", Cell(F, "ta상병코드").Value & "")
+            Assert.NotEqual("", AttrCell(F, "ta상병코드").Value & "")
             Assert.Null(Application.OpenForms("Frm병명과거력"))
         Finally
             F.Close()
@@ -166,7 +166,7 @@ Public Class InputHelperTests
         Dim F = Open0101()
         Try
             F.YongdoAdd("보험회사 제출용")
-            Assert.Equal("보험회사 제출용", Cell(F, "ta용도").Value & "")
+            Assert.Equal("보험회사 제출용", AttrCell(F, "ta용도").Value & "")
         Finally
             F.Close()
         End Try
@@ -177,7 +177,7 @@ Public Class InputHelperTests
     Public Sub DateCellSwitchesBetweenTextAndDate()
         Dim F = Open0101()
         Try
-            Dim C = Cell(F, "dt진단일")
+            Dim C = AttrCell(F, "dt진단일")
             F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
             Fire(F, "텍스트로입력_Click", Nothing, EventArgs.Empty)
             Assert.IsNotType(Of CellType.DateTimeCellType)(C.CellType)
@@ -196,7 +196,7 @@ Public Class InputHelperTests
         Try
             LoadPatient(F, "00001235", "05", "최동현")
             Fire(F, "IbTeDaysAdd", New Object() {New String() {"0000123505" & "20261201" & "20261210"}})
-            Assert.Equal("2026년12월01일 부터 2026년12월10일 까지 총 10 일간", Cell(F, "ta치료소견").Value & "")
+            Assert.Equal("2026년12월01일 부터 2026년12월10일 까지 총 10 일간", AttrCell(F, "ta치료소견").Value & "")
         Finally
             F.Close()
         End Try
@@ -210,8 +210,8 @@ Public Class InputHelperTests
         Try
             LoadPatient(F, "00001234", "01", "정하늘")
             F.dtpBalhang.Value = New Date(2027, 3, 12)
-            Assert.Equal("42", Cell(F, "tx나이").Value & "")
-            Assert.Equal(New Date(2027, 3, 12), CDate(Cell(F, "dt발행일").Value).Date)
+            Assert.Equal("42", AttrCell(F, "tx나이").Value & "")
+            Assert.Equal(New Date(2027, 3, 12), CDate(AttrCell(F, "dt발행일").Value).Date)
         Finally
             F.Close()
         End Try
@@ -227,7 +227,7 @@ Public Class InputHelperTests
     Public Sub PhraseCodeIsInsertedAtTheCaret()
         Dim F = Open0101()
         Try
-            Dim C = Cell(F, "ta치료소견")
+            Dim C = AttrCell(F, "ta치료소견")
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
             F.TxtTextArea.Text = "상기 환자는 요함"
             F.TxtTextArea.SelectionStart = 7
@@ -248,7 +248,7 @@ Public Class InputHelperTests
     Public Sub DoctorSignPictureIsSetAndCleared()
         Dim F = Open0101()
         Try
-            Dim C = Cell(F, "txDocSign")
+            Dim C = AttrCell(F, "txDocSign")
             F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
             MenuClick(F, "의사 사인 가져오기")
             Assert.NotNull(DirectCast(C.CellType, CellType.TextCellType).BackgroundImage)
@@ -264,7 +264,7 @@ Public Class InputHelperTests
     Public Sub UsageComboIsFilledOnClick()
         Dim F = Open0101()
         Try
-            Dim C = Cell(F, "tx비고")
+            Dim C = AttrCell(F, "tx비고")
             C.CellType = New CellType.ComboBoxCellType
             C.Tag = "cb용도"
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
@@ -295,8 +295,8 @@ Public Class InputHelperTests
                                            Fire(W, "SprList_CellDoubleClick", L, New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False))
                                        End Sub)
             Fire(F, "sBtnJindan_Click", F.sBtnJindan, EventArgs.Empty)
-            Assert.Equal("00001235", Cell(F, "lb차트번호").Value & "")
-            Assert.Equal("최동현", Cell(F, "tx수진자명").Value & "")
+            Assert.Equal("00001235", AttrCell(F, "lb차트번호").Value & "")
+            Assert.Equal("최동현", AttrCell(F, "tx수진자명").Value & "")
         Finally
             If Auto <> "" Then My_EXECUTE(DbConnection, "DELETE FROM certificatelistattr WHERE cla_clauto = " & Val(Auto), WSREC.DBDir)
             If Auto <> "" Then My_EXECUTE(DbConnection, "DELETE FROM certificatelist WHERE cl_auto = " & Val(Auto), WSREC.DBDir)
@@ -420,12 +420,72 @@ Public Class InputHelperTests
         End Try
     End Sub
 
+    ' Adds fields to the 0101 cell map (spare cells of row 29) for the length of a test; RemoveFields takes them away.
+    Friend Shared Sub AddFields(ParamArray Fields As String())
+        For i = 0 To Fields.Length - 1
+            ParamExecute(DbConnection, WSREC.DBDir, "INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_type, cfa_row, cfa_col) " &
+                         "VALUES ('0101', '20260101', @p0, '진단서', @p1, 'TEXT', 29, @p2)", 950 + i, Fields(i), 3 + 6 * i)
+        Next
+    End Sub
+
+    Friend Shared Sub RemoveFields()
+        My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_form = '0101' AND cfa_seq >= 950", WSREC.DBDir)
+    End Sub
+
+    ' M19: a click on a "tt" look-up cell takes the address picked in the post-code search into the field its attribute names.
+    <Fact>
+    Public Sub AddressLookUpFillsTheAddressField()
+        My_EXECUTE(DbConnection, "REPLACE INTO certificateattr (ca_attrcode, ca_attrname, ca_type, ca_etc1, ca_etc2) VALUES ('tt주소검색', '주소검색', 'TEXT', 'tx주소', '')", WSREC.DBDir)
+        Dim F = Open0101()
+        Try
+            Dim C = F.sprForm.Sheets(0).Cells(29, 3)
+            C.CellType = New CellType.EmptyCellType
+            C.Tag = "tt주소검색"
+            WhenShown("PickDialog", Sub(W) PickFirst(W, "동교로"))
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, 29, 3, 0, 0, MouseButtons.Left, False, False))
+            Assert.Equal("서울특별시 마포구 동교로 45 101동 1203호", AttrCell(F, "tx주소").Value & "")
+        Finally
+            F.Close()
+            My_EXECUTE(DbConnection, "DELETE FROM certificateattr WHERE ca_attrcode = 'tt주소검색'", WSREC.DBDir)
+        End Try
+    End Sub
+
+    ' M23: the visit days ticked in Frm통원내역조회 are added to ta치료소견 with their count.
+    <Fact>
+    Public Sub OutpatientDatesAreWrittenWithTheirCount()
+        Dim F = Open0101()
+        Try
+            LoadPatient(F, "00001234", "01", "정하늘")
+            WhenShown("Frm통원내역조회", Sub(W) Fire(W, "btnOk_Click", Nothing, EventArgs.Empty))
+            Fire(F, "sBtnTongSeek_Click", F.sBtnTongSeek, EventArgs.Empty)
+            Assert.Equal("2026년 11월 05일, 12월 03일(총 2일)", AttrCell(F, "ta치료소견").Value & "")
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M25: the surgery code picked in the item search and its name go into the surgery fields.
+    <Fact>
+    Public Sub SurgeryCodeAndNameAreWritten()
+        AddFields("tx수술코드", "tx수술명칭")
+        Dim F = Open0101()
+        Try
+            WhenShown("PickDialog", Sub(W) PickFirst(W, "Q2861"))
+            Fire(F, "sBtnSusul_Click", F.sBtnSusul, EventArgs.Empty)
+            Assert.Equal("Q2861", AttrCell(F, "tx수술코드").Value & "")
+            Assert.Equal("충수절제술", AttrCell(F, "tx수술명칭").Value & "")
+        Finally
+            F.Close()
+            RemoveFields()
+        End Try
+    End Sub
+
     ' M10: a left click on a "ta" cell opens the overlay over it; Tab (focus back to the sheet) writes the text into the cell.
     <Fact>
     Public Sub LongTextIsEditedInTheOverlayAndWrittenBack()
         Dim F = Open0101()
         Try
-            Dim C = Cell(F, "ta치료소견")
+            Dim C = AttrCell(F, "ta치료소견")
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
             Assert.True(F.TxtTextArea.Visible)
             F.TxtTextArea.Text = "안정 가료 요함"

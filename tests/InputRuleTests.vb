@@ -1,0 +1,103 @@
+Imports FarPoint.Win.Spread
+Imports ralrito.InputHelperTests
+
+''' <summary>
+''' The rules the main screen's input helpers rest on: exclusive check-box groups, period and age arithmetic, diagnosis
+''' code formatting and the typed-code replacement in the overlay. Run through the screen on the 0101 template.
+''' </summary>
+Public Class InputRuleTests
+    ' M20: two check boxes of one CHECKONLY item (cells added to the 0101 layout for the test) exclude each other, and on
+    ' 0101 the item "coilbanadd" switches the title between 추가진단서 and 진단서.
+    <Fact>
+    Public Sub CheckBoxesOfOneItemExcludeEachOtherAndSwitchThe0101Title()
+        Dim Rows = {"000|29|3", "001|29|6"}
+        For Each R In Rows
+            Dim P = Split(R, "|")
+            ParamExecute(DbConnection, WSREC.DBDir, "INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_index, cfa_type, cfa_row, cfa_col) " &
+                         "VALUES ('0101', '20260101', @p0, '진단서', 'coilbanadd', @p1, 'CHECKONLY', @p2, @p3)", 900 + Val(P(0)), P(0), P(1), P(2))
+        Next
+        Dim F = Open0101()
+        Try
+            Dim Sh = F.sprForm.Sheets(0)
+            If Sh.RowCount < 30 Then Sh.RowCount = 30
+            For Each R In Rows
+                Dim P = Split(R, "|")
+                Sh.Cells(CInt(P(1)), CInt(P(2))).CellType = New CellType.CheckBoxCellType
+                Sh.Cells(CInt(P(1)), CInt(P(2))).Tag = P(0) & "coilbanadd"
+                Sh.Cells(CInt(P(1)), CInt(P(2))).Locked = False
+            Next
+            Dim Click = Sub(Col As Integer) Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, 29, Col, 0, 0, MouseButtons.Left, False, False))
+            Click(3)
+            Assert.Equal("추   가   진   단   서", Sh.Cells(1, 1).Value & "")
+            Click(6)
+            Assert.True(CBool(Sh.Cells(29, 6).Value))
+            Assert.False(CBool(Sh.Cells(29, 3).Value))
+            Assert.Equal("진   단   서", Sh.Cells(1, 1).Value & "")
+            Click(6)
+            Assert.False(CBool(Sh.Cells(29, 6).Value))
+        Finally
+            F.Close()
+            My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_form = '0101' AND cfa_attrcode = 'coilbanadd'", WSREC.DBDir)
+        End Try
+    End Sub
+
+    ' M22: several picked periods are listed one a line, an admission without discharge by its date alone; the last
+    ' period's days count both ends, across a month end.
+    <Fact>
+    Public Sub PeriodsAreListedWithInclusiveDayCounts()
+        Dim F = Open0101()
+        Try
+            LoadPatient(F, "00001235", "05", "최동현")
+            Fire(F, "IbTeDaysAdd", New Object() {New String() {"0000123505" & "20261128", "0000123505" & "2026113020261201"}})
+            Assert.Equal("2026년11월28일" & vbCrLf & "2026년11월30일 부터 2026년12월01일 까지 총 2 일간", AttrCell(F, "ta치료소견").Value & "")
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M28: the age follows the issue date: a day before the birthday it is one less.
+    <Fact>
+    Public Sub AgeCountsTheBirthdayOfTheIssueYear()
+        Dim F = Open0101()
+        Try
+            LoadPatient(F, "00001234", "01", "정하늘")
+            F.dtpBalhang.Value = New Date(2027, 3, 11)
+            Assert.Equal("41", AttrCell(F, "tx나이").Value & "")
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M12: codes get a dot after the third character and upper case; short codes only upper case.
+    <Fact>
+    Public Sub CodesAreFormattedWithADotAfterTheThirdCharacter()
+        Dim Formatter As New SkCodeFormatter
+        Assert.Equal("A01.0", Formatter.FormatSkCode("a010"))
+        Assert.Equal("I10", FrmSkcode.MakeSkCode("i10"))
+    End Sub
+
+    ' M12 F9: only the word before the caret is replaced, the text after it is kept; an unknown code or one whose name is
+    ' already there leaves the text as typed.
+    <Fact>
+    Public Sub F9ReplacesOnlyAKnownNewCodeBeforeTheCaret()
+        Dim F = Open0101()
+        Try
+            Dim C = AttrCell(F, "ta상병코드")
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+            Dim F9 = Sub(Text As String, Caret As Integer)
+                         F.TxtTextArea.Text = Text
+                         F.TxtTextArea.SelectionStart = Caret
+                         Fire(F, "TxtTextArea_KeyDown", F.TxtTextArea, New KeyEventArgs(Keys.F9))
+                     End Sub
+            F9("I10" & vbCrLf & "j20.9 X", 10)
+            Assert.Equal("I10" & vbCrLf & "J20.9 X" & vbCrLf, F.TxtTextArea.Text)
+            Assert.Equal("상세불명의 급성 기관지염", AttrCell(F, "ta상병명칭").Value & "")
+            F9("zz99", 4)
+            Assert.Equal("zz99", F.TxtTextArea.Text)
+            F9("j209", 4)
+            Assert.Equal("j209", F.TxtTextArea.Text)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+End Class
