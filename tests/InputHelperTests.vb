@@ -122,22 +122,45 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M12 Ctrl+F: the diagnosis list editor opens with the codes of the sheet.
+    ' M12 Ctrl+F: the diagnosis list editor opens with the codes of the sheet; the list it keeps replaces them.
     <Fact>
-    Public Sub CtrlFOpensTheListEditorWithTheSheetCodes()
+    Public Sub CtrlFListEditorRewritesTheSheetCodes()
         Dim F = Open0101()
         Try
             Dim C = AttrCell(F, "ta상병코드")
             C.Value = "J00" & vbCrLf & "I10"
             F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
-            Dim Seen As Boolean
+            Dim Listed = 0
             WhenShown("frmSKcodeInput", Sub(W)
-                                            Seen = True
-                                            W.Close()
+                                            Dim L = DirectCast(W, frmSKcodeInput).sprSkcode.Sheets(0)
+                                            Listed = L.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
+                                            L.RemoveRows(0, 1)
+                                            Fire(W, "cmdSave_Click", Nothing, EventArgs.Empty)
                                         End Sub)
             Fire(F, "sprForm_DialogKey", F.sprForm, New DialogKeyEventArgs(Keys.F Or Keys.Control))
-            Assert.True(Seen)
+            Assert.Equal(2, Listed)
+            Assert.Equal("I10", C.Value & "")
         Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M12 right click: a right click on ta상병코드 opens the quick search (overlay hidden); a code entered there is added.
+    <Fact>
+    Public Sub RightClickQuickSearchAddsTheCode()
+        Dim F = Open0101()
+        Try
+            Dim C = AttrCell(F, "ta상병코드")
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Right, False, False))
+            Dim S = DirectCast(Application.OpenForms("FrmSkcode"), FrmSkcode)
+            Assert.NotNull(S)
+            Assert.False(F.TxtTextArea.Visible)
+            S.txtSkCode.Text = "i10"
+            Fire(S, "txtSkCode_KeyDown", S.txtSkCode, New KeyEventArgs(Keys.Enter))
+            Assert.Equal("I10", C.Value & "")
+            Assert.Equal("본태성(원발성) 고혈압", AttrCell(F, "ta상병명칭").Value & "")
+        Finally
+            Application.OpenForms("FrmSkcode")?.Close()
             F.Close()
         End Try
     End Sub
