@@ -7,6 +7,20 @@ Namespace DevComponents.DotNetBar
     Public Class OfficeForm
         Inherits Form
         Public Property EnableGlass As Boolean = True
+        Private disposeAfterDialog As Boolean
+
+        ' A dialog that disposes itself inside its own ShowDialog (a button's Me.Dispose()) ends the dialog and gives the owner
+        ' back on .NET; under Mono the owner stayed disabled and could no longer be closed. Such a dialog is closed here and
+        ' disposed once its modal loop has ended.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible AndAlso Not disposeAfterDialog AndAlso IsHandleCreated Then
+                disposeAfterDialog = True
+                Close()
+                BeginInvoke(New MethodInvoker(AddressOf Dispose))
+                Return
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     ''' <summary>A button; with SubItems it is a split button: the arrow at its right opens a menu of the items.</summary>
