@@ -443,16 +443,17 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' Adds fields to the 0101 cell map (spare cells of row 29) for the length of a test; RemoveFields takes them away.
-    Friend Shared Sub AddFields(ParamArray Fields As String())
+    ' Adds fields to the cell map of Form (spare cells of row 29 of the 0101 layout) for the length of a test; RemoveFields
+    ' takes them away.
+    Friend Shared Sub AddFields(Form As String, ParamArray Fields As String())
         For i = 0 To Fields.Length - 1
             ParamExecute(DbConnection, WSREC.DBDir, "INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_type, cfa_row, cfa_col) " &
-                         "VALUES ('0101', '20260101', @p0, '진단서', @p1, 'TEXT', 29, @p2)", 950 + i, Fields(i), 3 + 6 * i)
+                         "VALUES (@p3, '20260101', @p0, '', @p1, 'TEXT', 29, @p2)", 950 + i, Fields(i), 3 + 6 * i, Form)
         Next
     End Sub
 
     Friend Shared Sub RemoveFields()
-        My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_form = '0101' AND cfa_seq >= 950", WSREC.DBDir)
+        My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_version = '20260101' AND cfa_seq >= 950", WSREC.DBDir)
     End Sub
 
     ' M19: a click on a "tt" look-up cell takes the address picked in the post-code search into the field its attribute names.
@@ -490,13 +491,36 @@ Public Class InputHelperTests
     ' M25: the surgery code picked in the item search and its name go into the surgery fields.
     <Fact>
     Public Sub SurgeryCodeAndNameAreWritten()
-        AddFields("tx수술코드", "tx수술명칭")
+        AddFields("0101", "tx수술코드", "tx수술명칭")
         Dim F = Open0101()
         Try
             WhenShown("PickDialog", Sub(W) PickFirst(W, "Q2861"))
             Fire(F, "sBtnSusul_Click", F.sBtnSusul, EventArgs.Empty)
             Assert.Equal("Q2861", AttrCell(F, "tx수술코드").Value & "")
             Assert.Equal("충수절제술", AttrCell(F, "tx수술명칭").Value & "")
+        Finally
+            F.Close()
+            RemoveFields()
+        End Try
+    End Sub
+
+    ' M18: a click on the label 전문의 opens the specialist window; the doctor chosen there fills the specialist block of a
+    ' 0956 (its fields added to the cell map, the 0101 layout standing in for it).
+    <Fact>
+    Public Sub SpecialistBlockIsFilledFromTheChosenDoctor()
+        AddFields("0956", "tx전문의성명", "tx전문과목", "txSpeDocSign")
+        Dim F = Open0101()
+        Try
+            mod제증명.CertAttrRecord.Form = "0956"
+            F.sprForm.Sheets(0).Cells(29, 1).Value = "전 문 의"
+            WhenShown("FrmSurgeonLoad", Sub(W)
+                                            Dim S = DirectCast(W, FrmSurgeonLoad)
+                                            S.cmbCode.SelectedIndex = 0
+                                            Fire(S, "BtnSave_Click", Nothing, EventArgs.Empty)
+                                        End Sub)
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, 29, 1, 0, 0, MouseButtons.Left, False, False))
+            Assert.Equal("김민수", AttrCell(F, "tx전문의성명").Value & "")
+            Assert.NotNull(DirectCast(AttrCell(F, "txSpeDocSign").CellType, CellType.TextCellType).BackgroundImage)
         Finally
             F.Close()
             RemoveFields()
