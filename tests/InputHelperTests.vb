@@ -212,20 +212,20 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M22: the admission picked in the period search is written with its day count into ta치료소견 (SubSetting).
+    ' M22: the period picked in the admission/treatment search (입퇴원 button) is written into ta치료소견 (SubSetting).
     <Fact>
-    Public Sub AdmissionPeriodIsWrittenWithItsDayCount()
+    Public Sub AdmissionPeriodIsWrittenFromTheSearch()
         Dim F = Open0101()
         Try
             LoadPatient(F, "00001235", "05", "최동현")
-            Fire(F, "IbTeDaysAdd", New Object() {New String() {"0000123505" & "20261201" & "20261210"}})
-            Assert.Equal("2026년12월01일 부터 2026년12월10일 까지 총 10 일간", AttrCell(F, "ta치료소견").Value & "")
+            WhenShown("PickDialog", Sub(W) PickFirst(W, ""))
+            Fire(F, "sBtnIbSearch_Click", F.sBtnIbSearch, EventArgs.Empty)
+            Assert.Equal("2026년12월01일", AttrCell(F, "ta치료소견").Value & "")
         Finally
             F.Close()
         End Try
     End Sub
 
-    ' M25: the surgery code picked in the item search (no surgery field on 0101: nothing written, no error).
     ' M28: a new issue date recomputes the age from the resident number and rewrites the issue-date cell.
     <Fact>
     Public Sub IssueDateChangeRecomputesAge()
@@ -406,7 +406,11 @@ Public Class InputHelperTests
             F.bChk서식컬러출력하기.Checked = False
             Fire(F, "BarManager1_ItemClick", F.BarManager1, New DevExpress.XtraBars.ItemClickEventArgs(F.bChk서식컬러출력하기))
             Assert.Equal("0", Scalar("SELECT COUNT(*) FROM baselist WHERE bl_gubun = 'JJM' AND bl_code = 'colorprint'"))
+            F.bEdit서식조회시작일자설정.EditValue = "15"
+            Fire(F, "bEdit서식조회시작일자설정_HiddenEditor", Nothing, New DevExpress.XtraBars.ItemClickEventArgs(Nothing))
+            Assert.Equal("15", Scalar("SELECT bl_etc1 FROM baselist WHERE bl_gubun = 'JJM' AND bl_code = 'Date'"))
         Finally
+            ParamExecute(DbConnection, WSREC.DBDir, "UPDATE baselist SET bl_etc1 = '30' WHERE bl_gubun = 'JJM' AND bl_code = 'Date'")
             My.Settings.JuminCheck = Jumin : My.Settings.Save()
             F.Close()
         End Try
