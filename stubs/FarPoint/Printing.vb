@@ -182,6 +182,8 @@ Namespace FarPoint.Win.Spread
             Dim a = Area(e)
             Dim px = Dpi / 100.0F
             Dim pb = e.PageBounds
+            ' Mono reports a landscape page with its portrait bounds: turn them so the whole page is drawn.
+            If e.PageSettings.Landscape AndAlso pb.Width < pb.Height Then pb = New Rectangle(pb.X, pb.Y, pb.Height, pb.Width)
             Using bmp As New Bitmap(CInt(pb.Width * px), CInt(pb.Height * px)), g = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
