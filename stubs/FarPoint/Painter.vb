@@ -125,11 +125,32 @@ Namespace FarPoint.Win.Spread
                 DrawContent(g, sh, it.Item1, it.Item2, rc, geo.Zoom, showColor, it.Item1 = activeRow AndAlso it.Item2 = activeCol)
             Next
             For Each it In items
-                Dim d = sh.GetData(it.Item1, it.Item2, False)
-                If d?.Border Is Nothing Then Continue For
-                DrawBorder(g, d.Border, geo.CellRect(it.Item1, it.Item2, it.Item3, it.Item4), geo.Zoom, showColor)
+                Dim b = SpanBorder(sh, it.Item1, it.Item2, it.Item3, it.Item4)
+                If b Is Nothing Then Continue For
+                DrawBorder(g, b, geo.CellRect(it.Item1, it.Item2, it.Item3, it.Item4), geo.Zoom, showColor)
             Next
         End Sub
+
+        ''' <summary>The border of a cell or span: each side of a span is the side of the cells along that edge (a border set
+        ''' over a range gives every cell its own sides), the diagonal is the anchor's.</summary>
+        Private Function SpanBorder(sh As SheetView, r As Integer, c As Integer, rc As Integer, cc As Integer) As FarPoint.Win.ComplexBorder
+            Dim a = sh.GetData(r, c, False)?.Border
+            If rc <= 1 AndAlso cc <= 1 Then Return a
+            Dim side = Function(pick As Func(Of FarPoint.Win.ComplexBorder, FarPoint.Win.ComplexBorderSide), cells As IEnumerable(Of Point)) As FarPoint.Win.ComplexBorderSide
+                           For Each p In cells
+                               Dim s = sh.GetData(p.Y, p.X, False)?.Border
+                               If s IsNot Nothing AndAlso pick(s) IsNot Nothing AndAlso Not pick(s).IsEmpty Then Return pick(s)
+                           Next
+                           Return Nothing
+                       End Function
+            Dim rows = Enumerable.Range(r, rc), cols = Enumerable.Range(c, cc)
+            Dim l = side(Function(x) x.Left, rows.Select(Function(i) New Point(c, i)))
+            Dim t = side(Function(x) x.Top, cols.Select(Function(i) New Point(i, r)))
+            Dim rt = side(Function(x) x.Right, rows.Select(Function(i) New Point(c + cc - 1, i)))
+            Dim bt = side(Function(x) x.Bottom, cols.Select(Function(i) New Point(i, r + rc - 1)))
+            If l Is Nothing AndAlso t Is Nothing AndAlso rt Is Nothing AndAlso bt Is Nothing AndAlso a Is Nothing Then Return Nothing
+            Return New FarPoint.Win.ComplexBorder(l, t, rt, bt, a?.DiagonalLine, If(a Is Nothing, False, a.DiagonalUp), If(a Is Nothing, False, a.DiagonalDown))
+        End Function
 
         Private Function AlignH(h As CellHorizontalAlignment, v As Object) As StringAlignment
             Select Case h
