@@ -42,12 +42,21 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly _geo As SheetGeometry
         Private _pages As List(Of Rectangle) ' X=first col, Width=col count, Y=first row, Height=row count
         Private _scale As Single
+        Private ReadOnly _hdrH, _hdrW As Single ' the visible column header's height and row header's width, sheet pixels
         Private _pageIndex, _first, _last As Integer
         Public ReadOnly Document As New PrintDocument
 
         Public Sub New(sheet As SheetView)
             _sheet = sheet : _pi = sheet.PrintInfo
             _geo = New SheetGeometry(sheet, 1)
+            ' Headers shown on the sheet print on every page (above and left of the cells).
+            If sheet.ColumnHeader.Visible Then
+                Dim hs = sheet.ColumnHeader.HeaderSheet
+                For r = 0 To hs.RowCount - 1
+                    If hs.RowData(r).Visible Then _hdrH += hs.GetRowHeight(r)
+                Next
+            End If
+            _hdrW = sheet.RowHeader.TotalWidth
             If Not String.IsNullOrEmpty(_pi.Printer) Then Document.PrinterSettings.PrinterName = _pi.Printer
             Document.DocumentName = If(_pi.JobName <> "", _pi.JobName, sheet.SheetName)
             Document.DefaultPageSettings.Landscape = _pi.Orientation = PrintOrientation.Landscape
@@ -142,8 +151,8 @@ Namespace FarPoint.Win.Spread
                     Dim s = rule.StartFactor
                     Do
                         Dim kk = k0 * s
-                        Dim rp = Split(_geo.RowTop, lastR, a.Height / kk, rowBreak)
-                        Dim cp = Split(_geo.ColLeft, lastC, a.Width / kk, Function(c) False)
+                        Dim rp = Split(_geo.RowTop, lastR, a.Height / kk - _hdrH, rowBreak)
+                        Dim cp = Split(_geo.ColLeft, lastC, a.Width / kk - _hdrW, Function(c) False)
                         Dim breaks = Enumerable.Range(1, Math.Max(0, lastR - 1)).Count(Function(r) _sheet.RowList(r).PageBreak)
                         scale = s
                         If cp.Count <= Math.Max(1, _pi.SmartPrintPagesWide) AndAlso rp.Count <= Math.Max(1, _pi.SmartPrintPagesTall) + breaks Then Exit For
@@ -153,8 +162,8 @@ Namespace FarPoint.Win.Spread
                 Next
             End If
             _scale = k0 * scale
-            Dim rows = Split(_geo.RowTop, lastR, a.Height / _scale, rowBreak)
-            Dim cols = Split(_geo.ColLeft, lastC, a.Width / _scale, Function(c) False)
+            Dim rows = Split(_geo.RowTop, lastR, a.Height / _scale - _hdrH, rowBreak)
+            Dim cols = Split(_geo.ColLeft, lastC, a.Width / _scale - _hdrW, Function(c) False)
             _pages = New List(Of Rectangle)
             For Each rp In rows
                 For Each cp In cols
@@ -188,11 +197,13 @@ Namespace FarPoint.Win.Spread
                 g.Clear(Color.White)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
                 Dim f = _scale * px
-                Dim w = (_geo.ColLeft(pg.X + pg.Width) - _geo.ColLeft(pg.X)) * f
-                Dim h = (_geo.RowTop(pg.Y + pg.Height) - _geo.RowTop(pg.Y)) * f
+                Dim w = (_geo.ColLeft(pg.X + pg.Width) - _geo.ColLeft(pg.X) + _hdrW) * f
+                Dim h = (_geo.RowTop(pg.Y + pg.Height) - _geo.RowTop(pg.Y) + _hdrH) * f
                 Dim ox = a.X * px + If(_pi.Centering = Centering.Horizontal OrElse _pi.Centering = Centering.Both, Math.Max(0, (a.Width * px - w) / 2), 0)
                 Dim oy = a.Y * px + If(_pi.Centering = Centering.Vertical OrElse _pi.Centering = Centering.Both, Math.Max(0, (a.Height * px - h) / 2), 0)
                 _geo.Zoom = f
+                PrintHeaders(g, pg, ox, oy, f)
+                ox += _hdrW * f : oy += _hdrH * f : w -= _hdrW * f : h -= _hdrH * f
                 _geo.OriginY = oy
                 _geo.TopRow = pg.Y : _geo.LeftCol = pg.X
                 _geo.OriginX = ox
@@ -206,7 +217,7 @@ Namespace FarPoint.Win.Spread
                         Dim r As New RectangleF(ox + (s.Location.X - _geo.ColLeft(pg.X)) * f, oy + (s.Location.Y - _geo.RowTop(pg.Y)) * f, s.Size.Width * f, s.Size.Height * f)
                         If r.IntersectsWith(New RectangleF(ox, oy, w, h)) Then s.DrawShape(g, r)
                     Next
-                    If _pi.ShowBorder Then g.DrawRectangle(Pens.Black, ox, oy, w, h)
+                    If _pi.ShowBorder Then g.DrawRectangle(Pens.Black, ox - _hdrW * f, oy - _hdrH * f, w + _hdrW * f, h + _hdrH * f)
                 Finally
                     SheetPainter.PrintMode = False
                 End Try
@@ -219,6 +230,42 @@ Namespace FarPoint.Win.Spread
             End Using
             _pageIndex += 1
             e.HasMorePages = _pageIndex <= _last
+        End Sub
+
+        ''' <summary>Draws the visible column header (above) and row header (left) of a page's columns and rows.</summary>
+        Private Sub PrintHeaders(g As Graphics, pg As Rectangle, ox As Single, oy As Single, f As Single)
+            If _hdrH <= 0 AndAlso _hdrW <= 0 Then Return
+            Dim back = If(_pi.ShowColor AndAlso Not _sheet.ColumnHeader.DefaultStyle.BackColor.IsEmpty, _sheet.ColumnHeader.DefaultStyle.BackColor, Color.White)
+            Dim font = SheetPainter.ScaledFont(_sheet.EffFont(-1, -1), f)
+            Using br As New SolidBrush(back), pen As New Pen(Color.Gray, Math.Max(1, f)), sf As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center, .FormatFlags = StringFormatFlags.NoWrap}
+                Dim cell = Sub(rc As RectangleF, t As String)
+                               If rc.Width <= 0 OrElse rc.Height <= 0 Then Return
+                               g.FillRectangle(br, rc) : g.DrawRectangle(pen, rc.X, rc.Y, rc.Width, rc.Height)
+                               g.DrawString(t, font, Brushes.Black, rc, sf)
+                           End Sub
+                Dim x0 = ox + _hdrW * f, y0 = oy + _hdrH * f
+                If _hdrW > 0 AndAlso _hdrH > 0 Then cell(New RectangleF(ox, oy, _hdrW * f, _hdrH * f), "")
+                If _hdrH > 0 Then
+                    Dim hs = _sheet.ColumnHeader.HeaderSheet
+                    For c = pg.X To pg.X + pg.Width - 1
+                        Dim x = x0 + (_geo.ColLeft(c) - _geo.ColLeft(pg.X)) * f, cw = (_geo.ColLeft(c + 1) - _geo.ColLeft(c)) * f
+                        Dim y = oy
+                        For hr = 0 To hs.RowCount - 1
+                            If Not hs.RowData(hr).Visible Then Continue For
+                            Dim rh = hs.GetRowHeight(hr) * f
+                            cell(New RectangleF(x, y, cw, rh), If(hr = hs.RowCount - 1 AndAlso hs.GetText(hr, c) = "", _sheet.ColumnHeaderText(c), hs.GetText(hr, c)))
+                            y += rh
+                        Next
+                    Next
+                End If
+                If _hdrW > 0 Then
+                    For r = pg.Y To pg.Y + pg.Height - 1
+                        Dim y = y0 + (_geo.RowTop(r) - _geo.RowTop(pg.Y)) * f, rh = (_geo.RowTop(r + 1) - _geo.RowTop(r)) * f
+                        Dim lbl = _sheet.RowList(r).Label
+                        cell(New RectangleF(ox, y, _hdrW * f, rh), If(Not String.IsNullOrEmpty(lbl), lbl, If(_sheet.RowHeader.AutoText = HeaderAutoText.Blank, "", CStr(r + 1))))
+                    Next
+                End If
+            End Using
         End Sub
 
         ''' <summary>Draws header/footer text with its codes: /l /c /r, /n, /fn"font" /fz"size" /fb1 /fi1 /fu1, /p, /pc.</summary>
