@@ -330,7 +330,7 @@ Namespace FarPoint.Win.Spread
         Public Property ZoomFactor As Single = 1.0F
         Public Property ShowBorder As Boolean = True
         Public Property ShowColor As Boolean = True
-        Public Property ShowGrid As Boolean = False
+        Public Property ShowGrid As Boolean = True
         Public Property ShowColumnHeader As Boolean = False
         Public Property ShowRowHeader As Boolean = False
         Public Property PrintType As PrintType = PrintType.All
