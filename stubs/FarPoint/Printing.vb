@@ -296,7 +296,9 @@ Namespace FarPoint.Win.Spread
                 While i < s.Length
                     If s(i) = "/"c AndAlso i + 1 < s.Length Then
                         Dim rest = s.Substring(i + 1)
-                        If rest.StartsWith("pc") Then
+                        If rest.StartsWith("/") Then
+                            buf.Append("/"c) : i += 2 : Continue While
+                        ElseIf rest.StartsWith("pc") Then
                             buf.Append(pages) : i += 3 : Continue While
                         ElseIf rest.StartsWith("p") Then
                             buf.Append(page) : i += 2 : Continue While
@@ -334,7 +336,7 @@ Namespace FarPoint.Win.Spread
                     Dim x = If(kv.Key = StringAlignment.Near, lineRc.X, If(kv.Key = StringAlignment.Center, lineRc.X + (lineRc.Width - total) / 2, lineRc.Right - total))
                     For Each t In kv.Value
                         Dim sz = g.MeasureString(t.Item1, t.Item2)
-                        g.DrawString(t.Item1, t.Item2, Brushes.Black, x, lineRc.Y + (lineRc.Height - sz.Height) / 2)
+                        If t.Item1.Trim() <> "" Then g.DrawString(t.Item1, t.Item2, Brushes.Black, x, lineRc.Y + (lineRc.Height - sz.Height) / 2)
                         x += sz.Width
                         t.Item2.Dispose()
                     Next
