@@ -15,6 +15,12 @@ Namespace FarPoint.Win.Spread
             Dim job As New SheetPrintJob(sh)
             If sh.PrintInfo.Preview Then
                 Using dlg As New PrintPreviewDialog With {.Document = job.Document, .Width = 900, .Height = 800}
+                    ' Mono's preview toolbar (a ToolBar; .NET's is a ToolStrip) leaves its print button undone: print from it.
+                    For Each tb In dlg.Controls.OfType(Of ToolBar)()
+                        AddHandler tb.ButtonClick, Sub(s, ev)
+                                                       If tb.Buttons.IndexOf(ev.Button) = 0 Then job.Print() : dlg.Close()
+                                                   End Sub
+                    Next
                     dlg.ShowDialog(FindForm())
                 End Using
             Else
