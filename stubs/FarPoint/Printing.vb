@@ -75,28 +75,15 @@ Namespace FarPoint.Win.Spread
             AddHandler Document.PrintPage, AddressOf PrintPage
         End Sub
 
-        ''' <summary>Prints; with PrintToPdf the pages go to PdfFileName (PostScript from the print system, turned into PDF).</summary>
+        ''' <summary>Prints; with PrintToPdf the pages go to PdfFileName only (Mono prints a print-to-file job on the printer
+        ''' as well, so the pages are drawn by a controller of this job's own that writes the PDF).</summary>
         Public Sub Print()
             If _pi.PrintToPdf AndAlso Not String.IsNullOrEmpty(_pi.PdfFileName) Then
-                Dim ps = Path.Combine(Path.GetTempPath(), "fpspread_" & Guid.NewGuid().ToString("N") & ".ps")
-                Document.PrinterSettings.PrintToFile = True
-                Document.PrinterSettings.PrintFileName = ps
-                Document.PrintController = New StandardPrintController()
-                Document.Print()
-                Try
-                    Dim dir = Path.GetDirectoryName(Path.GetFullPath(_pi.PdfFileName))
-                    If dir <> "" Then Directory.CreateDirectory(dir)
-                    Using p = Process.Start(New ProcessStartInfo("ps2pdf", """" & ps & """ """ & Path.GetFullPath(_pi.PdfFileName) & """") With {.UseShellExecute = False, .CreateNoWindow = True})
-                        p.WaitForExit(60000)
-                    End Using
-                Catch ex As Exception
-                    File.Copy(ps, _pi.PdfFileName, True)
-                End Try
-                Try : File.Delete(ps) : Catch : End Try
+                Document.PrintController = New PdfPrintController(Path.GetFullPath(_pi.PdfFileName))
             Else
                 Document.PrintController = New StandardPrintController()
-                Document.Print()
             End If
+            Document.Print()
         End Sub
 
         Private Function Area(e As PrintPageEventArgs) As RectangleF
@@ -348,6 +335,74 @@ Namespace FarPoint.Win.Spread
                     Next
                 Next
             Next
+        End Sub
+    End Class
+    ''' <summary>Draws the pages of a PrintDocument into bitmaps (150 dpi) and writes them as a PDF, one image a page.</summary>
+    Friend Class PdfPrintController
+        Inherits PrintController
+        Private Const Dpi As Single = 150
+        Private ReadOnly _file As String
+        Private ReadOnly _pages As New List(Of Tuple(Of Byte(), Integer, Integer, SizeF)) ' JPEG, pixel width/height, size in points
+        Private _bmp As Bitmap, _g As Graphics, _size As SizeF
+
+        Public Sub New(file As String)
+            _file = file
+        End Sub
+
+        Public Overrides Function OnStartPage(document As PrintDocument, e As PrintPageEventArgs) As Graphics
+            Dim pb = e.PageBounds
+            If e.PageSettings.Landscape AndAlso pb.Width < pb.Height Then pb = New Rectangle(0, 0, pb.Height, pb.Width)
+            _size = New SizeF(pb.Width * 0.72F, pb.Height * 0.72F)
+            _bmp = New Bitmap(CInt(pb.Width * Dpi / 100), CInt(pb.Height * Dpi / 100))
+            _g = Graphics.FromImage(_bmp)
+            _g.Clear(Color.White)
+            _g.ScaleTransform(Dpi / 100, Dpi / 100)
+            Return _g
+        End Function
+
+        Public Overrides Sub OnEndPage(document As PrintDocument, e As PrintPageEventArgs)
+            _g.Dispose()
+            Using ms As New MemoryStream(), ep As New Imaging.EncoderParameters(1)
+                ep.Param(0) = New Imaging.EncoderParameter(Imaging.Encoder.Quality, 90L)
+                _bmp.Save(ms, Imaging.ImageCodecInfo.GetImageEncoders().First(Function(c) c.MimeType = "image/jpeg"), ep)
+                _pages.Add(Tuple.Create(ms.ToArray(), _bmp.Width, _bmp.Height, _size))
+            End Using
+            _bmp.Dispose()
+        End Sub
+
+        Public Overrides Sub OnEndPrint(document As PrintDocument, e As PrintEventArgs)
+            Dim dir = Path.GetDirectoryName(_file)
+            If dir <> "" Then Directory.CreateDirectory(dir)
+            Dim inv = Globalization.CultureInfo.InvariantCulture
+            Using fs As New FileStream(_file, FileMode.Create)
+                Dim offsets As New List(Of Long)
+                Dim put = Sub(t As String)
+                              Dim b = System.Text.Encoding.ASCII.GetBytes(t)
+                              fs.Write(b, 0, b.Length)
+                          End Sub
+                Dim obj = Sub(body As String)
+                              offsets.Add(fs.Position)
+                              put(offsets.Count & " 0 obj" & vbLf & body & vbLf & "endobj" & vbLf)
+                          End Sub
+                put("%PDF-1.4" & vbLf)
+                obj("<< /Type /Catalog /Pages 2 0 R >>")
+                obj("<< /Type /Pages /Count " & _pages.Count & " /Kids [" & String.Join(" ", Enumerable.Range(0, _pages.Count).Select(Function(i) (3 + i * 3) & " 0 R")) & "] >>")
+                For i = 0 To _pages.Count - 1
+                    Dim pg = _pages(i), n = 3 + i * 3
+                    Dim w = pg.Item4.Width.ToString("0.##", inv), h = pg.Item4.Height.ToString("0.##", inv)
+                    obj("<< /Type /Page /Parent 2 0 R /MediaBox [0 0 " & w & " " & h & "] /Resources << /XObject << /Im0 " & (n + 1) & " 0 R >> >> /Contents " & (n + 2) & " 0 R >>")
+                    offsets.Add(fs.Position)
+                    put(offsets.Count & " 0 obj" & vbLf & "<< /Type /XObject /Subtype /Image /Width " & pg.Item2 & " /Height " & pg.Item3 & " /ColorSpace /DeviceRGB /BitsPerComponent 8 /Filter /DCTDecode /Length " & pg.Item1.Length & " >>" & vbLf & "stream" & vbLf)
+                    fs.Write(pg.Item1, 0, pg.Item1.Length)
+                    put(vbLf & "endstream" & vbLf & "endobj" & vbLf)
+                    Dim content = "q " & w & " 0 0 " & h & " 0 0 cm /Im0 Do Q"
+                    obj("<< /Length " & content.Length & " >>" & vbLf & "stream" & vbLf & content & vbLf & "endstream")
+                Next
+                Dim xref = fs.Position
+                put("xref" & vbLf & "0 " & (offsets.Count + 1) & vbLf & "0000000000 65535 f " & vbLf)
+                For Each o In offsets : put(o.ToString("0000000000") & " 00000 n " & vbLf) : Next
+                put("trailer" & vbLf & "<< /Size " & (offsets.Count + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & xref & vbLf & "%%EOF" & vbLf)
+            End Using
         End Sub
     End Class
 End Namespace
