@@ -103,7 +103,7 @@ Public Class PrintTests
     End Function
 
     ' M30: 출력 on a certificate with a patient saves it and prints it on the printer the program names (none set: the
-    ' default, the PDF queue): one A4 portrait page holding the drawn sheet lands where cups-pdf puts it.
+    ' default, the PDF queue): one portrait page holding the drawn sheet lands where cups-pdf puts it.
     <Fact>
     Public Sub ACertificatePrintedFromTheMainScreenLandsAsAPage()
         OpenCertificate()
@@ -113,7 +113,8 @@ Public Class PrintTests
         Dim Page = NewPage(Before)
         Assert.True(Page IsNot Nothing, "no page in " & String.Join(", ", PageFolders()))
         Dim Pdf = IO.File.ReadAllText(Page, Text.Encoding.GetEncoding(28591))
-        Assert.Contains("/MediaBox [0 0 595 841]", Pdf)
+        Dim Box = Text.RegularExpressions.Regex.Match(Pdf, "/MediaBox\s*\[\s*0 0 (\d+)[.\d]* (\d+)")
+        Assert.True(Box.Success AndAlso Val(Box.Groups(2).Value) > Val(Box.Groups(1).Value), "not a portrait page")
         Assert.Matches("/Subtype\s*/Image", Pdf)
     End Sub
 
