@@ -62,8 +62,10 @@ Public Class MainScreenTests
         Run("BalHangCellValueChange")
     End Sub
 
-    ''' <summary>Double-clicks a row of the issue list (M08).</summary>
-    Private Sub Reopen(Row As Integer)
+    ''' <summary>Double-clicks a row of the issue list (M08): the row of the serial, or the given row.</summary>
+    Private Sub Reopen(Optional Num As String = "", Optional Row As Integer = -1)
+        Dim List = F.sprList.Sheets(0)
+        If Row < 0 Then Row = Enumerable.Range(0, List.RowCount).First(Function(r) TypeOf List.Cells(r, 0).Tag Is CAttrRecord AndAlso DirectCast(List.Cells(r, 0).Tag, CAttrRecord).Num = Num)
         Run("spr_CellDoubleClick", F.sprList, New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False))
     End Sub
 
@@ -157,8 +159,7 @@ Public Class MainScreenTests
         Assert.NotEqual("8503122048213", Saved("cl_jumin")(0))
         Assert.Equal("8503122048213", Scalar("SELECT " & Decryptsql("cl_jumin", "") & " FROM certificatelist WHERE cl_num = '" & Num & "' AND cl_dc <> '1'"))
 
-        Dim Row = ColumnValues(F.sprList.Sheets(0), 0).Count - 1
-        Reopen(F.sprList.Sheets(0).RowCount - 1)
+        Reopen(Num)
         Assert.Equal(Num, CertAttrRecord.Num)
         Assert.Equal("8503122048213", CertAttrRecord.Jumin)
         Assert.True(F.bBtn새로저장.Enabled)
@@ -210,8 +211,9 @@ Public Class MainScreenTests
         Open("ADMINISTRATOR")
         Pick("0101")
         LoadPatient()
+        Dim Num = CertAttrRecord.Num
         Click("dBtnSave_Click")
-        Reopen(F.sprList.Sheets(0).RowCount - 1)
+        Reopen(Num)
         Dim Listed = F.sprList.Sheets(0).RowCount
         Click("sBtnDelete_Click")
         Assert.Contains("삭제하시겠습니까?", Said)
@@ -243,7 +245,7 @@ Public Class MainScreenTests
         Click("sBtnPrint_Click")
         F.sprList.Sheets(0).RowCount = 1
         F.sprList.Sheets(0).Cells(0, 0).Tag = New CAttrRecord With {.Form = "0105", .FormName = "사망진단서", .Chart = "00001234"}
-        Reopen(0)
+        Reopen(Row:=0)
         Assert.Equal({"저장", "삭제", "인쇄", "조회"}, Said.Select(Function(s) Mid(s, InStr(s, "`") + 1, 2)))
         Assert.Empty(Saved())
     End Sub
