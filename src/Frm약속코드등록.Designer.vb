@@ -156,6 +156,7 @@ Partial Class Frm약속코드등록
         '
         'Label1
         '
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.Location = New System.Drawing.Point(6, 10)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(70, 21)
@@ -176,6 +177,7 @@ Partial Class Frm약속코드등록
         '
         'Label2
         '
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.Location = New System.Drawing.Point(6, 37)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(70, 21)
@@ -196,6 +198,7 @@ Partial Class Frm약속코드등록
         '
         'Label3
         '
+        Me.Label3.BackColor = System.Drawing.Color.Transparent
         Me.Label3.Location = New System.Drawing.Point(236, 37)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(60, 21)
@@ -216,6 +219,7 @@ Partial Class Frm약속코드등록
         '
         'Label4
         '
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.Location = New System.Drawing.Point(6, 64)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(70, 21)
@@ -235,6 +239,7 @@ Partial Class Frm약속코드등록
         '
         'Label5
         '
+        Me.Label5.BackColor = System.Drawing.Color.Transparent
         Me.Label5.Location = New System.Drawing.Point(6, 91)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(70, 21)
@@ -293,6 +298,7 @@ Partial Class Frm약속코드등록
         '
         'Label6
         '
+        Me.Label6.BackColor = System.Drawing.Color.Transparent
         Me.Label6.Location = New System.Drawing.Point(6, 5)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(70, 21)

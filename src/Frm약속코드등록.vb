@@ -4,7 +4,8 @@ Imports pelnodexModComSpread.modComSpread
 
 ''' <summary>
 ''' 약속코드(phrase codes) of one certificate field, table certificateso of the hospital DB: so_attrcode (the field),
-''' so_gubun (YanghanGubun of who registered it: "0" 공통, "1" 양방, "2" 한방), so_code, so_text, so_inuser, so_indate.
+''' so_gubun (YanghanGubun of who registered it: "0" 공통, "1" 양방, "2" 한방), so_code, so_attrname, so_text, so_inuser,
+''' so_indate.
 ''' Frm제증명.MnuSub_ItemClicked opens it: "약속코드조회" shows only TabItem2 and reads soCode/soText back,
 ''' "약속코드등록" shows both tabs with txtMyung prefilled from the field.
 ''' </summary>
@@ -73,9 +74,9 @@ Public Class Frm약속코드등록
             Exit Sub
         End If
         If ParamExecute(DbConnection, WSREC.DBDir,
-            "REPLACE INTO certificateso (so_attrcode, so_gubun, so_code, so_text, so_inuser, so_indate) " &
-            "VALUES (@p0, @p1, @p2, @p3, @p4, DATE_FORMAT(now(), '%Y%m%d%H%i%s'))",
-            txtAttrCode.Text, If(YanghanGubun, "0"), Trim(txtCode.Text), txtMyung.Text, CerUserRecord.ID & "") < 0 Then Exit Sub
+            "REPLACE INTO certificateso (so_attrcode, so_gubun, so_code, so_attrname, so_text, so_inuser, so_indate) " &
+            "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, DATE_FORMAT(now(), '%Y%m%d%H%i%s'))",
+            txtAttrCode.Text, If(YanghanGubun, "0"), Trim(txtCode.Text), txtAttrName.Text, txtMyung.Text, CerUserRecord.ID & "") < 0 Then Exit Sub
         Msg("저장되었습니다.", MessageBoxButtons.OK, 1, "")
         SoListLoad()
     End Sub

@@ -89,6 +89,7 @@ Public Class Frm제증명발행대장
         With sprList.ActiveSheet
             Dim clAuto As Long = CLng(.Cells(Row, 0).Tag)
             If clAuto = 0 OrElse New CertificateController().GetSheetView(clAuto, False, sprView) Is Nothing Then
+                sprView.ActiveSheet.RowCount = 0 : sprView.ActiveSheet.ColumnCount = 0
                 Msg("저장된 제증명을 찾을 수 없습니다. (삭제된 제증명)", MessageBoxButtons.OK, 1, "")
                 Exit Sub
             End If
