@@ -82,7 +82,22 @@ End Namespace
 
 Namespace DevExpress.Utils.Svg
     ''' <summary>A vector image from the resources; only carried (not drawn).</summary>
+    <System.ComponentModel.TypeConverter(GetType(SvgImageConverter))>
     Public Class SvgImage
+        ''' <summary>The SVG text as the designer's .resx stores it.</summary>
+        Public Property Data As Byte()
+    End Class
+
+    ''' <summary>Reads an SvgImage from the bytes of a .resx entry (resources.GetObject("….SvgImage")).</summary>
+    Public Class SvgImageConverter
+        Inherits System.ComponentModel.TypeConverter
+        Public Overrides Function CanConvertFrom(context As System.ComponentModel.ITypeDescriptorContext, sourceType As Type) As Boolean
+            Return sourceType Is GetType(Byte()) OrElse MyBase.CanConvertFrom(context, sourceType)
+        End Function
+        Public Overrides Function ConvertFrom(context As System.ComponentModel.ITypeDescriptorContext, culture As Globalization.CultureInfo, value As Object) As Object
+            If TypeOf value Is Byte() Then Return New SvgImage With {.Data = CType(value, Byte())}
+            Return MyBase.ConvertFrom(context, culture, value)
+        End Function
     End Class
 End Namespace
 
@@ -106,7 +121,12 @@ Namespace DevExpress.Utils.Layout
             WrapContents = False
         End Sub
 
-        Public ReadOnly Property Appearance As New AppearanceObject(Me)
+        Public ReadOnly Property Appearance As AppearanceObject
+            Get
+                Static a As New AppearanceObject(Me)
+                Return a
+            End Get
+        End Property
 
         Public Property LayoutDirection As StackPanelLayoutDirection
             Get
@@ -144,9 +164,19 @@ Namespace DevExpress.XtraEditors
     Public Class SimpleButton
         Inherits Button
 
-        Public ReadOnly Property Appearance As New AppearanceObject(Me)
+        Public ReadOnly Property Appearance As AppearanceObject
+            Get
+                Static a As New AppearanceObject(Me)
+                Return a
+            End Get
+        End Property
 
-        Public ReadOnly Property ImageOptions As New ImageOptions(AddressOf SetImage)
+        Public ReadOnly Property ImageOptions As ImageOptions
+            Get
+                Static o As New ImageOptions(AddressOf SetImage)
+                Return o
+            End Get
+        End Property
 
         Private Sub SetImage(img As Image)
             Image = img
@@ -199,9 +229,19 @@ Namespace DevExpress.XtraEditors
             BackColor = Color.Transparent
         End Sub
 
-        Public ReadOnly Property Appearance As New AppearanceObject(Me)
+        Public ReadOnly Property Appearance As AppearanceObject
+            Get
+                Static a As New AppearanceObject(Me)
+                Return a
+            End Get
+        End Property
 
-        Public ReadOnly Property ImageOptions As New ImageOptions(Sub(img) Image = img)
+        Public ReadOnly Property ImageOptions As ImageOptions
+            Get
+                Static o As New ImageOptions(Sub(img) Image = img)
+                Return o
+            End Get
+        End Property
     End Class
 
     ''' <summary>A panel with a single-line border unless BorderStyle is NoBorder.</summary>
@@ -215,7 +255,12 @@ Namespace DevExpress.XtraEditors
             MyBase.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         End Sub
 
-        Public ReadOnly Property Appearance As New AppearanceObject(Me)
+        Public ReadOnly Property Appearance As AppearanceObject
+            Get
+                Static a As New AppearanceObject(Me)
+                Return a
+            End Get
+        End Property
 
         Public Shadows Property BorderStyle As XtraEditors.Controls.BorderStyles
             Get
