@@ -356,7 +356,7 @@ Partial Class Frm약속코드등록
         Me.DoubleBuffered = True
         Me.EnableGlass = False
         Me.Name = "Frm약속코드등록"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "약속코드"
         Me.PanelEx1.ResumeLayout(False)
         Me.TabControlPanel1.ResumeLayout(False)

@@ -156,7 +156,7 @@ Partial Class Frm판독소견과거력
         Me.DoubleBuffered = True
         Me.EnableGlass = False
         Me.Name = "Frm판독소견과거력"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "판독소견 과거력"
         Me.PanelEx1.ResumeLayout(False)
         CType(Me.spr, System.ComponentModel.ISupportInitialize).EndInit()
