@@ -1250,10 +1250,10 @@ Module mod제증명
             MyFile = pelnodexModCommon.modCommon.BasePath & "\temp\F" & Form & ".xml"
 
             Dim aData As Byte() = Rs("cf_file")
-            ' The blob is decoded with the machine's default ANSI code page. The StreamWriter
+            ' The blob is decoded with ks_c_5601-1987, the code page the editor writes. The StreamWriter
             ' below writes that text as UTF-8, and the same decoded text is what goes into the
             ' local cf_file column.
-            cf_file = System.Text.Encoding.Default.GetString(aData)
+            cf_file = System.Text.Encoding.GetEncoding("ks_c_5601-1987").GetString(aData)
 
             Dim aStream As FileStream
             aStream = New FileStream(MyFile, FileMode.OpenOrCreate, FileAccess.Write)
