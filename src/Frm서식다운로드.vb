@@ -5,11 +5,9 @@ Imports pelnodexModComSpread.modComSpread
 
 ''' <summary>
 ''' 서식다운로드: lists the templates in use on the central server (database certification) next to the hospital's
-''' version and downloads the ticked ones, reporting into lblInfo and Bar. It downloads the way
-''' CertificationDistribution does (cls제증명): the attribute dictionary first, keeping local base attributes
-''' (the hospital's defaults), then per template cf_file decoded as cp949 and the field map with its seal position
-''' (cfa_etc1). mod제증명's older copies are not used: FormDownLoad decodes with Encoding.Default (not cp949 under
-''' Mono), FormAttrDownLoad blanks cfa_etc1 and AttrDownLoad deletes every local attribute first.
+''' version and downloads the ticked ones through mod제증명's engine: the attribute dictionary and its pick-lists
+''' (AttrDownLoad, AttrItemDownLoad: a full download replaces the local ones), then per template the sheet
+''' (FormDownLoad) and its field map (FormAttrDownLoad, which reports into lblInfo and Bar).
 ''' Opened by Frm제증명.CertificateFormDownload.
 ''' </summary>
 Public Class Frm서식다운로드
@@ -106,19 +104,13 @@ Public Class Frm서식다운로드
         Me.Cursor = Cursors.WaitCursor
         BtnDownload.Enabled = False
         Try
-            lblInfo.Text = " 항목 자료를 받는 중입니다." : Application.DoEvents()
-            cls제증명.AttrDownLoad(svCon, True)
-            cls제증명.AttrDownLoad(svCon, False)
-            cls제증명.AttrItemDownLoad(svCon)
+            mod제증명.AttrDownLoad(svCon)
+            mod제증명.AttrItemDownLoad(svCon)
             With sprList.ActiveSheet
-                For i = 0 To rows.Count - 1
-                    Dim r = rows(i)
+                For Each r In rows
                     Dim form As String = .Cells(r, ColForm).Value & "", ver As String = .Cells(r, ColSvVer).Value & ""
-                    lblInfo.Text = $" {form} {.Cells(r, ColName).Value} 받는 중입니다. ({i + 1}/{rows.Count})" : Application.DoEvents()
-                    cls제증명.FormDownLoad(svCon, form, ver)
-                    cls제증명.FormAttrDownLoad(svCon, form, ver)
-                    Bar.Value = CInt((i + 1) * 100 / rows.Count)
-                    Application.DoEvents()
+                    mod제증명.FormDownLoad(svCon, form, ver)
+                    mod제증명.FormAttrDownLoad(form, ver, svCon, lblInfo, Bar)
                 Next
             End With
             ListLoad()
