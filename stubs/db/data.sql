@@ -106,6 +106,13 @@ REPLACE INTO it (it_chart, it_ibymd, it_teymd, it_fymd, it_bscode, it_dc, it_etc
 -- Infectious-disease report (first onset date).
 REPLACE INTO infectlist (il_chart, il_ymd, il_etc3, il_etc4) VALUES ('00001235', '20261201', '코로나바이러스감염-19', '20261128');
 
+-- Imaging readings (kind '09'): 00001234 two chest X-rays, 00001235 a chest X-ray and a CT on admission.
+REPLACE INTO pandok (pd_chart, pd_ymd, pd_gubun, pd_dup, pd_code, pd_myung, pd_sogyeon, pd_doctor) VALUES
+ ('00001234', '20261105', '09', 1, 'G2101', '흉부 단순촬영 (PA)', '양측 폐야에 활동성 병변 없음. 심장 크기 정상.', '이지현'),
+ ('00001234', '20261203', '09', 1, 'G2101', '흉부 단순촬영 (PA)', '특이 소견 없음. 이전 검사(2026.11.05)와 변화 없음.', '이지현'),
+ ('00001235', '20261201', '09', 1, 'G2101', '흉부 단순촬영 (PA)', '우하엽에 경결 소견, 폐렴에 합당함.', '이지현'),
+ ('00001235', '20261201', '09', 2, 'HA461', '흉부 CT (조영제 사용)', '우하엽 경결 및 주변 간유리음영. 흉수 없음. 폐렴 소견.', '이지현');
+
 -- Surgery / procedure codes.
 REPLACE INTO yj (ys_code, jk_kormyung) VALUES
  ('Q2861', '충수절제술'), ('N0602', '관절경하 반월상연골 절제술'), ('S4351', '백내장수술');

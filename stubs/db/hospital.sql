@@ -263,6 +263,21 @@ CREATE TABLE IF NOT EXISTS infectlist (
   PRIMARY KEY (il_chart, il_ymd)
 ) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
+-- Readings of examinations (판독소견), several per day (pd_dup): pd_gubun the kind of reading ('09' = imaging
+-- (방사선) reading, Frm판독소견과거력), pd_code/pd_myung the examination, pd_sogyeon the reading, pd_doctor the
+-- reading doctor's name.
+CREATE TABLE IF NOT EXISTS pandok (
+  pd_chart    VARCHAR(20)   NOT NULL DEFAULT '',
+  pd_ymd      VARCHAR(8)    NOT NULL DEFAULT '',
+  pd_gubun    VARCHAR(10)   NOT NULL DEFAULT '',
+  pd_dup      INT           NOT NULL DEFAULT 0,
+  pd_code     VARCHAR(20)   NOT NULL DEFAULT '',
+  pd_myung    VARCHAR(200)  NOT NULL DEFAULT '',
+  pd_sogyeon  TEXT          NOT NULL DEFAULT '',
+  pd_doctor   VARCHAR(100)  NOT NULL DEFAULT '',
+  PRIMARY KEY (pd_chart, pd_ymd, pd_gubun, pd_dup)
+) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
 -- Surgery/procedure codes.
 CREATE TABLE IF NOT EXISTS yj (
   ys_code      VARCHAR(30)   NOT NULL DEFAULT '',
