@@ -5,9 +5,9 @@ Imports pelnodexModComSpread.modComSpread
 
 ''' <summary>
 ''' 서식다운로드: lists the templates in use on the central server (database certification) next to the hospital's
-''' version and downloads the ticked ones. The attribute dictionary goes first the way CertificationDistribution does
-''' it (local base attributes, i.e. hospital defaults, are kept); each template goes with cls제증명.FormDownLoad
-''' (cf_file decoded as cp949) and mod제증명.FormAttrDownLoad, which reports into lblInfo and Bar.
+''' version and downloads the ticked ones through mod제증명's engine: the attribute dictionary and its pick-lists
+''' (AttrDownLoad, AttrItemDownLoad: a full download replaces the local ones), then per template the sheet
+''' (FormDownLoad) and its field map (FormAttrDownLoad, which reports into lblInfo and Bar).
 ''' Opened by Frm제증명.CertificateFormDownload.
 ''' </summary>
 Public Class Frm서식다운로드
@@ -104,17 +104,13 @@ Public Class Frm서식다운로드
         Me.Cursor = Cursors.WaitCursor
         BtnDownload.Enabled = False
         Try
-            lblInfo.Text = " 항목 자료를 받는 중입니다." : Application.DoEvents()
-            cls제증명.AttrDownLoad(svCon, True)
-            cls제증명.AttrDownLoad(svCon, False)
-            cls제증명.AttrItemDownLoad(svCon)
+            mod제증명.AttrDownLoad(svCon)
+            mod제증명.AttrItemDownLoad(svCon)
             With sprList.ActiveSheet
                 For Each r In rows
                     Dim form As String = .Cells(r, ColForm).Value & "", ver As String = .Cells(r, ColSvVer).Value & ""
-                    lblInfo.Text = $" {form} {.Cells(r, ColName).Value} 받는 중입니다." : Application.DoEvents()
-                    cls제증명.FormDownLoad(svCon, form, ver)
+                    mod제증명.FormDownLoad(svCon, form, ver)
                     mod제증명.FormAttrDownLoad(form, ver, svCon, lblInfo, Bar)
-                    Application.DoEvents()
                 Next
             End With
             ListLoad()
