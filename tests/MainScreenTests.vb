@@ -146,8 +146,8 @@ Public Class MainScreenTests
         Assert.Equal("정하늘", F.txtSinchungUser.Text)
     End Sub
 
-    ' M29 + M08 + M06: the admin saves, the row is listed, reopens with the resident number whole, and 새로저장 adds
-    ' the next serial; the issue list by period leaves it out when the period ends before today.
+    ' M29 + M08 + M06: the admin saves, the row is listed, reopens with the resident number whole, saves a change over
+    ' it, and 새로저장 adds the next serial; the issue list by period leaves it out when the period ends before today.
     <Fact>
     Public Sub SaveReopenAndSaveAsNew()
         Open("ADMINISTRATOR")
@@ -163,6 +163,14 @@ Public Class MainScreenTests
         Assert.Equal(Num, CertAttrRecord.Num)
         Assert.Equal("8503122048213", CertAttrRecord.Jumin)
         Assert.True(F.bBtn새로저장.Enabled)
+        Dim R, C As Integer
+        FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "tx비고", "", R, C)
+        F.sprForm.Sheets(0).Cells(R, C).Value = "보험 제출용"
+        Click("dBtnSave_Click")
+        Assert.Equal({Num & "|ADMINISTRATOR"}, Saved("cl_num, cl_upuser"))
+        Assert.Equal("보험 제출용", Scalar("SELECT cla_value FROM certificatelistattr WHERE cla_attrcode = 'tx비고' AND cla_clauto > " & FirstAuto))
+        Reopen(Num)
+        Assert.Equal("보험 제출용", Field("tx비고"))
         Dim NextNum = Run("maxYeonNO", Format(Now, "yyyyMMdd"), "0101")
         Run("bBtn새로저장_ItemClick", F, Nothing)
         Assert.Equal({Num, NextNum}, Saved())
@@ -250,16 +258,18 @@ Public Class MainScreenTests
         Assert.Empty(Saved())
     End Sub
 
-    ' Required fields: no patient, no save; printing with a patient needs the applicant and the relation.
+    ' Required fields: no patient, no save (printing then gives the blank form only); printing with a patient needs the
+    ' applicant and the relation. Nothing is saved or logged.
     <Fact>
     Public Sub ChartApplicantAndRelationAreRequired()
         Open("ADMINISTRATOR")
         Pick("0101")
         Click("dBtnSave_Click")
+        Click("sBtnPrint_Click")
         LoadPatient()
         F.txtRelationship.Text = ""
         Click("sBtnPrint_Click")
-        Assert.Equal({"연번호, 병록번호, 진단일은 반드시 입력을 하십시오.", "발급 신청인과 환자와의 관계를 입력해주세요."}, Said)
+        Assert.Equal({"연번호, 병록번호, 진단일은 반드시 입력을 하십시오.", "폼지를 출력하시겠습니까?", "발급 신청인과 환자와의 관계를 입력해주세요."}, Said)
         Assert.Empty(Saved())
         Assert.Equal("", Scalar("SELECT cer_num FROM cerlist WHERE cer_chart = '00001234' AND cer_ymd >= '" & StartStamp & "'"))
     End Sub
