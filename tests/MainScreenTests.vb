@@ -12,12 +12,13 @@ Public Class MainScreenTests
     ReadOnly FirstAuto As String
     ReadOnly StartStamp As String = Format(Now, "yyyyMMddHHmmss")
     Dim F As Frm제증명
+    Dim SayNo As Boolean
 
     Sub New()
         Prepare()
         MsgAnswer = Function(text, buttons, icon, caption)
                         Said.Add(text)
-                        Return If(buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)
+                        Return If(buttons = MessageBoxButtons.OK, DialogResult.OK, If(SayNo, DialogResult.No, DialogResult.Yes))
                     End Function
         FirstAuto = Scalar("SELECT IFNULL(MAX(cl_auto), 0) FROM certificatelist")
     End Sub
@@ -212,7 +213,7 @@ Public Class MainScreenTests
         Assert.True(IO.Directory.GetFiles(Pdf).Length > Before, "no page printed")
     End Sub
 
-    ' M31 + M32: the admin voids a reopened certificate (asked first): the row is marked and leaves the list; cancel
+    ' M31 + M32: the admin voids a reopened certificate (asked first; No keeps it): the row is marked and leaves the list; cancel
     ' clears what was typed.
     <Fact>
     Public Sub VoidAndCancel()
@@ -223,8 +224,12 @@ Public Class MainScreenTests
         Click("dBtnSave_Click")
         Reopen(Num)
         Dim Listed = F.sprList.Sheets(0).RowCount
+        SayNo = True
         Click("sBtnDelete_Click")
-        Assert.Contains("삭제하시겠습니까?", Said)
+        Assert.Equal({"0|"}, Saved("cl_dc, cl_dcuser"))
+        SayNo = False
+        Click("sBtnDelete_Click")
+        Assert.Equal({"삭제하시겠습니까?", "삭제하시겠습니까?"}, Said)
         Assert.Equal({"1|ADMINISTRATOR"}, Saved("cl_dc, cl_dcuser"))
         Assert.Equal(Listed - 1, F.sprList.Sheets(0).RowCount)
 
