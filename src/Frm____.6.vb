@@ -386,13 +386,13 @@ Partial Public Class Frm서식편집
         End If
     End Sub
 
-    ' A placed field as the grid sprAttribute holds it (항목, Type, Row, Col, 크기, 코드, Items, Idx, enc, 줄, X, Y, Width, Height).
+    ' A placed field as the grid sprAttribute holds it (항목, Type, Row, Col, 크기, 코드, XmlIndex under "Items", Idx, enc, 줄, X, Y, Width, Height).
     Private Function AttrRecordRead(Row As Integer) As FAttrRecord
         Dim faR As New FAttrRecord
         FAttrRecordClear(faR)
         With sprAttribute.ActiveSheet
             faR.AttrName = Trim(.GetText(Row, 0)) : faR.Type = Trim(.GetText(Row, 1)) : faR.Row = Val(.GetText(Row, 2)) : faR.Col = Val(.GetText(Row, 3))
-            faR.Size = Val(.GetText(Row, 4)) : faR.AttrCode = Trim(.GetText(Row, 5)) : faR.Items = .GetText(Row, 6) : faR.Idx = Trim(.GetText(Row, 7))
+            faR.Size = Val(.GetText(Row, 4)) : faR.AttrCode = Trim(.GetText(Row, 5)) : faR.XmlIndex = Val(.GetText(Row, 6)) : faR.Idx = Trim(.GetText(Row, 7))
             faR.Enc = Trim(.GetText(Row, 8)) : faR.MaxRows = Val(.GetText(Row, 9)) : faR.Xpoint = Trim(.GetText(Row, 10))
             faR.YPoint = Trim(.GetText(Row, 11)) : faR.Width = Trim(.GetText(Row, 12)) : faR.Height = Trim(.GetText(Row, 13))
         End With
