@@ -198,15 +198,15 @@ Partial Public Class Frm서식편집
             Dim cell As CheckBoxCellType = .Cells(R, C).CellType
             cell.Caption = frm.CaptionText
 
-            ' Codes 0 to 3 pick the text and picture layout. Any other value keeps the current
-            ' alignment.
+            ' Codes 0 to 3 are the dialog's list positions (TextBottomPictTop, TextLeftPictRight,
+            ' TextRightPictLeft, TextTopPictBottom). Any other value keeps the current alignment.
             Select Case frm.TextAlign
                 Case "0"
-                    cell.TextAlign = ButtonTextAlign.TextLeftPictureRight
-                Case "1"
-                    cell.TextAlign = ButtonTextAlign.TextRightPictureLeft
-                Case "2"
                     cell.TextAlign = ButtonTextAlign.TextBottomPictureTop
+                Case "1"
+                    cell.TextAlign = ButtonTextAlign.TextLeftPictureRight
+                Case "2"
+                    cell.TextAlign = ButtonTextAlign.TextRightPictureLeft
                 Case "3"
                     cell.TextAlign = ButtonTextAlign.TextTopPictureBottom
             End Select
