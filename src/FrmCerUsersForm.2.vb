@@ -29,7 +29,7 @@ Partial Public Class FrmCerUsersForm
         If Not (UCase(CerUserRecord.ID) = "ADMINISTRATOR" Or UCase(CerUserRecord.ID) = "@SUPER") Then
             If AdminCheck() <> "9" Then
                 Msg("관리자만 등록 할 수 있습니다.!!! 관리자에게 문의하세요.", MessageBoxButtons.OK, 1, "")
-                Me.Dispose()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
             End If
         End If
 
