@@ -191,7 +191,7 @@ Partial Public Class FrmCerUsersForm
                 ' skipped here and its permissions are kept.
                 If Not DataChk(ProMyung) Then
                     '권한이 있을경우 서식명칭 가지고 옴.
-                    Dim UsRecord2 = cls제증명.GetauthNewDelete(UsersID, "C")
+                    Dim UsRecord2 = If(cls제증명.GetauthNewDeleteList(UsersID, "C").Find(Function(m) m.ProCode = ProMyung), cls제증명.GetauthNewDelete(UsersID, "C"))
                     '삭제(Mark) cerauthuser에서
                     strQuery = " UPDATE ceruserauth SET "
                     ' ceruserauth is only marked deleted, but the matching authnew row below is
