@@ -90,7 +90,7 @@ Public Class cls제증명
             TableCreate(DbConnection, "", WSREC.DBDir, "jindanlist")   '제증명 발행대장에 조회내역이 있을 수 있기 때문
             F.bUsrR = tusrR
             F.Show()
-            F.Logauto = LoginLogInsert(CerUserRecord, "제증명발행대장")
+            F.Logauto = LoginLogInsert(tusrR, "제증명발행대장")
         End If
     End Sub
 
