@@ -128,7 +128,7 @@ Partial Public Class Frm서식편집
     Private Function AttrAddCatalog(ByRef faR As FAttrRecord) As Boolean
         Dim Row, Col As Integer, sRow As Integer : Dim IndexExist As Boolean
 
-        ' This overload always works on sheet 0 at its active cell, whatever sheet is active.
+        ' This always works on sheet 0 at its active cell, whatever sheet is active.
         With sprForm.Sheets(0)
             ' New cell type objects are made on every call, so changing MaxLength or items here
             ' cannot affect cells placed earlier.
