@@ -224,7 +224,7 @@ Public Class FrmSkcode
         Dim Ymd As String = Format(Date.Now, "yyyyMMdd")
 
         Dim NameLanguage As String = IIf(English, "engmyung", "kormyung")
-        Dim secondCodeList = GetSkCodeList(skTbl, skCode, NameLanguage)
+        Dim secondCodeList = GetSkCodeList(skTbl, Split(skCode, "|")(0), NameLanguage)
         ' Exactly two "|"-separated words must both match. Any other count matches the whole text
         ' as one term.
         Dim SearchWords = Split(skCode, "|", , CompareMethod.Binary)
