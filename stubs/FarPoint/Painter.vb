@@ -132,7 +132,7 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         ''' <summary>The border of a cell or span: each side of a span is the side of the cells along that edge (a border set
-        ''' over a range gives every cell its own sides), the diagonal is the anchor's.</summary>
+        ''' over a range gives every cell its own sides), else the anchor's side; the diagonal is the anchor's.</summary>
         Private Function SpanBorder(sh As SheetView, r As Integer, c As Integer, rc As Integer, cc As Integer) As FarPoint.Win.ComplexBorder
             Dim a = sh.GetData(r, c, False)?.Border
             If rc <= 1 AndAlso cc <= 1 Then Return a
@@ -141,7 +141,7 @@ Namespace FarPoint.Win.Spread
                                Dim s = sh.GetData(p.Y, p.X, False)?.Border
                                If s IsNot Nothing AndAlso pick(s) IsNot Nothing AndAlso Not pick(s).IsEmpty Then Return pick(s)
                            Next
-                           Return Nothing
+                           Return If(a Is Nothing, Nothing, pick(a))
                        End Function
             Dim rows = Enumerable.Range(r, rc), cols = Enumerable.Range(c, cc)
             Dim l = side(Function(x) x.Left, rows.Select(Function(i) New Point(c, i)))
