@@ -51,10 +51,10 @@ Public Class PrintTests
     End Sub
 
     ''' <summary>The print copy PrtSet makes of the screen's sheet, laid out for print by the program's Print.</summary>
-    Private Function PrintCopy(JuminAll As Boolean, Wonbon As Boolean, ByRef P As CertificateController.Print) As SheetView
+    Private Function PrintCopy(JuminAll As Boolean, Wonbon As Boolean, ByRef P As CertificateController.Print, Optional Diagonal As Boolean = False) As SheetView
         Dim Spread As New FpSpread
         Spread.Sheets.Add(F.sprForm.ActiveSheet.Clone)
-        P = New CertificateController.Print(Spread.Sheets(0), "0101", CertAttrRecord.Version, CertAttrRecord.Jumin, JuminAll, "", False, Wonbon, False)
+        P = New CertificateController.Print(Spread.Sheets(0), "0101", CertAttrRecord.Version, CertAttrRecord.Jumin, JuminAll, "", False, Wonbon, Diagonal)
         Return Spread.Sheets(0)
     End Function
 
@@ -151,7 +151,8 @@ Public Class PrintTests
     End Sub
 
     ' PrintOut: a text area longer than its lines (cfa_maxrows, one fewer for a PDF) prints on as many pages as it needs,
-    ' each its slice of the text with "Page : n" in the footer, as name_1.pdf, name_2.pdf … .
+    ' each its slice of the text with "Page : n" in the footer, as name_1.pdf, name_2.pdf …; with the option 출력시 빈
+    ' 상병소견 사선처리 the empty diagnosis cells of the pages after the first are struck through.
     <Fact>
     Public Sub ALongTextPrintsOnAsManyPagesAsItNeeds()
         My_EXECUTE(DbConnection, "UPDATE certificateformattr SET cfa_maxrows = 3 WHERE " & Treatment, WSREC.DBDir)
@@ -159,12 +160,15 @@ Public Class PrintTests
         Dim T = Cell(F.sprForm.ActiveSheet, "ta치료소견")
         F.sprForm.ActiveSheet.Cells(T.Row, T.Column).Value = String.Join(vbCrLf, {"a", "b", "c", "d", "e"})
         Dim P As CertificateController.Print = Nothing
-        Dim Copy = PrintCopy(True, True, P)
+        Dim Copy = PrintCopy(True, True, P, True)
+        Dim D = Cell(Copy, "ta상병명칭")
+        Assert.Null(Copy.Cells(D.Row, D.Column).Border?.DiagonalLine)
         Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "ralrito_print_" & Guid.NewGuid().ToString("N"))
         Try
             Assert.Equal(3, P.PrintOut(IO.Path.Combine(Dir, "cert.pdf")))
             Assert.Equal("e", Copy.Cells(T.Row, T.Column).Value)
             Assert.Equal("/r#Page : 3", Copy.PrintInfo.Footer)
+            Assert.True(Copy.Cells(D.Row, D.Column).Border.DiagonalDown)
             For n = 1 To 3
                 Dim Pdf = IO.Path.Combine(Dir, "cert_" & n & ".pdf")
                 Assert.True(IO.File.Exists(Pdf) AndAlso New IO.FileInfo(Pdf).Length > 0, Pdf)
