@@ -83,6 +83,21 @@ Public Class PrintTests
         Return PageFolders().Where(Function(d) IO.Directory.Exists(d)).SelectMany(Function(d) IO.Directory.GetFiles(d, "*.pdf")).ToList()
     End Function
 
+    ''' <summary>The pages there once CUPS has no job left (so a page an earlier test printed isn't taken for this one's).</summary>
+    Private Shared Function PagesWhenIdle() As List(Of String)
+        For i = 1 To 80
+            Dim Info As New ProcessStartInfo("lpstat", "-o") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+            Using P = Process.Start(Info)
+                Dim Jobs = P.StandardOutput.ReadToEnd()
+                P.WaitForExit()
+                If Jobs.Trim() = "" Then Exit For
+            End Using
+            Threading.Thread.Sleep(250)
+        Next
+        Threading.Thread.Sleep(500)
+        Return Pages()
+    End Function
+
     ''' <summary>The first PDF that appears beside the ones there before, once CUPS has written it whole (up to 20 s).</summary>
     Private Shared Function NewPage(Before As List(Of String)) As String
         For i = 1 To 80
@@ -107,7 +122,7 @@ Public Class PrintTests
     <Fact>
     Public Sub ACertificatePrintedFromTheMainScreenLandsAsAPage()
         OpenCertificate()
-        Dim Before = Pages()
+        Dim Before = PagesWhenIdle()
         Run("sBtnPrint_Click", F, EventArgs.Empty)
         Assert.NotEqual("", Scalar("SELECT cl_auto FROM certificatelist WHERE cl_auto > " & FirstAuto & " AND cl_chart = '00001234'"))
         Dim Page = NewPage(Before)
