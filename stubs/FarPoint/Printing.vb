@@ -65,7 +65,12 @@ Namespace FarPoint.Win.Spread
             _hdrW = sheet.RowHeader.TotalWidth
             If Not String.IsNullOrEmpty(_pi.Printer) Then Document.PrinterSettings.PrinterName = _pi.Printer
             Document.DocumentName = If(_pi.JobName <> "", _pi.JobName, sheet.SheetName)
-            Document.DefaultPageSettings.Landscape = _pi.Orientation = PrintOrientation.Landscape
+            If _pi.Orientation = PrintOrientation.Landscape Then
+                ' A landscape job goes out as a page of the paper turned (width and height swapped), not with the
+                ' print system's landscape option: CUPS turns the pages after the first of such a job a second time.
+                Dim paper = Document.DefaultPageSettings.PaperSize
+                Document.DefaultPageSettings.PaperSize = New PaperSize(paper.PaperName, paper.Height, paper.Width)
+            End If
             If _pi.Margin.Left > 0 OrElse _pi.Margin.Top > 0 OrElse _pi.Margin.Right > 0 OrElse _pi.Margin.Bottom > 0 Then
                 Document.DefaultPageSettings.Margins = New Margins(_pi.Margin.Left, If(_pi.Margin.Right > 0, _pi.Margin.Right, 50), If(_pi.Margin.Top > 0, _pi.Margin.Top, 50), If(_pi.Margin.Bottom > 0, _pi.Margin.Bottom, 50))
             Else
@@ -184,8 +189,6 @@ Namespace FarPoint.Win.Spread
             Dim a = Area(e)
             Dim px = Dpi / 100.0F
             Dim pb = e.PageBounds
-            ' Mono reports a landscape page with its portrait bounds: turn them so the whole page is drawn.
-            If e.PageSettings.Landscape AndAlso pb.Width < pb.Height Then pb = New Rectangle(pb.X, pb.Y, pb.Height, pb.Width)
             Using bmp As New Bitmap(CInt(pb.Width * px), CInt(pb.Height * px)), g = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
@@ -351,7 +354,6 @@ Namespace FarPoint.Win.Spread
 
         Public Overrides Function OnStartPage(document As PrintDocument, e As PrintPageEventArgs) As Graphics
             Dim pb = e.PageBounds
-            If e.PageSettings.Landscape AndAlso pb.Width < pb.Height Then pb = New Rectangle(0, 0, pb.Height, pb.Width)
             _size = New SizeF(pb.Width * 0.72F, pb.Height * 0.72F)
             _bmp = New Bitmap(CInt(pb.Width * Dpi / 100), CInt(pb.Height * Dpi / 100))
             _g = Graphics.FromImage(_bmp)
