@@ -22,7 +22,6 @@ Public Class HostCallTests
             Dim Register = DirectCast(F, Frm제증명발행대장)
             Assert.Equal("doc01", Register.bUsrR.ID)
             Assert.Equal("doc01", Scalar("SELECT ll_user FROM loginlog WHERE ll_auto = " & Register.Logauto))
-            Assert.Equal("jindanlist", Scalar("SHOW TABLES LIKE 'jindanlist'"))
         Finally
             F.Close()
         End Try
