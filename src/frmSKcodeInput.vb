@@ -178,8 +178,8 @@ Public Class frmSKcodeInput
         ' between codes are skipped.
         For i As Integer = 0 To SS.GetLastNonEmptyRow(NonEmptyItemFlag.Data)
             SkCode = SS.Cells(i, SS.Columns("코드").Index).Value
-            ' RichTextBox keeps LF line breaks, so the caller receives CRLF.
-            SkCodeMyung = Replace(RtbMyung.Text, vbLf, vbCrLf)
+            ' RichTextBox keeps LF line breaks on Windows and CRLF under Mono; the caller receives CRLF either way.
+            SkCodeMyung = Replace(Replace(RtbMyung.Text, vbCrLf, vbLf), vbLf, vbCrLf)
             If Not SkCode = "" AndAlso Not SkCodeMyung = "" Then
                 Public_Main.Change_SkData(SkCode, SkCodeMyung, i)
             ElseIf Not SkCode = "" AndAlso SkCodeMyung = "" Then
