@@ -1,0 +1,320 @@
+Imports FarPoint.Win.Spread
+Imports pelnodexControls
+
+''' <summary>
+''' The main screen's dialogs (jobs.md §2.2–§2.12): one job each, opened by the main screen's own handler on the 0101
+''' template of the try data (a modal one answered from a timer once it shows), then the rules they rest on. A test
+''' checks what the main screen reads back (cells, settings) or the rows the dialog stored; rows it adds are removed.
+''' </summary>
+Public Class DialogTests
+    Implements IDisposable
+
+    ' A member made for the rights tests, and a version no template has, under which the 0101 layout is lent to forms
+    ' the try data has no template of (the dialogs of 0301, 0302, 0956 write fields 0101 lacks).
+    Const TestUser = "dlgtest", LentVersion = "19000101"
+    ReadOnly Said As New List(Of String)
+    Dim F As Frm제증명
+
+    Private Sub Open(Optional User As String = "ADMINISTRATOR")
+        F = InputHelperTests.Open0101(User)
+        MsgAnswer = Function(text, buttons, icon, caption)
+                        Said.Add(text)
+                        Return If(buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)
+                    End Function
+    End Sub
+
+    Sub Dispose() Implements IDisposable.Dispose
+        For Each W In Application.OpenForms.Cast(Of Form)().ToList()
+            W.Close()
+        Next
+        My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_version = '" & LentVersion & "'", WSREC.DBDir)
+        For Each T In {"member WHERE user_id", "ceruserauth WHERE cua_id", "authnew WHERE auth_user", "authlog WHERE auth_user"}
+            My_EXECUTE(DbConnection, $"DELETE FROM {T} = '{TestUser}'", WSREC.DBDir)
+        Next
+    End Sub
+
+    Private Shared Function Fire(Target As Object, Name As String, ParamArray Args As Object()) As Object
+        Return InputHelperTests.Fire(Target, Name, Args)
+    End Function
+
+    Private Function Cell(Code As String) As String
+        Return InputHelperTests.Cell(F, Code).Value & ""
+    End Function
+
+    Private Shared Function At(Row As Integer, Optional Button As MouseButtons = MouseButtons.Left, Optional Header As Boolean = False) As CellClickEventArgs
+        Return New CellClickEventArgs(Nothing, Row, 0, 0, 0, Button, Header, False)
+    End Function
+
+    ''' <summary>Runs the opener (its ShowDialog blocks); once the dialog of the type shows, does the work on it from a
+    ''' timer of the UI thread and closes it if still open. What the work throws is thrown after the opener returns.</summary>
+    Private Shared Sub WithDialog(Of T As Form)(Opener As Action, Work As Action(Of T))
+        Dim Failure As Exception = Nothing, Seen As Boolean
+        Dim Tick As New Timer With {.Interval = 50}
+        AddHandler Tick.Tick, Sub()
+                                  Dim W = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                  If W Is Nothing Then Return
+                                  Tick.Stop()
+                                  Seen = True
+                                  Try
+                                      Work(W)
+                                  Catch ex As Exception
+                                      Failure = ex
+                                  End Try
+                                  If Not W.IsDisposed AndAlso W.Visible Then W.Close()
+                              End Sub
+        Tick.Start()
+        Try
+            Opener()
+        Finally
+            Tick.Dispose()
+        End Try
+        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
+        Assert.True(Seen, GetType(T).Name & " was not shown")
+    End Sub
+
+    ''' <summary>Lends the open 0101 layout to another form code: its fields and the extra ones ("code" at row 31,
+    ''' columns 2, 6, 10, …) are registered under that code, and the screen works as that form.</summary>
+    Private Sub AsForm(Form As String, ParamArray Extra As String())
+        My_EXECUTE(DbConnection, $"INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_attrcode, cfa_type, cfa_row, cfa_col, cfa_index) " &
+                   $"SELECT '{Form}', '{LentVersion}', cfa_seq, cfa_attrcode, cfa_type, cfa_row, cfa_col, cfa_index FROM certificateformattr " &
+                   $"WHERE cfa_form = '0101' AND cfa_version = '{CertAttrRecord.Version}'", WSREC.DBDir)
+        For i = 0 To Extra.Length - 1
+            My_EXECUTE(DbConnection, $"INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_attrcode, cfa_type, cfa_row, cfa_col) " &
+                       $"VALUES ('{Form}', '{LentVersion}', {100 + i}, '{Extra(i)}', 'TEXT', 31, {2 + 4 * i})", WSREC.DBDir)
+        Next
+        CertAttrRecord.Form = Form
+        CertAttrRecord.Version = LentVersion
+    End Sub
+
+    Private Function Rows(Sql As String) As List(Of String)
+        Return My_SELECT(DbConnection, Sql, WSREC.DBDir).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
+    End Function
+
+    Private Sub AddTestUser()
+        My_EXECUTE(DbConnection, $"INSERT INTO member (user_id, user_name, user_part, user_jungji) VALUES ('{TestUser}', '시험사용자', '1', '99991231')", WSREC.DBDir)
+    End Sub
+
+    ' ---- the jobs ----
+
+    ' U2 + U3 + U4 + U6 (사용자별서식관리): the admin loads a user by ID, adds 진단서 from the form list (all rights
+    ' ticked), takes the delete right away and saves: the rights row, its mirror in authnew and an 'A' log are stored.
+    <Fact>
+    Public Sub UserRightsAreGrantedAndSaved()
+        AddTestUser()
+        Open()
+        WithDialog(Of FrmCerUsersForm)(Sub() Fire(F, "CerUserFormLoad"),
+            Sub(W)
+                W.txtUsID.Text = TestUser
+                Fire(W, "txtUsID_KeyDown", W.txtUsID, New KeyEventArgs(Keys.Enter))
+                Assert.Equal("시험사용자", W.txtUsName.Text)
+                W.tabUser.SelectedTabIndex = 2
+                Dim Forms = W.sprForms.ActiveSheet
+                Forms.SetActiveCell(ColumnValues(Forms, 2).IndexOf("0101"), 1)
+                Fire(W, "sprForms_CellDoubleClick", W.sprForms, At(Forms.ActiveRowIndex))
+                Dim List = W.sprList.ActiveSheet
+                Assert.Equal({"0101"}, ColumnValues(List, 1))
+                List.Cells(0, 5).Value = False
+                Fire(W, "sprList_ButtonClicked", W.sprList, New EditorNotifyEventArgs(Nothing, Nothing, 0, 5))
+                Fire(W, "cmdSave_Click", W.cmdSave, EventArgs.Empty)
+            End Sub)
+        Assert.Equal({"0101|진단서|0|1|1|0|1|0"}, Rows($"SELECT CONCAT_WS('|', cua_form, cua_formname, cua_auth, cua_read, cua_insert, cua_delete, cua_print, cua_dc) FROM ceruserauth WHERE cua_id = '{TestUser}'"))
+        Assert.Equal({"1|0101|C|0|1|1|0|0|1"}, Rows($"SELECT CONCAT_WS('|', auth_index, auth_procode, auth_gubun, auth_auth, auth_select, auth_insert, auth_update, auth_delete, auth_print) FROM authnew WHERE auth_user = '{TestUser}'"))
+        Assert.Equal({"0101|A"}, Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))
+    End Sub
+
+    ' P1 + P2 (서식별출력설정): unticking 주민번호 for 0101 and saving stores the unticked code in baselist, and the main
+    ' screen, reading the settings again once the dialog closes, leaves 0101's resident number out.
+    <Fact>
+    Public Sub PrintOptionsPerFormAreSaved()
+        Open()
+        Dim Kept = My_SELECT(DbConnection, "SELECT * FROM baselist WHERE bl_gubun = 'JJM' AND bl_code IN ('wonbonset', 'juminset', 'hosjikset')", WSREC.DBDir)
+        Try
+            WithDialog(Of FrmCertPrintSet)(Sub() Fire(F, "CertPrintSetLoad"),
+                Sub(W)
+                    With W.sprList.Sheets(0)
+                        Dim Row = ColumnValues(W.sprList.Sheets(0), .Columns("서식코드").Index).IndexOf("0101")
+                        Assert.True(CBool(.Cells(Row, .Columns("주민번호").Index).Value))
+                        .Cells(Row, .Columns("주민번호").Index).Value = False
+                    End With
+                    Fire(W, "BtnSave_Click", W.BtnSave, EventArgs.Empty)
+                End Sub)
+            Assert.Contains("설정이 저장되었습니다.", Said)
+            Assert.Equal("0101", Scalar("SELECT bl_etc1 FROM baselist WHERE bl_gubun = 'JJM' AND bl_code = 'juminset'"))
+            Assert.Equal("0101", CerSetList.juminSetList)
+        Finally
+            My_EXECUTE(DbConnection, "DELETE FROM baselist WHERE bl_gubun = 'JJM' AND bl_code IN ('wonbonset', 'juminset', 'hosjikset')", WSREC.DBDir)
+            For Each R As DataRow In Kept.Rows
+                My_EXECUTE(DbConnection, "INSERT INTO baselist (bl_gubun, bl_code, bl_myung, bl_etc1, bl_etc2, bl_etc3, bl_etc4, bl_etc5) VALUES ('" &
+                           String.Join("', '", Enumerable.Range(0, 8).Select(Function(i) MySql.Data.MySqlClient.MySqlHelper.EscapeString(R(i) & ""))) & "')", WSREC.DBDir)
+            Next
+            Fire(F, "CertSettingLoad")
+        End Try
+    End Sub
+
+    ' 기본프린터설정: the installed printers are listed (the CUPS queue PDF); the one picked is kept as mainPrinterName.
+    <Fact>
+    Public Sub TheDefaultPrinterIsPickedAndKept()
+        Open()
+        Dim Settings As New My.MySettings
+        Dim Old = Settings.mainPrinterName
+        Settings.mainPrinterName = "" : Settings.Save()
+        Try
+            WithDialog(Of frm제증명설정)(Sub() Fire(F, "KibonPrintLoad"),
+                Sub(W)
+                    Assert.Contains("PDF", W.cmbPrinter.Items.Cast(Of Object)().Select(Function(x) CStr(x)))
+                    W.cmbPrinter.Text = "PDF"
+                    Fire(W, "btnSave_Click", W.btnSave, EventArgs.Empty)
+                End Sub)
+            Assert.Equal("PDF", New My.MySettings().mainPrinterName)
+        Finally
+            Settings = New My.MySettings
+            Settings.mainPrinterName = Old : Settings.Save()
+        End Try
+    End Sub
+
+    ' M26 (진단서 불러오기): an earlier diagnosis certificate of the patient, double-clicked in the list, is copied into
+    ' the open certificate: patient, diagnosis codes and names, findings.
+    <Fact>
+    Public Sub AnEarlierDiagnosisIsCopiedIn()
+        My_EXECUTE(DbConnection, "INSERT INTO certificatelist (cl_form, cl_num, cl_chart, cl_suname, cl_jumin, cl_ymd, cl_dc) VALUES ('0101', '2039555001', '00001234', '정하늘', '8503122048213', '20261203', '0')", WSREC.DBDir)
+        Dim Auto = Scalar("SELECT MAX(cl_auto) FROM certificatelist WHERE cl_num = '2039555001'")
+        Try
+            For Each A In {"lb차트번호|00001234", "tx유형|01", "tx수진자명|정하늘", "ta상병코드|I10" & vbCrLf & "E11.9", "ta상병명칭|본태성(원발성) 고혈압" & vbCrLf & "합병증을 동반하지 않은 2형 당뇨병", "ta치료소견|약물 치료 중", "co상병|1"}
+                Dim P = A.Split("|"c)
+                My_EXECUTE(DbConnection, $"INSERT INTO certificatelistattr (cla_clauto, cla_attrcode, cla_attrseq, cla_value, cla_dc) VALUES ({Auto}, '{P(0)}', '000', '{P(1)}', '0')", WSREC.DBDir)
+            Next
+            Open()
+            Dim Listed As String = ""
+            WithDialog(Of FrmJindanLoad)(Sub() Fire(F, "sBtnJindan_Click", F.sBtnJindan, EventArgs.Empty),
+                Sub(W)
+                    With W.SprList.Sheets(0)
+                        .SetActiveCell(ColumnValues(W.SprList.Sheets(0), .Columns("연번호").Index).IndexOf("2039-555001"), 0)
+                        Listed = .Cells(.ActiveRowIndex, .Columns("진단여부").Index).Value & ""
+                    End With
+                    Fire(W, "SprList_CellDoubleClick", W.SprList, At(W.SprList.Sheets(0).ActiveRowIndex))
+                End Sub)
+            Assert.Equal("임상적 추정", Listed)
+            Assert.Equal("정하늘", Cell("tx수진자명"))
+            Assert.Equal("I10" & vbCrLf & "E11.9", Cell("ta상병코드"))
+            Assert.Equal("본태성(원발성) 고혈압" & vbCrLf & "합병증을 동반하지 않은 2형 당뇨병", Cell("ta상병명칭"))
+            Assert.Equal("약물 치료 중", Cell("ta치료소견"))
+        Finally
+            My_EXECUTE(DbConnection, "DELETE FROM certificatelistattr WHERE cla_clauto = " & Auto, WSREC.DBDir)
+            My_EXECUTE(DbConnection, "DELETE FROM certificatelist WHERE cl_auto = " & Auto, WSREC.DBDir)
+        End Try
+    End Sub
+
+    ' M12 right-click: a right click on ta상병코드 opens the quick search; a code with two names lists both, and the
+    ' one double-clicked goes into the code and name cells.
+    <Fact>
+    Public Sub QuickSearchWritesThePickedCodeAndName()
+        Open()
+        Dim C = InputHelperTests.Cell(F, "ta상병코드")
+        Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Right, False, False))
+        Dim S = Application.OpenForms.OfType(Of FrmSkcode)().Single()
+        S.txtSkCode.Text = "j00"
+        Fire(S, "txtSkCode_KeyDown", S.txtSkCode, New KeyEventArgs(Keys.Enter))
+        Assert.Equal({"급성 비인두염[감기]", "감기"}, ColumnValues(S.sprSk.Sheets(0), 1))
+        Assert.Equal("", Cell("ta상병코드"))
+        S.sprSk.Sheets(0).SetActiveCell(1, 0)
+        Fire(S, "sprSk_CellDoubleClick", S.sprSk, At(1))
+        Assert.Equal("J00", Cell("ta상병코드"))
+        Assert.Equal("감기", Cell("ta상병명칭"))
+    End Sub
+
+    ' M12 Ctrl+F: the list editor opens with the sheet's codes; a code typed with Enter gets its name, and the save
+    ' writes both lists back.
+    <Fact>
+    Public Sub TheListEditorWritesCodesAndNamesBack()
+        Open()
+        Dim C = InputHelperTests.Cell(F, "ta상병코드")
+        C.Value = "J00"
+        InputHelperTests.Cell(F, "ta상병명칭").Value = "감기"
+        F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
+        WithDialog(Of frmSKcodeInput)(Sub() Fire(F, "sprForm_DialogKey", F.sprForm, New DialogKeyEventArgs(Keys.F Or Keys.Control)),
+            Sub(W)
+                Dim Sk = W.sprSkcode.Sheets(0)
+                Assert.Equal("J00", Sk.Cells(0, 0).Value & "")
+                Sk.Cells(1, 0).Value = "i10"
+                Sk.SetActiveCell(1, 0)
+                Fire(W, "sprSk_DialogKey", W.sprSkcode, New DialogKeyEventArgs(Keys.Enter))
+                Fire(W, "cmdSave_Click", W.cmdSave, EventArgs.Empty)
+            End Sub)
+        Assert.Equal("J00" & vbCrLf & "I10", Cell("ta상병코드"))
+        Assert.Equal("감기" & vbCrLf & "본태성(원발성) 고혈압", Cell("ta상병명칭"))
+    End Sub
+
+    ' M18 (label 전문의, forms 0956/0957): the doctor picked fills the specialist block: name, specialty, number, signature.
+    <Fact>
+    Public Sub TheSpecialistBlockIsFilled()
+        Open()
+        AsForm("0956", "tx전문의성명", "tx전문과목", "tx전문의번호", "txSpeDocSign")
+        WithDialog(Of FrmSurgeonLoad)(Sub() Fire(F, "SurgeonLoad"),
+            Sub(W)
+                W.cmbCode.SelectedIndex = W.cmbCode.Items.Cast(Of Object)().ToList().FindIndex(Function(x) (x & "").StartsWith("01 "))
+                Fire(W, "BtnSave_Click", W.BtnSave, EventArgs.Empty)
+            End Sub)
+        Assert.Equal({"김민수", "내과", "23456"}, {Cell("tx전문의성명"), Cell("tx전문과목"), Cell("tx전문의번호")})
+        Assert.NotNull(DirectCast(InputHelperTests.Cell(F, "txSpeDocSign").CellType, CellType.TextCellType).BackgroundImage)
+    End Sub
+
+    ' M17 (click on ta용도): the usage picked from the list (kt 42xx) goes into ta용도.
+    <Fact>
+    Public Sub TheUsagePickedGoesIntoItsCell()
+        Open()
+        Dim C = InputHelperTests.Cell(F, "ta용도")
+        WithDialog(Of FrmYongdo)(Sub() Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False)),
+            Sub(W)
+                W.LbYongdo.SelectedIndex = W.LbYongdo.Items.IndexOf("학교 제출용")
+                Fire(W, "LbYongdo_Click", W.LbYongdo, EventArgs.Empty)
+            End Sub)
+        Assert.Equal("학교 제출용", Cell("ta용도"))
+    End Sub
+
+    ' M13 (상병과거력): the history of a date range is listed, all rows ticked by the header, and 체크항목이동 moves them.
+    <Fact>
+    Public Sub TickedHistoryDiagnosesAreMoved()
+        Open()
+        InputHelperTests.LoadPatient(F, "00001234", "01", "정하늘")
+        Fire(F, "sBtnSkHis_Click", F.sBtnSkHis, EventArgs.Empty)
+        Dim H = Application.OpenForms.OfType(Of Frm병명과거력)().Single()
+        H.dtiSymd.Value = #12/1/2026# : H.dtiEymd.Value = #12/31/2026#
+        Fire(H, "BtnSearch_Click", H.BtnSearch, EventArgs.Empty)
+        Assert.Equal({"I10", "E11.9"}, ColumnValues(H.spr.ActiveSheet, H.spr.ActiveSheet.Columns("상병기호").Index).OrderByDescending(Function(x) x))
+        Fire(H, "spr_CellClick", H.spr, At(0, Header:=True))
+        H.BtnMove.PerformClick()
+        Assert.Equal({"E11.9", "I10"}, Cell("ta상병코드").Split({vbCrLf}, StringSplitOptions.None).OrderBy(Function(x) x))
+        Assert.Empty(Application.OpenForms.OfType(Of Frm병명과거력)())
+    End Sub
+
+    ' M22 (입원과거력, form 0301): the admission picked gives the admission and discharge date fields.
+    <Fact>
+    Public Sub ThePickedAdmissionGivesItsDates()
+        Open()
+        AsForm("0301", "dt입원일", "dt퇴원일")
+        InputHelperTests.LoadPatient(F, "00001235", "05", "최동현")
+        WithDialog(Of Frm입원과거력)(Sub() Fire(F, "sBtnIbHistory_Click", F.sBtnIbHistory, EventArgs.Empty),
+            Sub(W)
+                W.sprList.Sheets(0).SetActiveCell(0, 0)
+                Fire(W, "btnOk_Click", W.btnOk, EventArgs.Empty)
+            End Sub)
+        Assert.Equal({"2026-12-01", ""}, {Cell("dt입원일"), Cell("dt퇴원일")})
+    End Sub
+
+    ' M23 (통원조회, forms 0302/0303): the ticked visit dates (one a day) go into the findings with their count, and the
+    ' first and last into their date fields.
+    <Fact>
+    Public Sub TickedVisitDatesAreWritten()
+        Open()
+        AsForm("0302", "dt통원시작일", "dt통원종료일", "tx통원일수")
+        InputHelperTests.LoadPatient(F, "00001234", "01", "정하늘")
+        WithDialog(Of Frm통원내역조회)(Sub() Fire(F, "sBtnTongSeek_Click", F.sBtnTongSeek, EventArgs.Empty),
+            Sub(W)
+                Assert.Equal("2", W.txtChongilsu.Text)
+                Fire(W, "btnOk_Click", W.btnOk, EventArgs.Empty)
+            End Sub)
+        Assert.Equal("2026년 11월 05일, 12월 03일(총 2일)", Cell("ta치료소견"))
+        Assert.Equal({#11/5/2026#, #12/3/2026#}, {CDate(Cell("dt통원시작일")), CDate(Cell("dt통원종료일"))})
+        Assert.Equal("2", Cell("tx통원일수"))
+    End Sub
+End Class
