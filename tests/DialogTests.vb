@@ -317,4 +317,147 @@ Public Class DialogTests
         Assert.Equal({#11/5/2026#, #12/3/2026#}, {CDate(Cell("dt통원시작일")), CDate(Cell("dt통원종료일"))})
         Assert.Equal("2", Cell("tx통원일수"))
     End Sub
+
+    ' ---- the rules ----
+
+    ''' <summary>Opens 사용자별서식관리 as the settings menu does; True when the dialog stayed open (not refused).</summary>
+    Private Function RightsDialogStaysOpen() As Boolean
+        Dim Stayed As Boolean
+        Dim Tick As New Timer With {.Interval = 1500}
+        AddHandler Tick.Tick, Sub()
+                                  Tick.Stop()
+                                  For Each W In Application.OpenForms.OfType(Of FrmCerUsersForm)().ToList()
+                                      Stayed = True
+                                      W.Close()
+                                  Next
+                              End Sub
+        Tick.Start()
+        Fire(F, "CerUserFormLoad")
+        Tick.Dispose()
+        Return Stayed
+    End Function
+
+    ' 사용자별서식관리 is for ADMINISTRATOR and members of part 9 whose stop date has not passed; others are told so and
+    ' the dialog closes.
+    <Fact>
+    Public Sub TheRightsDialogIsForAdministratorsOnly()
+        Const Refused = "관리자만 등록 할 수 있습니다.!!! 관리자에게 문의하세요."
+        AddTestUser()
+        Open("clerk01")
+        Assert.False(RightsDialogStaysOpen())
+        Assert.Equal({Refused}, Said)
+        My_EXECUTE(DbConnection, $"UPDATE member SET user_part = '9' WHERE user_id = '{TestUser}'", WSREC.DBDir)
+        CerUserRecord.ID = TestUser
+        Assert.True(RightsDialogStaysOpen())
+        My_EXECUTE(DbConnection, $"UPDATE member SET user_jungji = '{Format(Today.AddDays(-1), "yyyyMMdd")}' WHERE user_id = '{TestUser}'", WSREC.DBDir)
+        Assert.False(RightsDialogStaysOpen())
+        Assert.Equal({Refused, Refused}, Said)
+    End Sub
+
+    ' U4 + U6 + U7: a form removed from the grid (Delete) is revoked by the save, and 삭제 revokes every form of the
+    ' user: each rights row is marked cua_dc = '1', its authnew row is deleted and a 'D' is logged.
+    <Fact>
+    Public Sub RevokedRightsAreMarkedUnmirroredAndLogged()
+        AddTestUser()
+        For Each Form In {"0101|진단서|1", "0201|진료확인서|2"}
+            Dim P = Form.Split("|"c)
+            My_EXECUTE(DbConnection, $"INSERT INTO ceruserauth (cua_form, cua_formname, cua_id, cua_seq, cua_auth, cua_read, cua_insert, cua_delete, cua_print, cua_dc) VALUES ('{P(0)}', '{P(1)}', '{TestUser}', {P(2)}, '0', '1', '0', '0', '1', '0')", WSREC.DBDir)
+            My_EXECUTE(DbConnection, $"INSERT INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_gubun, auth_proseq, auth_select, auth_print) VALUES ('1', '{TestUser}', '{P(0)}', '{P(1)}', 'C', {P(2)}, '1', '1')", WSREC.DBDir)
+        Next
+        Dim Revoked = Function() Rows($"SELECT CONCAT_WS('|', cua_form, cua_dc, (SELECT COUNT(*) FROM authnew WHERE auth_user = cua_id AND auth_procode = cua_form), " &
+                                      $"(SELECT GROUP_CONCAT(auth_gubun ORDER BY auth_date, auth_gubun) FROM authlog WHERE auth_user = cua_id AND auth_pro = cua_form)) FROM ceruserauth WHERE cua_id = '{TestUser}' ORDER BY cua_form")
+        Open()
+        WithDialog(Of FrmCerUsersForm)(Sub() Fire(F, "CerUserFormLoad"),
+            Sub(W)
+                Dim Load = Sub()
+                               W.txtUsID.Text = TestUser
+                               Fire(W, "txtUsID_KeyDown", W.txtUsID, New KeyEventArgs(Keys.Enter))
+                           End Sub
+                Load()
+                W.sprList.ActiveSheet.SetActiveCell(1, 0)
+                Fire(W, "sprList_KeyDown", W.sprList, New KeyEventArgs(Keys.Delete))
+                Fire(W, "cmdSave_Click", W.cmdSave, EventArgs.Empty)
+                Assert.Equal({"0101|0|1|A", "0201|1|0|D"}, Revoked())
+                Load()
+                Assert.Equal({"0101"}, ColumnValues(W.sprList.ActiveSheet, 1))
+                Fire(W, "cmdDelete_Click", W.cmdDelete, EventArgs.Empty)
+            End Sub)
+        Assert.Equal({"0101|1|0|A,D", "0201|1|0|D"}, Revoked())
+        Assert.Contains($"{TestUser}(시험사용자)의 서식을 삭제하시겠습니까?", Said)
+    End Sub
+
+    ' FrmSkcode's search (Enter): a code is found with or without its dot and in any case; a word lists the codes whose
+    ' names hold it, nothing written; two words "a|b" must both be in the name; no match says so.
+    <Fact>
+    Public Sub QuickSearchRules()
+        Open()
+        Dim S As New FrmSkcode(F, False)
+        S.Show()
+        S.ChkKeepState.Checked = True
+        Dim Search = Function(Text As String) As List(Of String)
+                         S.txtSkCode.Text = Text
+                         Fire(S, "txtSkCode_KeyDown", S.txtSkCode, New KeyEventArgs(Keys.Enter))
+                         Return ColumnValues(S.sprSk.Sheets(0), 0)
+                     End Function
+        Search("j06.9")
+        Assert.Equal({"J06.9", "상세불명의 급성 상기도감염"}, {Cell("ta상병코드"), Cell("ta상병명칭")})
+        Assert.Equal({"G44.2", "R51"}, Search("두통").OrderBy(Function(x) x))
+        Assert.Equal("J06.9", Cell("ta상병코드"))
+        Assert.Empty(Search("긴장|두통"))
+        Assert.Equal({"J06.9", "G44.2"}, Cell("ta상병코드").Split({vbCrLf}, StringSplitOptions.None))
+        Assert.Empty(Search("없는병명"))
+        Assert.Equal("검색된 데이터가 없습니다.", S.pnlSkCode.Text)
+    End Sub
+
+    ' frmSKcodeInput: a code picked in its search that is already listed (dot and case aside) is refused with a warning;
+    ' a new one is added with its name; a typed code that is not in the master is cleared.
+    <Fact>
+    Public Sub TheListEditorRefusesDuplicatesAndUnknownCodes()
+        Open()
+        Dim W As New frmSKcodeInput(F, False, New List(Of String) From {"J06.9"}, "상세불명의 급성 상기도감염")
+        W.Show()
+        Dim Pick = Sub(Code As String, Name As String) Fire(W, "UserSkSearch_CellDoubleClick", New UserSkSearch.skStruct With {.Code = Code, .KorMyung = Name})
+        Pick("j069", "상세불명의 급성 상기도감염")
+        Assert.Equal({"J06.9는 이미 등록하셨습니다."}, Said)
+        Pick("I10", "본태성(원발성) 고혈압")
+        Dim Sk = W.sprSkcode.Sheets(0)
+        Assert.Equal({"J06.9", "I10", ""}, ColumnValues(Sk, 0).Take(3))
+        Sk.Cells(2, 0).Value = "X999"
+        Sk.SetActiveCell(2, 0)
+        Fire(W, "sprSk_DialogKey", W.sprSkcode, New DialogKeyEventArgs(Keys.Enter))
+        Assert.Equal("", Sk.Cells(2, 0).Value & "")
+        Assert.Equal({"상세불명의 급성 상기도감염", "본태성(원발성) 고혈압"}, W.RtbMyung.Lines)
+    End Sub
+
+    ' Frm통원내역조회: with all visit types a day may have several rows, but the count is of days; unticking a day's rows
+    ' lowers it, and OK with no day ticked says so and writes nothing.
+    <Fact>
+    Public Sub VisitDaysAreCountedOnceAndOneIsNeeded()
+        Open()
+        InputHelperTests.LoadPatient(F, "00001234", "01", "정하늘")
+        Dim W As New Frm통원내역조회 With {.제증명 = F}
+        W.Show()
+        W.chkYuhyung.Checked = True
+        Dim Sheet = W.sprTongSeek.Sheets(0)
+        Assert.Equal({"2026-12-03", "2026-12-03", "2026-11-05", "2026-11-05"}, ColumnValues(Sheet, 1))
+        Assert.Equal("2", W.txtChongilsu.Text)
+        Sheet.Cells(0, 0).Value = False : Sheet.Cells(1, 0).Value = False
+        Fire(W, "sprTongSeek_ButtonClicked", W.sprTongSeek, New EditorNotifyEventArgs(Nothing, Nothing, 1, 0))
+        Assert.Equal("1", W.txtChongilsu.Text)
+        Fire(W, "전체선택해제ToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Fire(W, "btnOk_Click", W.btnOk, EventArgs.Empty)
+        Assert.Equal({"선택된 날짜가 없습니다."}, Said)
+        Assert.Equal("", Cell("ta치료소견"))
+    End Sub
+
+    ' 입원과거력 opens only on a patient with an admission; without one the screen says so.
+    <Fact>
+    Public Sub AdmissionHistoryNeedsAnAdmission()
+        Open()
+        AsForm("0301")
+        InputHelperTests.LoadPatient(F, "00001234", "01", "정하늘")
+        Fire(F, "sBtnIbHistory_Click", F.sBtnIbHistory, EventArgs.Empty)
+        Assert.Equal({"정하늘님의 입원내역이 존재하지 않습니다.!!!"}, Said)
+        Assert.Empty(Application.OpenForms.OfType(Of Frm입원과거력)())
+    End Sub
 End Class
