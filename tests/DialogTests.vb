@@ -122,6 +122,30 @@ Public Class DialogTests
         Assert.Equal({"0101|A"}, Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))
     End Sub
 
+    ' U1 + U5 + U6 (일괄추가): the registered users are listed; a member double-clicked on the batch tab joins the user
+    ' list, and the forms moved with 모두이동 are given to each listed user on save, with their mirror and log rows.
+    <Fact>
+    Public Sub RightsAreGivenToAListOfUsers()
+        AddTestUser()
+        Open()
+        WithDialog(Of FrmCerUsersForm)(Sub() Fire(F, "CerUserFormLoad"),
+            Sub(W)
+                Dim Ids = Function(S As SheetView) ColumnValues(S, S.Columns("아이디").Index)
+                Assert.Contains("clerk01", Ids(W.sprRUser.ActiveSheet))
+                Assert.DoesNotContain(TestUser, Ids(W.sprRUser.ActiveSheet))
+                W.tabList.SelectedTabIndex = 1
+                W.tabUser.SelectedTabIndex = 1
+                Fire(W, "sprSUser_CellDoubleClick", W.sprSUser, At(Ids(W.sprSUser.ActiveSheet).IndexOf(TestUser)))
+                Assert.Equal({TestUser}, ColumnValues(W.sprUserList.ActiveSheet, 0))
+                W.tabUser.SelectedTabIndex = 2
+                Fire(W, "모두이동_Click", Nothing, EventArgs.Empty)
+                Fire(W, "cmdSave_Click", W.cmdSave, EventArgs.Empty)
+            End Sub)
+        Assert.Equal({"0101|진단서|1|1|1|1|1|0"}, Rows($"SELECT CONCAT_WS('|', cua_form, cua_formname, cua_auth, cua_read, cua_insert, cua_delete, cua_print, cua_dc) FROM ceruserauth WHERE cua_id = '{TestUser}'"))
+        Assert.Equal({"1|0101|C|1|1|1|0|1|1"}, Rows($"SELECT CONCAT_WS('|', auth_index, auth_procode, auth_gubun, auth_auth, auth_select, auth_insert, auth_update, auth_delete, auth_print) FROM authnew WHERE auth_user = '{TestUser}'"))
+        Assert.Equal({"0101|A"}, Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))
+    End Sub
+
     ' P1 + P2 (서식별출력설정): unticking 주민번호 for 0101 and saving stores the unticked code in baselist, and the main
     ' screen, reading the settings again once the dialog closes, leaves 0101's resident number out.
     <Fact>
