@@ -763,15 +763,15 @@ Partial Public Class Frm서식편집
             RowIdx As Integer
 
         OneAttributeRecord = Nothing
-        RowIdx = 0
+        RowIdx = -1
 
-        ' lblRow holds the sprAttribute row being edited. Non-numeric text or 0 means nothing is
-        ' chosen and the click does nothing, so row 0 of sprAttribute can never be confirmed here.
+        ' lblRow holds the sprAttribute row being edited. Non-numeric text means nothing is
+        ' chosen and the click does nothing.
         If IsNumeric(lblRow.Text) Then
             RowIdx = lblRow.Text
         End If
 
-        If RowIdx <> 0 Then
+        If RowIdx <> -1 Then
             FAttrRecordClear(OneAttributeRecord)
             Dim PropertySheet As SheetView = sprProperty.ActiveSheet
             ' Column 1 of sprProperty holds values by fixed row: 0 name, 1 type, 2 code, 3 Row, 4
