@@ -36,6 +36,7 @@ Partial Public Class Frm서식편집
             ShapeJik.BackColor = Color.Gray
             ShapeJik.ShapeOutlineColor = Color.Black
             sprForm.ActiveSheet.AddShape(ShapeJik)
+            HospitalJikValueRead()
         End If
         sp = Nothing
     End Sub
