@@ -1,0 +1,68 @@
+Imports System.Drawing
+Imports FarPoint.Win.Spread
+
+''' <summary>The rules the editor's jobs rest on: the form code, what a save keeps and refuses, where a field may go.</summary>
+Public Class EditorRuleTests
+    Inherits EditorFixture
+
+    ' txtForm.Leave: a numeric code is padded to 4 digits for 제증명 and to 10 for 기타; a code with letters is kept.
+    <Fact>
+    Public Sub ANumericFormCodeIsPaddedForItsClass()
+        Dim Leave = Function(Code As String)
+                        E.txtForm.Text = Code
+                        Run("txtForm_Leave", E.txtForm, EventArgs.Empty)
+                        Return E.txtForm.Text
+                    End Function
+        Assert.Equal("0012", Leave("12"))
+        Assert.Equal("T8a", Leave("T8a"))
+        E.cmbLClass.SelectedIndex = 1
+        Assert.Equal("0000000012", Leave("12"))
+    End Sub
+
+    ' FormSave: no code or no name, no row; a second save of a version replaces its fields while the stop date and
+    ' the 자동배포 flag are stored.
+    <Fact>
+    Public Sub ASaveNeedsCodeAndNameAndReplacesItsVersion()
+        E.txtFormName.Text = "시험 서식"
+        Click("cmdSave_Click")
+        E.txtForm.Text = "T820"
+        Click("cmdSave_Click")
+        Assert.Equal({"서식코드를 입력하세요.!!", "서식명칭을 입력하세요.!!"}, Said)
+        Assert.Equal("0", CentralValue("SELECT COUNT(*) FROM certificateform WHERE cf_form = 'T820'"))
+        For Each Fields In {({"txT8시험", "tx의사성명"}), ({"txT8시험"})}
+            E.txtForm.Text = "T820" : E.txtFormName.Text = "시험 서식" : E.ApplyDatePicker.Value = #12/1/2026#
+            For i = 0 To Fields.Length - 1
+                Place(Fields(i), 3 + i, 2)
+            Next
+            E.ExpiryDatePicker.Value = #6/30/2027# : E.ChkJadongBaepo.Checked = True
+            Click("cmdSave_Click")
+        Next
+        Assert.Equal("20261201|20270630|1", CentralValue("SELECT GROUP_CONCAT(CONCAT_WS('|', cf_version, cf_jungji, cf_etc1)) FROM certificateform WHERE cf_form = 'T820'"))
+        Assert.Equal("txT8시험", CentralValue("SELECT GROUP_CONCAT(cfa_attrcode) FROM certificateformattr WHERE cfa_form = 'T820'"))
+    End Sub
+
+    ' AttrAddCatalog refuses a cell that holds something; AttrAdd (a formula) refuses a cell holding another field.
+    <Fact>
+    Public Sub AnOccupiedCellRefusesAField()
+        Place("txT8시험", 3, 2)
+        Place("tx의사성명", 3, 2)
+        Layout.SetActiveCell(3, 2)
+        Click("계산식등록_Click")
+        Ctl(Of TextBox)("txtFormula").Text = "1+1"
+        Click("btnFormulaAdd_Click")
+        Assert.Equal({"빈 셀이 아닙니다.!!!", "빈 셀이 아닙니다.!!!"}, Said)
+        Assert.Equal({"txT8시험"}, Placed())
+        Assert.Equal("txT8시험", Layout.Cells(3, 2).Tag)
+        Assert.Equal("", Layout.Cells(3, 2).Formula & "")
+    End Sub
+
+    ' CHECKONLY: the boxes of one field are numbered in their tags, 000 for the first.
+    <Fact>
+    Public Sub TheBoxesOfACheckFieldAreNumbered()
+        Place("ckT8동의", 3, 2)
+        Place("ckT8동의", 3, 4)
+        Place("ckT8동의", 3, 6)
+        Assert.Equal({"000ckT8동의", "001ckT8동의", "002ckT8동의"}, {Layout.Cells(3, 2).Tag, Layout.Cells(3, 4).Tag, Layout.Cells(3, 6).Tag})
+        Assert.Equal({"000", "001", "002"}, ColumnValues(Spr("sprAttribute").ActiveSheet, 7).Take(3))
+    End Sub
+End Class
