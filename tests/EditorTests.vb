@@ -103,17 +103,24 @@ Public MustInherit Class EditorFixture
         Run("sprAttr_CellDoubleClick", Spr("sprAttr"), Cell(r))
     End Sub
 
-    ''' <summary>Answers the next modal dialog (an input box, a file dialog) with Text and its accept button.</summary>
-    Protected Shared Sub Answer(Text As String)
+    ''' <summary>Runs Answer on the next modal dialog (an input box, a file dialog, the editor's own) once it shows.</summary>
+    Protected Shared Sub OnDialog(Answer As Action(Of Form))
         Dim T As New Timer With {.Interval = 100}
         AddHandler T.Tick, Sub()
                                Dim F = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
                                If F Is Nothing Then Return
                                T.Stop() : T.Dispose()
-                               Controls(F).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso DirectCast(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)).Text = Text
-                               DirectCast(F.AcceptButton, Button).PerformClick()
+                               Answer(F)
                            End Sub
         T.Start()
+    End Sub
+
+    ''' <summary>Answers the next input box or file dialog with Text and its accept button.</summary>
+    Protected Shared Sub Answer(Text As String)
+        OnDialog(Sub(F)
+                     Controls(F).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso DirectCast(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)).Text = Text
+                     DirectCast(F.AcceptButton, Button).PerformClick()
+                 End Sub)
     End Sub
 
     Private Shared Iterator Function Controls(Parent As Control) As IEnumerable(Of Control)
@@ -140,6 +147,14 @@ Public MustInherit Class EditorFixture
         Central("INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_attrcode, cfa_attrname, cfa_type, cfa_row, cfa_col, cfa_size, cfa_etc1) VALUES " &
                 $"('{Form}', '{Version}', 1, 'txT8시험', 'T8시험', 'TEXT', 4, 2, 30, ''), ('{Form}', '{Version}', 2, 'tx병원직인', '병원직인', 'TEXT', 6, 2, 10, '120,40,80,60')")
     End Sub
+
+    ''' <summary>A 4 x 4 picture file.</summary>
+    Protected Function Picture() As String
+        Using B As New Bitmap(4, 4)
+            B.Save(Temp & "T8.png", Imaging.ImageFormat.Png)
+        End Using
+        Return Temp & "T8.png"
+    End Function
 
     ''' <summary>Reloads the template list (the class combo's handler) and double-clicks the row of Form and Version.</summary>
     Protected Sub OpenFromList(Form As String, Version As String)
@@ -266,17 +281,41 @@ Public Class EditorTests
     ' S7: 이미지추가 (Stretch) puts the picture chosen in the file dialog in the cell; 이미지초기화 clears it.
     <Fact>
     Public Sub AnImageIsPutInACellAndCleared()
-        Using B As New Bitmap(4, 4)
-            B.Save(Temp & "T8.png", Drawing.Imaging.ImageFormat.Png)
-        End Using
         Layout.SetActiveCell(2, 2)
-        Answer(Temp & "T8.png")
+        Answer(Picture())
         Run("이미지추가_Click", E.이미지추가_Stretch, EventArgs.Empty)
         Assert.Equal(FarPoint.Win.RenderStyle.Stretch, DirectCast(Layout.Cells(2, 2).CellType, ImageCellType).Style)
         Assert.IsAssignableFrom(Of Image)(Layout.Cells(2, 2).Value)
         Click("이미지초기화_Click")
         Assert.Null(Layout.Cells(2, 2).Value)
         Assert.Null(Layout.Cells(2, 2).CellType)
+    End Sub
+
+    ' S7: a right click on a check box offers its items (not the image ones); 체크이미지변경 takes the picture chosen for
+    ' "checked", 체크박스캡션추가 the caption and its place typed in its dialog.
+    <Fact>
+    Public Sub ACheckBoxGetsItsPictureAndCaptionFromTheCellMenu()
+        Place("ckT8동의", 3, 2)
+        Run("sprForm_CellClick", Spr("sprForm"), Cell(3, 2, MouseButtons.Right))
+        E.ctmsSub.Close()
+        Assert.Equal("True|False", E.체크이미지변경.Available & "|" & E.이미지추가_Normal.Available)
+        OnDialog(Sub(F)
+                     Dim D = DirectCast(F, Frm체크이미지)
+                     Answer(Picture())
+                     D.GetType().GetMethod("picFalse_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(D, {D.picTrue, EventArgs.Empty})
+                     D.btnSave.PerformClick()
+                 End Sub)
+        Run("체크이미지변경_Click", E.체크이미지변경, EventArgs.Empty)
+        OnDialog(Sub(F)
+                     Dim D = DirectCast(F, Frm체크박스캡션내용추가)
+                     D.TxtCaption.Text = "동의함" : D.CbTextAlign.SelectedIndex = 1
+                     D.BtnCaptionSave.PerformClick()
+                 End Sub)
+        Run("체크박스캡션추가_Click", E.체크박스캡션추가, EventArgs.Empty)
+        Dim Box = DirectCast(Layout.Cells(3, 2).CellType, CheckBoxCellType)
+        Assert.Equal(New Size(4, 4), Box.Picture.True.Size)
+        Assert.Equal("동의함", Box.Caption)
+        Assert.Equal(FarPoint.Win.ButtonTextAlign.TextLeftPictureRight, Box.TextAlign)
     End Sub
 
     ' S8: placing the hospital seal shows its box; where the box is moved to is read into the field list.
