@@ -524,7 +524,7 @@ Partial Public Class Frm서식편집
                 Dim sw As StreamWriter = New StreamWriter(strPath)
 
                 bytBlob = rArea.Rows(0).Item("form_xml")
-                strFile = System.Text.Encoding.Default.GetString(bytBlob)
+                strFile = System.Text.Encoding.GetEncoding("ks_c_5601-1987").GetString(bytBlob)
 
                 sw.Write(strFile)
                 sw.Flush()
