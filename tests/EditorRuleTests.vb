@@ -65,4 +65,14 @@ Public Class EditorRuleTests
         Assert.Equal({"000ckT8동의", "001ckT8동의", "002ckT8동의"}, {Layout.Cells(3, 2).Tag, Layout.Cells(3, 4).Tag, Layout.Cells(3, 6).Tag})
         Assert.Equal({"000", "001", "002"}, ColumnValues(Spr("sprAttribute").ActiveSheet, 7).Take(3))
     End Sub
+    ' 행추가/열삭제: the placed fields follow the rows and columns inserted or removed before them.
+    <Fact>
+    Public Sub FieldsFollowInsertedAndRemovedRowsAndColumns()
+        Place("txT8시험", 3, 2)
+        Layout.SetActiveCell(1, 0)
+        Click("btRowAdd_Click")
+        Click("btColDel_Click")
+        Assert.Equal("txT8시험", Layout.Cells(4, 1).Tag)
+        Assert.Equal("4,1", Spr("sprAttribute").ActiveSheet.GetText(0, 2) & "," & Spr("sprAttribute").ActiveSheet.GetText(0, 3))
+    End Sub
 End Class

@@ -37,6 +37,7 @@ Public MustInherit Class EditorFixture
         Central("DELETE FROM certificateform WHERE cf_form LIKE 'T8%'")
         Central("DELETE FROM certificateformattr WHERE cfa_form LIKE 'T8%'")
         Central("DELETE FROM certificateattr WHERE ca_attrcode IN ('txT8시험', 'ckT8동의')")
+        My_EXECUTE(DbConnection, "DELETE FROM ilbanform WHERE form_code LIKE 'T8%'", WSREC.DBDir)
         For Each Folder In {Temp, Application.StartupPath & "/temp/"}  ' FormSave writes beside the running program
             For Each F In If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder, "*T8*"), {})
                 IO.File.Delete(F)
@@ -353,6 +354,21 @@ Public Class EditorTests
         S.Open(New IO.MemoryStream(System.Text.Encoding.UTF8.GetBytes(Xml)))
         Assert.Equal("txT8시험", S.Sheets(0).Cells(3, 2).Tag)
         Assert.Contains("T809", ColumnValues(Spr("sprFormList").Sheets(0), 1))
+    End Sub
+
+    ' S9 + S2 for 기타: a general form is saved in the hospital's ilbanform, listed and opened again with its Korean text.
+    <Fact>
+    Public Sub AGeneralFormIsSavedInTheHospitalAndOpensAgain()
+        E.cmbLClass.SelectedIndex = 1
+        E.txtForm.Text = "T811" : E.txtFormName.Text = "시험 일반서식" : E.cmbClass.SelectedIndex = 0
+        Layout.Cells(2, 3).Text = "일반 서식 제목"
+        Click("cmdSave_Click")
+        Assert.Equal("1", Scalar("SELECT COUNT(*) FROM ilbanform WHERE form_code = 'T811'"))
+        Run("cmbLClass_SelectedIndexChanged", E.cmbLClass, EventArgs.Empty)
+        Dim r = ColumnValues(Spr("sprFormList").Sheets(0), 1).IndexOf("T811")
+        Run("sprFormList_CellDoubleClick", Spr("sprFormList"), Cell(r))
+        Assert.Equal("일반 서식 제목", Layout.GetText(2, 3))
+        Assert.Equal("T811|시험 일반서식", E.txtForm.Text & "|" & E.txtFormName.Text)
     End Sub
 
     ' S10: 삭제 removes the template's version shown (form and fields); its other versions stay.
