@@ -178,6 +178,8 @@ Public Class EditorTests
         Dim Versions = Function(Sheet As Integer) Enumerable.Range(0, Spr("sprFormList").Sheets(Sheet).RowCount).
             Where(Function(r) Spr("sprFormList").Sheets(Sheet).GetText(r, 1) = "T801").Select(Function(r) Spr("sprFormList").Sheets(Sheet).GetText(r, 2)).ToList()
         Assert.Equal({"20261201", "20250101"}, Versions(0))
+        Dim L = Spr("sprFormList").Sheets(0), Row = ColumnValues(L, 1).IndexOf("T801")
+        Assert.Equal({False, True}, {L.Cells(Row, 0).ForeColor.ToArgb() = Color.Red.ToArgb(), L.Cells(Row + 1, 0).ForeColor.ToArgb() = Color.Red.ToArgb()})  ' stopped: red
         Run("sprFormList_SheetTabClick", Spr("sprFormList"), New SheetTabClickEventArgs(1))
         Assert.Equal({"20261201"}, Versions(1))
     End Sub
