@@ -13,10 +13,11 @@ Public MustInherit Class EditorFixture
 
     Protected ReadOnly Said As New List(Of String)
     Protected ReadOnly E As Frm서식편집
-    Protected ReadOnly Temp As String = BasePathTemp()
+    Protected ReadOnly Temp As String
 
     Sub New()
         Prepare()
+        Temp = BasePath & "/temp/" : IO.Directory.CreateDirectory(Temp)
         MsgAnswer = Function(text, buttons, icon, caption)
                         Said.Add(text)
                         Return If(buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)
@@ -36,7 +37,7 @@ Public MustInherit Class EditorFixture
     Private Sub CleanUp()
         Central("DELETE FROM certificateform WHERE cf_form LIKE 'T8%'")
         Central("DELETE FROM certificateformattr WHERE cfa_form LIKE 'T8%'")
-        Central("DELETE FROM certificateattr WHERE ca_attrcode IN ('txT8시험', 'ckT8동의')")
+        Central("DELETE FROM certificateattr WHERE ca_attrcode IN ('txT8시험', 'ckT8동의', 'txT8추가')")
         My_EXECUTE(DbConnection, "DELETE FROM ilbanform WHERE form_code LIKE 'T8%'", WSREC.DBDir)
         For Each Folder In {Temp, Application.StartupPath & "/temp/"}  ' FormSave writes beside the running program
             For Each F In If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder, "*T8*"), {})
@@ -44,12 +45,6 @@ Public MustInherit Class EditorFixture
             Next
         Next
     End Sub
-
-    Private Shared Function BasePathTemp() As String
-        Prepare()
-        IO.Directory.CreateDirectory(BasePath & "/temp")
-        Return BasePath & "/temp/"
-    End Function
 
     Protected Shared Sub Central(Sql As String)
         My_EXECUTE(DbConnection, Sql, "certification")
@@ -166,7 +161,7 @@ Public MustInherit Class EditorFixture
     End Sub
 End Class
 
-''' <summary>The editor's jobs (jobs.md §2.15 S1–S12), one test a job.</summary>
+''' <summary>The editor's jobs (jobs.md §2.15 S1–S13; print and preview are left to the printing tests), one test a job.</summary>
 Public Class EditorTests
     Inherits EditorFixture
 
@@ -382,5 +377,32 @@ Public Class EditorTests
         Click("cmdDelete_Click")
         Assert.Equal("20250101", CentralValue("SELECT GROUP_CONCAT(cf_version) FROM certificateform WHERE cf_form = 'T810'"))
         Assert.Equal("20250101", CentralValue("SELECT GROUP_CONCAT(DISTINCT cfa_version) FROM certificateformattr WHERE cfa_form = 'T810'"))
+    End Sub
+    ' S11: 기초 > Attribute 등록 opens the registration dialog (tested in MissingFormTests); what it registered is in the
+    ' catalog once it closes.
+    <Fact>
+    Public Sub TheCatalogIsReloadedAfterTheRegistrationDialog()
+        Dim Shown As Form = Nothing
+        OnDialog(Sub(F)
+                     Shown = F
+                     Central("INSERT INTO certificateattr (ca_attrcode, ca_attrname, ca_type, ca_length) VALUES ('txT8추가', 'T8추가', 'TEXT', 10)")
+                     F.Close()
+                 End Sub)
+        Click("cmdCRAttribute등록_Click")
+        Assert.IsType(Of FrmAttribute등록)(Shown)
+        Assert.Contains("txT8추가", ColumnValues(Spr("sprAttr").ActiveSheet, 1))
+    End Sub
+
+    ' S13: 취소 empties the editor (layout, fields, code); 종료 closes it.
+    <Fact>
+    Public Sub CancelEmptiesTheEditorAndExitClosesIt()
+        E.txtForm.Text = "T813"
+        Place("txT8시험", 3, 2)
+        Click("cmdCancel_Click")
+        Assert.Equal("", E.txtForm.Text)
+        Assert.Empty(Placed())
+        Assert.Null(Layout.Cells(3, 2).Tag)
+        Click("cmdExit_Click")
+        Assert.True(E.IsDisposed)
     End Sub
 End Class
