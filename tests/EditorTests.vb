@@ -54,8 +54,7 @@ Public MustInherit Class EditorFixture
         Return Scalar(Sql, "certification")
     End Function
 
-    ''' <summary>Calls a handler or routine of the editor by name, as its control would.</summary>
-    Protected Function Run(Name As String, ParamArray Args() As Object) As Object
+    Protected Function Run(Name As String, ParamArray Args() As Object) As Object  ' a handler of the editor, as its control calls it
         Try
             Return E.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(E, Args)
         Catch ex As TargetInvocationException
@@ -67,8 +66,7 @@ Public MustInherit Class EditorFixture
         Run(Name, E, EventArgs.Empty)
     End Sub
 
-    ''' <summary>A private control of the editor.</summary>
-    Protected Function Ctl(Of T)(Name As String) As T
+    Protected Function Ctl(Of T)(Name As String) As T  ' a private control of the editor
         Return DirectCast(E.GetType().GetProperty(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(E), T)
     End Function
 
@@ -86,13 +84,11 @@ Public MustInherit Class EditorFixture
         End Get
     End Property
 
-    ''' <summary>The attribute codes of the placed-fields grid (sprAttribute), top to bottom, without empty rows.</summary>
-    Protected Function Placed() As List(Of String)
+    Protected Function Placed() As List(Of String)  ' the codes in the placed-fields grid
         Return ColumnValues(Spr("sprAttribute").ActiveSheet, 5).Where(Function(v) v <> "").ToList()
     End Function
 
-    ''' <summary>Double-clicks a field of the catalog (sprAttr) with the layout's active cell at Row, Col.</summary>
-    Protected Sub Place(Code As String, Row As Integer, Col As Integer)
+    Protected Sub Place(Code As String, Row As Integer, Col As Integer)  ' double-clicks a catalog field at that active cell
         Layout.SetActiveCell(Row, Col)
         Dim r = ColumnValues(Spr("sprAttr").ActiveSheet, 1).IndexOf(Code)
         Assert.True(r >= 0, Code & " not in the catalog")
@@ -144,8 +140,7 @@ Public MustInherit Class EditorFixture
                 $"('{Form}', '{Version}', 1, 'txT8시험', 'T8시험', 'TEXT', 4, 2, 30, ''), ('{Form}', '{Version}', 2, 'tx병원직인', '병원직인', 'TEXT', 6, 2, 10, '120,40,80,60')")
     End Sub
 
-    ''' <summary>A 4 x 4 picture file.</summary>
-    Protected Function Picture() As String
+    Protected Function Picture() As String  ' a 4 x 4 picture file
         Using B As New Bitmap(4, 4)
             B.Save(Temp & "T8.png", Imaging.ImageFormat.Png)
         End Using
@@ -170,8 +165,8 @@ Public Class EditorTests
     Public Sub TheListShowsTheVersionsAndTheDistributedTab()
         Central("INSERT INTO certificateform (cf_form, cf_version, cf_formname, cf_jungji) VALUES ('T801', '20250101', '시험서', '20251231'), ('T801', '20261201', '시험서', '99991231')")
         Run("cmbLClass_SelectedIndexChanged", E.cmbLClass, EventArgs.Empty)
-        Dim Versions = Function(Sheet As Integer) Enumerable.Range(0, Spr("sprFormList").Sheets(Sheet).RowCount).
-            Where(Function(r) Spr("sprFormList").Sheets(Sheet).GetText(r, 1) = "T801").Select(Function(r) Spr("sprFormList").Sheets(Sheet).GetText(r, 2)).ToList()
+        Dim Versions = Function(Sheet As Integer) Enumerable.Range(0, Spr("sprFormList").Sheets(Sheet).RowCount).Where(Function(r) Spr("sprFormList").Sheets(Sheet).GetText(r, 1) = "T801").
+            Select(Function(r) Spr("sprFormList").Sheets(Sheet).GetText(r, 2))
         Assert.Equal({"20261201", "20250101"}, Versions(0))
         Dim L = Spr("sprFormList").Sheets(0), Row = ColumnValues(L, 1).IndexOf("T801")
         Assert.Equal({False, True}, {L.Cells(Row, 0).ForeColor.ToArgb() = Color.Red.ToArgb(), L.Cells(Row + 1, 0).ForeColor.ToArgb() = Color.Red.ToArgb()})  ' stopped: red
@@ -361,9 +356,7 @@ Public Class EditorTests
         Layout.Cells(2, 3).Text = "일반 서식 제목"
         Click("cmdSave_Click")
         Assert.Equal("1", Scalar("SELECT COUNT(*) FROM ilbanform WHERE form_code = 'T811'"))
-        Run("cmbLClass_SelectedIndexChanged", E.cmbLClass, EventArgs.Empty)
-        Dim r = ColumnValues(Spr("sprFormList").Sheets(0), 1).IndexOf("T811")
-        Run("sprFormList_CellDoubleClick", Spr("sprFormList"), Cell(r))
+        OpenFromList("T811", "")  ' the list of 기타 forms has no version
         Assert.Equal("일반 서식 제목", Layout.GetText(2, 3))
         Assert.Equal("T811|시험 일반서식", E.txtForm.Text & "|" & E.txtFormName.Text)
     End Sub
