@@ -837,6 +837,7 @@ Partial Public Class Frm서식편집
                     .ClearRange(0, 0, .RowCount, .ColumnCount, True)
                 End If
             End With
+            lblRow.Text = ""  ' no field chosen now: another 적용 must not write the emptied grid's zeros over this one
         End If
     End Sub
 
