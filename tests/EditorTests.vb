@@ -253,6 +253,8 @@ Public Class EditorTests
         Click("cmdSummit_Click")
         Assert.Equal("12", Spr("sprAttribute").ActiveSheet.GetText(0, 4))
         Assert.Equal(12, DirectCast(Layout.Cells(3, 2).CellType, TextCellType).MaxLength)
+        Click("cmdSummit_Click")  ' again, with the property grid emptied: nothing changes
+        Assert.Equal("3,2,12", String.Join(",", Enumerable.Range(2, 3).Select(Function(c) Spr("sprAttribute").ActiveSheet.GetText(0, c))))
     End Sub
 
     ' S6: 계산식등록, a click on a cell for its reference, a function from the list, 입력: the cell gets the formula.
