@@ -763,15 +763,15 @@ Partial Public Class Frm서식편집
             RowIdx As Integer
 
         OneAttributeRecord = Nothing
-        RowIdx = 0
+        RowIdx = -1
 
-        ' lblRow holds the sprAttribute row being edited. Non-numeric text or 0 means nothing is
-        ' chosen and the click does nothing, so row 0 of sprAttribute can never be confirmed here.
+        ' lblRow holds the sprAttribute row being edited. Non-numeric text means nothing is
+        ' chosen and the click does nothing.
         If IsNumeric(lblRow.Text) Then
             RowIdx = lblRow.Text
         End If
 
-        If RowIdx <> 0 Then
+        If RowIdx <> -1 Then
             FAttrRecordClear(OneAttributeRecord)
             Dim PropertySheet As SheetView = sprProperty.ActiveSheet
             ' Column 1 of sprProperty holds values by fixed row: 0 name, 1 type, 2 code, 3 Row, 4
@@ -837,6 +837,7 @@ Partial Public Class Frm서식편집
                     .ClearRange(0, 0, .RowCount, .ColumnCount, True)
                 End If
             End With
+            lblRow.Text = ""  ' no field chosen now: another 적용 must not write the emptied grid's zeros over this one
         End If
     End Sub
 
