@@ -53,7 +53,7 @@ Public Class frmSKcodeInput
         End If
     End Sub
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
@@ -166,27 +166,27 @@ Public Class frmSKcodeInput
         ' With no codes, the caller gets index 0 and an empty code.
         If SS.GetLastNonEmptyRow(NonEmptyItemFlag.Data) < 0 And RtbMyung.Text = "" Then
             Public_Main.Change_SkData("", "", 0)
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
         If SS.GetLastNonEmptyRow(NonEmptyItemFlag.Data) < 0 And Not RtbMyung.Text = "" Then
             Public_Main.Change_SkData("", RtbMyung.Text, 0)
-            Dispose()
+            Close()
             Exit Sub
         End If
         ' Each code row is sent with its sheet row index and the whole name text. Blank rows
         ' between codes are skipped.
         For i As Integer = 0 To SS.GetLastNonEmptyRow(NonEmptyItemFlag.Data)
             SkCode = SS.Cells(i, SS.Columns("코드").Index).Value
-            ' RichTextBox keeps LF line breaks, so the caller receives CRLF.
-            SkCodeMyung = Replace(RtbMyung.Text, vbLf, vbCrLf)
+            ' RichTextBox keeps LF line breaks on Windows and CRLF under Mono; the caller receives CRLF either way.
+            SkCodeMyung = Replace(Replace(RtbMyung.Text, vbCrLf, vbLf), vbLf, vbCrLf)
             If Not SkCode = "" AndAlso Not SkCodeMyung = "" Then
                 Public_Main.Change_SkData(SkCode, SkCodeMyung, i)
             ElseIf Not SkCode = "" AndAlso SkCodeMyung = "" Then
                 Public_Main.Change_SkData(SkCode, "", i)
             End If
         Next
-        Me.Dispose()
+        Me.Close()
         SS = Nothing
     End Sub
 

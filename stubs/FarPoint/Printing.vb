@@ -15,6 +15,12 @@ Namespace FarPoint.Win.Spread
             Dim job As New SheetPrintJob(sh)
             If sh.PrintInfo.Preview Then
                 Using dlg As New PrintPreviewDialog With {.Document = job.Document, .Width = 900, .Height = 800}
+                    ' Mono's preview toolbar (a ToolBar; .NET's is a ToolStrip) leaves its print button undone: print from it.
+                    For Each tb In dlg.Controls.OfType(Of ToolBar)()
+                        AddHandler tb.ButtonClick, Sub(s, ev)
+                                                       If tb.Buttons.IndexOf(ev.Button) = 0 Then job.Print() : dlg.Close()
+                                                   End Sub
+                    Next
                     dlg.ShowDialog(FindForm())
                 End Using
             Else
@@ -42,15 +48,29 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly _geo As SheetGeometry
         Private _pages As List(Of Rectangle) ' X=first col, Width=col count, Y=first row, Height=row count
         Private _scale As Single
+        Private ReadOnly _hdrH, _hdrW As Single ' the visible column header's height and row header's width, sheet pixels
         Private _pageIndex, _first, _last As Integer
         Public ReadOnly Document As New PrintDocument
 
         Public Sub New(sheet As SheetView)
             _sheet = sheet : _pi = sheet.PrintInfo
             _geo = New SheetGeometry(sheet, 1)
+            ' Headers shown on the sheet print on every page (above and left of the cells).
+            If sheet.ColumnHeader.Visible Then
+                Dim hs = sheet.ColumnHeader.HeaderSheet
+                For r = 0 To hs.RowCount - 1
+                    If hs.RowData(r).Visible Then _hdrH += hs.GetRowHeight(r)
+                Next
+            End If
+            _hdrW = sheet.RowHeader.TotalWidth
             If Not String.IsNullOrEmpty(_pi.Printer) Then Document.PrinterSettings.PrinterName = _pi.Printer
             Document.DocumentName = If(_pi.JobName <> "", _pi.JobName, sheet.SheetName)
-            Document.DefaultPageSettings.Landscape = _pi.Orientation = PrintOrientation.Landscape
+            If _pi.Orientation = PrintOrientation.Landscape Then
+                ' A landscape job goes out as a page of the paper turned (width and height swapped), not with the
+                ' print system's landscape option: CUPS turns the pages after the first of such a job a second time.
+                Dim paper = Document.DefaultPageSettings.PaperSize
+                Document.DefaultPageSettings.PaperSize = New PaperSize(paper.PaperName, paper.Height, paper.Width)
+            End If
             If _pi.Margin.Left > 0 OrElse _pi.Margin.Top > 0 OrElse _pi.Margin.Right > 0 OrElse _pi.Margin.Bottom > 0 Then
                 Document.DefaultPageSettings.Margins = New Margins(_pi.Margin.Left, If(_pi.Margin.Right > 0, _pi.Margin.Right, 50), If(_pi.Margin.Top > 0, _pi.Margin.Top, 50), If(_pi.Margin.Bottom > 0, _pi.Margin.Bottom, 50))
             Else
@@ -60,28 +80,15 @@ Namespace FarPoint.Win.Spread
             AddHandler Document.PrintPage, AddressOf PrintPage
         End Sub
 
-        ''' <summary>Prints; with PrintToPdf the pages go to PdfFileName (PostScript from the print system, turned into PDF).</summary>
+        ''' <summary>Prints; with PrintToPdf the pages go to PdfFileName only (Mono prints a print-to-file job on the printer
+        ''' as well, so the pages are drawn by a controller of this job's own that writes the PDF).</summary>
         Public Sub Print()
             If _pi.PrintToPdf AndAlso Not String.IsNullOrEmpty(_pi.PdfFileName) Then
-                Dim ps = Path.Combine(Path.GetTempPath(), "fpspread_" & Guid.NewGuid().ToString("N") & ".ps")
-                Document.PrinterSettings.PrintToFile = True
-                Document.PrinterSettings.PrintFileName = ps
-                Document.PrintController = New StandardPrintController()
-                Document.Print()
-                Try
-                    Dim dir = Path.GetDirectoryName(Path.GetFullPath(_pi.PdfFileName))
-                    If dir <> "" Then Directory.CreateDirectory(dir)
-                    Using p = Process.Start(New ProcessStartInfo("ps2pdf", """" & ps & """ """ & Path.GetFullPath(_pi.PdfFileName) & """") With {.UseShellExecute = False, .CreateNoWindow = True})
-                        p.WaitForExit(60000)
-                    End Using
-                Catch ex As Exception
-                    File.Copy(ps, _pi.PdfFileName, True)
-                End Try
-                Try : File.Delete(ps) : Catch : End Try
+                Document.PrintController = New PdfPrintController(Path.GetFullPath(_pi.PdfFileName))
             Else
                 Document.PrintController = New StandardPrintController()
-                Document.Print()
             End If
+            Document.Print()
         End Sub
 
         Private Function Area(e As PrintPageEventArgs) As RectangleF
@@ -142,8 +149,8 @@ Namespace FarPoint.Win.Spread
                     Dim s = rule.StartFactor
                     Do
                         Dim kk = k0 * s
-                        Dim rp = Split(_geo.RowTop, lastR, a.Height / kk, rowBreak)
-                        Dim cp = Split(_geo.ColLeft, lastC, a.Width / kk, Function(c) False)
+                        Dim rp = Split(_geo.RowTop, lastR, a.Height / kk - _hdrH, rowBreak)
+                        Dim cp = Split(_geo.ColLeft, lastC, a.Width / kk - _hdrW, Function(c) False)
                         Dim breaks = Enumerable.Range(1, Math.Max(0, lastR - 1)).Count(Function(r) _sheet.RowList(r).PageBreak)
                         scale = s
                         If cp.Count <= Math.Max(1, _pi.SmartPrintPagesWide) AndAlso rp.Count <= Math.Max(1, _pi.SmartPrintPagesTall) + breaks Then Exit For
@@ -153,8 +160,8 @@ Namespace FarPoint.Win.Spread
                 Next
             End If
             _scale = k0 * scale
-            Dim rows = Split(_geo.RowTop, lastR, a.Height / _scale, rowBreak)
-            Dim cols = Split(_geo.ColLeft, lastC, a.Width / _scale, Function(c) False)
+            Dim rows = Split(_geo.RowTop, lastR, a.Height / _scale - _hdrH, rowBreak)
+            Dim cols = Split(_geo.ColLeft, lastC, a.Width / _scale - _hdrW, Function(c) False)
             _pages = New List(Of Rectangle)
             For Each rp In rows
                 For Each cp In cols
@@ -186,11 +193,13 @@ Namespace FarPoint.Win.Spread
                 g.Clear(Color.White)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
                 Dim f = _scale * px
-                Dim w = (_geo.ColLeft(pg.X + pg.Width) - _geo.ColLeft(pg.X)) * f
-                Dim h = (_geo.RowTop(pg.Y + pg.Height) - _geo.RowTop(pg.Y)) * f
+                Dim w = (_geo.ColLeft(pg.X + pg.Width) - _geo.ColLeft(pg.X) + _hdrW) * f
+                Dim h = (_geo.RowTop(pg.Y + pg.Height) - _geo.RowTop(pg.Y) + _hdrH) * f
                 Dim ox = a.X * px + If(_pi.Centering = Centering.Horizontal OrElse _pi.Centering = Centering.Both, Math.Max(0, (a.Width * px - w) / 2), 0)
                 Dim oy = a.Y * px + If(_pi.Centering = Centering.Vertical OrElse _pi.Centering = Centering.Both, Math.Max(0, (a.Height * px - h) / 2), 0)
                 _geo.Zoom = f
+                PrintHeaders(g, pg, ox, oy, f)
+                ox += _hdrW * f : oy += _hdrH * f : w -= _hdrW * f : h -= _hdrH * f
                 _geo.OriginY = oy
                 _geo.TopRow = pg.Y : _geo.LeftCol = pg.X
                 _geo.OriginX = ox
@@ -204,7 +213,7 @@ Namespace FarPoint.Win.Spread
                         Dim r As New RectangleF(ox + (s.Location.X - _geo.ColLeft(pg.X)) * f, oy + (s.Location.Y - _geo.RowTop(pg.Y)) * f, s.Size.Width * f, s.Size.Height * f)
                         If r.IntersectsWith(New RectangleF(ox, oy, w, h)) Then s.DrawShape(g, r)
                     Next
-                    If _pi.ShowBorder Then g.DrawRectangle(Pens.Black, ox, oy, w, h)
+                    If _pi.ShowBorder Then g.DrawRectangle(Pens.Black, ox - _hdrW * f, oy - _hdrH * f, w + _hdrW * f, h + _hdrH * f)
                 Finally
                     SheetPainter.PrintMode = False
                 End Try
@@ -217,6 +226,42 @@ Namespace FarPoint.Win.Spread
             End Using
             _pageIndex += 1
             e.HasMorePages = _pageIndex <= _last
+        End Sub
+
+        ''' <summary>Draws the visible column header (above) and row header (left) of a page's columns and rows.</summary>
+        Private Sub PrintHeaders(g As Graphics, pg As Rectangle, ox As Single, oy As Single, f As Single)
+            If _hdrH <= 0 AndAlso _hdrW <= 0 Then Return
+            Dim back = If(_pi.ShowColor AndAlso Not _sheet.ColumnHeader.DefaultStyle.BackColor.IsEmpty, _sheet.ColumnHeader.DefaultStyle.BackColor, Color.White)
+            Dim font = SheetPainter.ScaledFont(_sheet.EffFont(-1, -1), f)
+            Using br As New SolidBrush(back), pen As New Pen(Color.Gray, Math.Max(1, f)), sf As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center, .FormatFlags = StringFormatFlags.NoWrap}
+                Dim cell = Sub(rc As RectangleF, t As String)
+                               If rc.Width <= 0 OrElse rc.Height <= 0 Then Return
+                               g.FillRectangle(br, rc) : g.DrawRectangle(pen, rc.X, rc.Y, rc.Width, rc.Height)
+                               g.DrawString(t, font, Brushes.Black, rc, sf)
+                           End Sub
+                Dim x0 = ox + _hdrW * f, y0 = oy + _hdrH * f
+                If _hdrW > 0 AndAlso _hdrH > 0 Then cell(New RectangleF(ox, oy, _hdrW * f, _hdrH * f), "")
+                If _hdrH > 0 Then
+                    Dim hs = _sheet.ColumnHeader.HeaderSheet
+                    For c = pg.X To pg.X + pg.Width - 1
+                        Dim x = x0 + (_geo.ColLeft(c) - _geo.ColLeft(pg.X)) * f, cw = (_geo.ColLeft(c + 1) - _geo.ColLeft(c)) * f
+                        Dim y = oy
+                        For hr = 0 To hs.RowCount - 1
+                            If Not hs.RowData(hr).Visible Then Continue For
+                            Dim rh = hs.GetRowHeight(hr) * f
+                            cell(New RectangleF(x, y, cw, rh), If(hr = hs.RowCount - 1 AndAlso hs.GetText(hr, c) = "", _sheet.ColumnHeaderText(c), hs.GetText(hr, c)))
+                            y += rh
+                        Next
+                    Next
+                End If
+                If _hdrW > 0 Then
+                    For r = pg.Y To pg.Y + pg.Height - 1
+                        Dim y = y0 + (_geo.RowTop(r) - _geo.RowTop(pg.Y)) * f, rh = (_geo.RowTop(r + 1) - _geo.RowTop(r)) * f
+                        Dim lbl = _sheet.RowList(r).Label
+                        cell(New RectangleF(ox, y, _hdrW * f, rh), If(Not String.IsNullOrEmpty(lbl), lbl, If(_sheet.RowHeader.AutoText = HeaderAutoText.Blank, "", CStr(r + 1))))
+                    Next
+                End If
+            End Using
         End Sub
 
         ''' <summary>Draws header/footer text with its codes: /l /c /r, /n, /fn"font" /fz"size" /fb1 /fi1 /fu1, /p, /pc.</summary>
@@ -247,7 +292,9 @@ Namespace FarPoint.Win.Spread
                 While i < s.Length
                     If s(i) = "/"c AndAlso i + 1 < s.Length Then
                         Dim rest = s.Substring(i + 1)
-                        If rest.StartsWith("pc") Then
+                        If rest.StartsWith("/") Then
+                            buf.Append("/"c) : i += 2 : Continue While
+                        ElseIf rest.StartsWith("pc") Then
                             buf.Append(pages) : i += 3 : Continue While
                         ElseIf rest.StartsWith("p") Then
                             buf.Append(page) : i += 2 : Continue While
@@ -285,12 +332,79 @@ Namespace FarPoint.Win.Spread
                     Dim x = If(kv.Key = StringAlignment.Near, lineRc.X, If(kv.Key = StringAlignment.Center, lineRc.X + (lineRc.Width - total) / 2, lineRc.Right - total))
                     For Each t In kv.Value
                         Dim sz = g.MeasureString(t.Item1, t.Item2)
-                        g.DrawString(t.Item1, t.Item2, Brushes.Black, x, lineRc.Y + (lineRc.Height - sz.Height) / 2)
+                        If t.Item1.Trim() <> "" Then g.DrawString(t.Item1, t.Item2, Brushes.Black, x, lineRc.Y + (lineRc.Height - sz.Height) / 2)
                         x += sz.Width
                         t.Item2.Dispose()
                     Next
                 Next
             Next
+        End Sub
+    End Class
+    ''' <summary>Draws the pages of a PrintDocument into bitmaps (150 dpi) and writes them as a PDF, one image a page.</summary>
+    Friend Class PdfPrintController
+        Inherits PrintController
+        Private Const Dpi As Single = 150
+        Private ReadOnly _file As String
+        Private ReadOnly _pages As New List(Of Tuple(Of Byte(), Integer, Integer, SizeF)) ' JPEG, pixel width/height, size in points
+        Private _bmp As Bitmap, _g As Graphics, _size As SizeF
+
+        Public Sub New(file As String)
+            _file = file
+        End Sub
+
+        Public Overrides Function OnStartPage(document As PrintDocument, e As PrintPageEventArgs) As Graphics
+            Dim pb = e.PageBounds
+            _size = New SizeF(pb.Width * 0.72F, pb.Height * 0.72F)
+            _bmp = New Bitmap(CInt(pb.Width * Dpi / 100), CInt(pb.Height * Dpi / 100))
+            _g = Graphics.FromImage(_bmp)
+            _g.Clear(Color.White)
+            _g.ScaleTransform(Dpi / 100, Dpi / 100)
+            Return _g
+        End Function
+
+        Public Overrides Sub OnEndPage(document As PrintDocument, e As PrintPageEventArgs)
+            _g.Dispose()
+            Using ms As New MemoryStream(), ep As New Imaging.EncoderParameters(1)
+                ep.Param(0) = New Imaging.EncoderParameter(Imaging.Encoder.Quality, 90L)
+                _bmp.Save(ms, Imaging.ImageCodecInfo.GetImageEncoders().First(Function(c) c.MimeType = "image/jpeg"), ep)
+                _pages.Add(Tuple.Create(ms.ToArray(), _bmp.Width, _bmp.Height, _size))
+            End Using
+            _bmp.Dispose()
+        End Sub
+
+        Public Overrides Sub OnEndPrint(document As PrintDocument, e As PrintEventArgs)
+            Dim dir = Path.GetDirectoryName(_file)
+            If dir <> "" Then Directory.CreateDirectory(dir)
+            Dim inv = Globalization.CultureInfo.InvariantCulture
+            Using fs As New FileStream(_file, FileMode.Create)
+                Dim offsets As New List(Of Long)
+                Dim put = Sub(t As String)
+                              Dim b = System.Text.Encoding.ASCII.GetBytes(t)
+                              fs.Write(b, 0, b.Length)
+                          End Sub
+                Dim obj = Sub(body As String)
+                              offsets.Add(fs.Position)
+                              put(offsets.Count & " 0 obj" & vbLf & body & vbLf & "endobj" & vbLf)
+                          End Sub
+                put("%PDF-1.4" & vbLf)
+                obj("<< /Type /Catalog /Pages 2 0 R >>")
+                obj("<< /Type /Pages /Count " & _pages.Count & " /Kids [" & String.Join(" ", Enumerable.Range(0, _pages.Count).Select(Function(i) (3 + i * 3) & " 0 R")) & "] >>")
+                For i = 0 To _pages.Count - 1
+                    Dim pg = _pages(i), n = 3 + i * 3
+                    Dim w = pg.Item4.Width.ToString("0.##", inv), h = pg.Item4.Height.ToString("0.##", inv)
+                    obj("<< /Type /Page /Parent 2 0 R /MediaBox [0 0 " & w & " " & h & "] /Resources << /XObject << /Im0 " & (n + 1) & " 0 R >> >> /Contents " & (n + 2) & " 0 R >>")
+                    offsets.Add(fs.Position)
+                    put(offsets.Count & " 0 obj" & vbLf & "<< /Type /XObject /Subtype /Image /Width " & pg.Item2 & " /Height " & pg.Item3 & " /ColorSpace /DeviceRGB /BitsPerComponent 8 /Filter /DCTDecode /Length " & pg.Item1.Length & " >>" & vbLf & "stream" & vbLf)
+                    fs.Write(pg.Item1, 0, pg.Item1.Length)
+                    put(vbLf & "endstream" & vbLf & "endobj" & vbLf)
+                    Dim content = "q " & w & " 0 0 " & h & " 0 0 cm /Im0 Do Q"
+                    obj("<< /Length " & content.Length & " >>" & vbLf & "stream" & vbLf & content & vbLf & "endstream")
+                Next
+                Dim xref = fs.Position
+                put("xref" & vbLf & "0 " & (offsets.Count + 1) & vbLf & "0000000000 65535 f " & vbLf)
+                For Each o In offsets : put(o.ToString("0000000000") & " 00000 n " & vbLf) : Next
+                put("trailer" & vbLf & "<< /Size " & (offsets.Count + 1) & " /Root 1 0 R >>" & vbLf & "startxref" & vbLf & xref & vbLf & "%%EOF" & vbLf)
+            End Using
         End Sub
     End Class
 End Namespace
