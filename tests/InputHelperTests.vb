@@ -33,7 +33,7 @@ Public Class InputHelperTests
     End Function
 
     ' The sheet cell of an attribute of the loaded form.
-    Friend Shared Function AttrCell(F As Frm제증명, AttrCode As String) As FarPoint.Win.Spread.Cell
+    Friend Shared Function Cell(F As Frm제증명, AttrCode As String) As FarPoint.Win.Spread.Cell
         Dim R, C As Integer
         Assert.True(mod제증명.FormAttrSeek(mod제증명.CertAttrRecord.Form, mod제증명.CertAttrRecord.Version, AttrCode, "", R, C, "", False, ""), AttrCode)
         Return F.sprForm.Sheets(0).Cells(R, C)
@@ -80,7 +80,7 @@ Public Class InputHelperTests
         Dim F = Open0101()
         Try
             Dim Sh = F.sprForm.Sheets(0)
-            Dim Name = AttrCell(F, "tx수진자명"), Jumin = AttrCell(F, "lb주민번호")
+            Dim Name = Cell(F, "tx수진자명"), Jumin = Cell(F, "lb주민번호")
             Sh.SetActiveCell(Name.Row.Index, Name.Column.Index)
             Fire(F, "sprForm_KeyUp", F.sprForm, New KeyEventArgs(Keys.Tab))
             Assert.Equal({Jumin.Row.Index, Jumin.Column.Index}, {Sh.ActiveRowIndex, Sh.ActiveColumnIndex})
@@ -96,13 +96,13 @@ Public Class InputHelperTests
     Public Sub F9ReplacesTheTypedCodeAndAddsItsName()
         Dim F = Open0101()
         Try
-            Dim C = AttrCell(F, "ta상병코드")
+            Dim C = Cell(F, "ta상병코드")
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
             F.TxtTextArea.Text = "j069"
             F.TxtTextArea.SelectionStart = 4
             Fire(F, "TxtTextArea_KeyDown", F.TxtTextArea, New KeyEventArgs(Keys.F9))
             Assert.Equal("J06.9" & vbCrLf, F.TxtTextArea.Text)
-            Assert.Equal("상세불명의 급성 상기도감염", AttrCell(F, "ta상병명칭").Value & "")
+            Assert.Equal("상세불명의 급성 상기도감염", Cell(F, "ta상병명칭").Value & "")
         Finally
             F.Close()
         End Try
@@ -115,8 +115,8 @@ Public Class InputHelperTests
         Try
             WhenShown("PickDialog", Sub(W) PickFirst(W, "I10"))
             Fire(F, "sBtnSkSearch_Click", F.sBtnSkSearch, EventArgs.Empty)
-            Assert.Equal("I10", AttrCell(F, "ta상병코드").Value & "")
-            Assert.Equal("본태성(원발성) 고혈압", AttrCell(F, "ta상병명칭").Value & "")
+            Assert.Equal("I10", Cell(F, "ta상병코드").Value & "")
+            Assert.Equal("본태성(원발성) 고혈압", Cell(F, "ta상병명칭").Value & "")
         Finally
             F.Close()
         End Try
@@ -127,7 +127,7 @@ Public Class InputHelperTests
     Public Sub CtrlFListEditorRewritesTheSheetCodes()
         Dim F = Open0101()
         Try
-            Dim C = AttrCell(F, "ta상병코드")
+            Dim C = Cell(F, "ta상병코드")
             C.Value = "J00" & vbCrLf & "I10"
             F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
             Dim Listed = 0
@@ -150,7 +150,7 @@ Public Class InputHelperTests
     Public Sub RightClickQuickSearchAddsTheCode()
         Dim F = Open0101()
         Try
-            Dim C = AttrCell(F, "ta상병코드")
+            Dim C = Cell(F, "ta상병코드")
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Right, False, False))
             Dim S = DirectCast(Application.OpenForms("FrmSkcode"), FrmSkcode)
             Assert.NotNull(S)
@@ -158,7 +158,7 @@ Public Class InputHelperTests
             S.txtSkCode.Text = "i10"
             Fire(S, "txtSkCode_KeyDown", S.txtSkCode, New KeyEventArgs(Keys.Enter))
             Assert.Equal("I10", C.Value & "")
-            Assert.Equal("본태성(원발성) 고혈압", AttrCell(F, "ta상병명칭").Value & "")
+            Assert.Equal("본태성(원발성) 고혈압", Cell(F, "ta상병명칭").Value & "")
         Finally
             Application.OpenForms("FrmSkcode")?.Close()
             F.Close()
@@ -176,7 +176,7 @@ Public Class InputHelperTests
             Assert.NotNull(H)
             H.spr.ActiveSheet.SetActiveCell(0, 1)
             Fire(F, "SkSet_Event")
-            Assert.NotEqual("", AttrCell(F, "ta상병코드").Value & "")
+            Assert.NotEqual("", Cell(F, "ta상병코드").Value & "")
             Assert.Null(Application.OpenForms("Frm병명과거력"))
         Finally
             F.Close()
@@ -189,7 +189,7 @@ Public Class InputHelperTests
         Dim F = Open0101()
         Try
             F.YongdoAdd("보험회사 제출용")
-            Assert.Equal("보험회사 제출용", AttrCell(F, "ta용도").Value & "")
+            Assert.Equal("보험회사 제출용", Cell(F, "ta용도").Value & "")
         Finally
             F.Close()
         End Try
@@ -200,7 +200,7 @@ Public Class InputHelperTests
     Public Sub DateCellSwitchesBetweenTextAndDate()
         Dim F = Open0101()
         Try
-            Dim C = AttrCell(F, "dt진단일")
+            Dim C = Cell(F, "dt진단일")
             F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
             Fire(F, "텍스트로입력_Click", Nothing, EventArgs.Empty)
             Assert.IsNotType(Of CellType.DateTimeCellType)(C.CellType)
@@ -220,7 +220,7 @@ Public Class InputHelperTests
             LoadPatient(F, "00001235", "05", "최동현")
             WhenShown("PickDialog", Sub(W) PickFirst(W, ""))
             Fire(F, "sBtnIbSearch_Click", F.sBtnIbSearch, EventArgs.Empty)
-            Assert.Equal("2026년12월01일", AttrCell(F, "ta치료소견").Value & "")
+            Assert.Equal("2026년12월01일", Cell(F, "ta치료소견").Value & "")
         Finally
             F.Close()
         End Try
@@ -233,8 +233,8 @@ Public Class InputHelperTests
         Try
             LoadPatient(F, "00001234", "01", "정하늘")
             F.dtpBalhang.Value = New Date(2027, 3, 12)
-            Assert.Equal("42", AttrCell(F, "tx나이").Value & "")
-            Assert.Equal(New Date(2027, 3, 12), CDate(AttrCell(F, "dt발행일").Value).Date)
+            Assert.Equal("42", Cell(F, "tx나이").Value & "")
+            Assert.Equal(New Date(2027, 3, 12), CDate(Cell(F, "dt발행일").Value).Date)
         Finally
             F.Close()
         End Try
@@ -250,7 +250,7 @@ Public Class InputHelperTests
     Public Sub PhraseCodeIsInsertedAtTheCaret()
         Dim F = Open0101()
         Try
-            Dim C = AttrCell(F, "ta치료소견")
+            Dim C = Cell(F, "ta치료소견")
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
             F.TxtTextArea.Text = "상기 환자는 요함"
             F.TxtTextArea.SelectionStart = 7
@@ -271,7 +271,7 @@ Public Class InputHelperTests
     Public Sub DoctorSignPictureIsSetAndCleared()
         Dim F = Open0101()
         Try
-            Dim C = AttrCell(F, "txDocSign")
+            Dim C = Cell(F, "txDocSign")
             F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
             MenuClick(F, "의사 사인 가져오기")
             Assert.NotNull(DirectCast(C.CellType, CellType.TextCellType).BackgroundImage)
@@ -287,7 +287,7 @@ Public Class InputHelperTests
     Public Sub UsageComboIsFilledOnClick()
         Dim F = Open0101()
         Try
-            Dim C = AttrCell(F, "tx비고")
+            Dim C = Cell(F, "tx비고")
             C.CellType = New CellType.ComboBoxCellType
             C.Tag = "cb용도"
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
@@ -318,8 +318,8 @@ Public Class InputHelperTests
                                            Fire(W, "SprList_CellDoubleClick", L, New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False))
                                        End Sub)
             Fire(F, "sBtnJindan_Click", F.sBtnJindan, EventArgs.Empty)
-            Assert.Equal("00001235", AttrCell(F, "lb차트번호").Value & "")
-            Assert.Equal("최동현", AttrCell(F, "tx수진자명").Value & "")
+            Assert.Equal("00001235", Cell(F, "lb차트번호").Value & "")
+            Assert.Equal("최동현", Cell(F, "tx수진자명").Value & "")
         Finally
             If Auto <> "" Then My_EXECUTE(DbConnection, "DELETE FROM certificatelistattr WHERE cla_clauto = " & Val(Auto), WSREC.DBDir)
             If Auto <> "" Then My_EXECUTE(DbConnection, "DELETE FROM certificatelist WHERE cl_auto = " & Val(Auto), WSREC.DBDir)
@@ -471,7 +471,7 @@ Public Class InputHelperTests
             C.Tag = "tt주소검색"
             WhenShown("PickDialog", Sub(W) PickFirst(W, "동교로"))
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, 29, 3, 0, 0, MouseButtons.Left, False, False))
-            Assert.Equal("서울특별시 마포구 동교로 45 101동 1203호", AttrCell(F, "tx주소").Value & "")
+            Assert.Equal("서울특별시 마포구 동교로 45 101동 1203호", Cell(F, "tx주소").Value & "")
         Finally
             F.Close()
             My_EXECUTE(DbConnection, "DELETE FROM certificateattr WHERE ca_attrcode = 'tt주소검색'", WSREC.DBDir)
@@ -486,7 +486,7 @@ Public Class InputHelperTests
             LoadPatient(F, "00001234", "01", "정하늘")
             WhenShown("Frm통원내역조회", Sub(W) Fire(W, "btnOk_Click", Nothing, EventArgs.Empty))
             Fire(F, "sBtnTongSeek_Click", F.sBtnTongSeek, EventArgs.Empty)
-            Assert.Equal("2026년 11월 05일, 12월 03일(총 2일)", AttrCell(F, "ta치료소견").Value & "")
+            Assert.Equal("2026년 11월 05일, 12월 03일(총 2일)", Cell(F, "ta치료소견").Value & "")
         Finally
             F.Close()
         End Try
@@ -500,8 +500,8 @@ Public Class InputHelperTests
         Try
             WhenShown("PickDialog", Sub(W) PickFirst(W, "Q2861"))
             Fire(F, "sBtnSusul_Click", F.sBtnSusul, EventArgs.Empty)
-            Assert.Equal("Q2861", AttrCell(F, "tx수술코드").Value & "")
-            Assert.Equal("충수절제술", AttrCell(F, "tx수술명칭").Value & "")
+            Assert.Equal("Q2861", Cell(F, "tx수술코드").Value & "")
+            Assert.Equal("충수절제술", Cell(F, "tx수술명칭").Value & "")
         Finally
             F.Close()
             RemoveFields()
@@ -523,8 +523,8 @@ Public Class InputHelperTests
                                             Fire(S, "BtnSave_Click", Nothing, EventArgs.Empty)
                                         End Sub)
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, 29, 1, 0, 0, MouseButtons.Left, False, False))
-            Assert.Equal("김민수", AttrCell(F, "tx전문의성명").Value & "")
-            Assert.NotNull(DirectCast(AttrCell(F, "txSpeDocSign").CellType, CellType.TextCellType).BackgroundImage)
+            Assert.Equal("김민수", Cell(F, "tx전문의성명").Value & "")
+            Assert.NotNull(DirectCast(Cell(F, "txSpeDocSign").CellType, CellType.TextCellType).BackgroundImage)
         Finally
             F.Close()
             RemoveFields()
@@ -536,7 +536,7 @@ Public Class InputHelperTests
     Public Sub LongTextIsEditedInTheOverlayAndWrittenBack()
         Dim F = Open0101()
         Try
-            Dim C = AttrCell(F, "ta치료소견")
+            Dim C = Cell(F, "ta치료소견")
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
             Assert.True(F.TxtTextArea.Visible)
             F.TxtTextArea.Text = "안정 가료 요함"

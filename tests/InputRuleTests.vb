@@ -49,7 +49,7 @@ Public Class InputRuleTests
         Try
             LoadPatient(F, "00001235", "05", "최동현")
             Fire(F, "IbTeDaysAdd", New Object() {New String() {"0000123505" & "20261128", "0000123505" & "2026113020261201"}})
-            Assert.Equal("2026년11월28일" & vbCrLf & "2026년11월30일 부터 2026년12월01일 까지 총 2 일간", AttrCell(F, "ta치료소견").Value & "")
+            Assert.Equal("2026년11월28일" & vbCrLf & "2026년11월30일 부터 2026년12월01일 까지 총 2 일간", InputHelperTests.Cell(F, "ta치료소견").Value & "")
         Finally
             F.Close()
         End Try
@@ -62,7 +62,7 @@ Public Class InputRuleTests
         Try
             LoadPatient(F, "00001234", "01", "정하늘")
             F.dtpBalhang.Value = New Date(2027, 3, 11)
-            Assert.Equal("41", AttrCell(F, "tx나이").Value & "")
+            Assert.Equal("41", InputHelperTests.Cell(F, "tx나이").Value & "")
         Finally
             F.Close()
         End Try
@@ -82,7 +82,7 @@ Public Class InputRuleTests
     Public Sub F9ReplacesOnlyAKnownNewCodeBeforeTheCaret()
         Dim F = Open0101()
         Try
-            Dim C = AttrCell(F, "ta상병코드")
+            Dim C = InputHelperTests.Cell(F, "ta상병코드")
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
             Dim F9 = Sub(Text As String, Caret As Integer)
                          F.TxtTextArea.Text = Text
@@ -91,7 +91,7 @@ Public Class InputRuleTests
                      End Sub
             F9("I10" & vbCrLf & "j20.9 X", 10)
             Assert.Equal("I10" & vbCrLf & "J20.9 X" & vbCrLf, F.TxtTextArea.Text)
-            Assert.Equal("상세불명의 급성 기관지염", AttrCell(F, "ta상병명칭").Value & "")
+            Assert.Equal("상세불명의 급성 기관지염", InputHelperTests.Cell(F, "ta상병명칭").Value & "")
             F9("zz99", 4)
             Assert.Equal("zz99", F.TxtTextArea.Text)
             F9("j209", 4)
