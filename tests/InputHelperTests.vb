@@ -531,6 +531,19 @@ Public Class InputHelperTests
         End Try
     End Sub
 
+    ' M28: choosing another doctor in the doctor box rewrites the doctor's name and licence on the form.
+    <Fact>
+    Public Sub DoctorChangeRewritesTheDoctorFields()
+        Dim F = Open0101()
+        Try
+            F.cmbJinchal.SelectedIndex = F.cmbJinchal.Items.Cast(Of Object)().ToList().FindIndex(Function(i) CStr(i.ToString()).StartsWith("02"))
+            Assert.Equal("이지현", Cell(F, "tx의사성명").Value & "")
+            Assert.Equal("118765", Cell(F, "tx의사면허번호").Value & "")
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     ' M10: a left click on a "ta" cell opens the overlay over it; Tab (focus back to the sheet) writes the text into the cell.
     <Fact>
     Public Sub LongTextIsEditedInTheOverlayAndWrittenBack()
