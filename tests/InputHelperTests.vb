@@ -544,6 +544,22 @@ Public Class InputHelperTests
         End Try
     End Sub
 
+    ' M24: the reading chosen in the radiology-reading history (판독기록) goes into ta의사소견 (added to the 0101 cell map).
+    <Fact>
+    Public Sub RadiologyReadingIsWrittenToTheOpinion()
+        AddFields("0101", "ta의사소견")
+        Dim F = Open0101()
+        Try
+            LoadPatient(F, "00001234", "01", "정하늘")
+            WhenShown("Frm판독소견과거력", Sub(W) Fire(W, "BtnSelect_Click", Nothing, EventArgs.Empty))
+            Fire(F, "sBtnPanJo_Click", F.sBtnPanJo, EventArgs.Empty)
+            Assert.Equal("특이 소견 없음. 이전 검사(2026.11.05)와 변화 없음.", Cell(F, "ta의사소견").Value & "")
+        Finally
+            F.Close()
+            RemoveFields()
+        End Try
+    End Sub
+
     ' M10: a left click on a "ta" cell opens the overlay over it; Tab (focus back to the sheet) writes the text into the cell.
     <Fact>
     Public Sub LongTextIsEditedInTheOverlayAndWrittenBack()
