@@ -273,7 +273,7 @@ Partial Public Class FrmCerUsersForm
     End Sub
 
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
-        Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click

@@ -192,8 +192,8 @@ Public Class FrmCertPrintSet
 
     Private Sub BtnClose_Click(sender As Object, e As EventArgs) Handles BtnClose.Click
 
-        ' Closing ends ShowDialog; a modal form disposed from its own click leaves the main screen disabled under Mono.
-        Me.Close()
+        ' Disposing the form also closes it.
+        Me.Dispose()
 
     End Sub
 

@@ -53,7 +53,7 @@ Public Class frmSKcodeInput
         End If
     End Sub
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
-        Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
@@ -166,12 +166,12 @@ Public Class frmSKcodeInput
         ' With no codes, the caller gets index 0 and an empty code.
         If SS.GetLastNonEmptyRow(NonEmptyItemFlag.Data) < 0 And RtbMyung.Text = "" Then
             Public_Main.Change_SkData("", "", 0)
-            Me.Close()
+            Me.Dispose()
             Exit Sub
         End If
         If SS.GetLastNonEmptyRow(NonEmptyItemFlag.Data) < 0 And Not RtbMyung.Text = "" Then
             Public_Main.Change_SkData("", RtbMyung.Text, 0)
-            Close()
+            Dispose()
             Exit Sub
         End If
         ' Each code row is sent with its sheet row index and the whole name text. Blank rows
@@ -186,7 +186,7 @@ Public Class frmSKcodeInput
                 Public_Main.Change_SkData(SkCode, "", i)
             End If
         Next
-        Me.Close()
+        Me.Dispose()
         SS = Nothing
     End Sub
 
