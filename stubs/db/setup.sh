@@ -3,7 +3,7 @@
 # = the treatment databases of site 01, certification = the central form server) and the program's MariaDB user
 # ralrito/ralrito, then loads the program's own tables (src/Tables.sql), the central tables (stubs/db/central.sql with
 # their DDL from src/Tables.sql), the hospital system's tables (stubs/db/hospital.sql) and the try data
-# (stubs/db/data.sql). Runs as root over the socket; running it twice is harmless.
+# (stubs/db/data.sql, form0101.sql, forms.sql). Runs as root over the socket; running it twice is harmless.
 set -euo pipefail
 cd "$(dirname "$0")/../.."
 db() { mariadb --default-character-set=utf8mb4 "$@"; }
@@ -23,4 +23,5 @@ db cs2002 < src/Tables.sql
 db cs2002 < stubs/db/hospital.sql
 db cs2002 < stubs/db/data.sql
 db < stubs/db/form0101.sql
+db < stubs/db/forms.sql
 echo "databases ready: cs2002, jinryo01, mis01, certification (user ralrito)"
