@@ -1,16 +1,17 @@
 -- Forms 0918 (손해보험진단서, two versions) and 0401 (출생증명서), for the main screen's older-template-version job (M27:
--- 0918's sBtn이전서식불러오기 loads the newest version <= 20220119) and its birth-notice job (M33: form 0401). Both are
--- made from form 0101's layout (stubs/db/form0101.sql, made with the template editor) as the editor's "save as" of a
--- form under another code makes them: the same sheet with its title retitled, and the cell map copied.
--- 0918 20220119 (the older layout) and 20260101 (the current one) differ in their titles. 0401 re-codes two of the
--- fields the birth notice reads (Frm제증명.birthInfoSend): dt발병일 -> dt출생일, tx비고 -> tx출생아성명; tx수진자명 stays
--- (the mother). Then the hospital copy (cs2002) as the distribution makes it, and the rights of ADMINISTRATOR and
--- clerk01 (ceruserauth, and authnew as data.sql mirrors them). Loaded by stubs/db/setup.sh after form0101.sql.
+-- 0918's sBtn이전서식불러오기 loads the newest version <= 20220119) and its birth-notice job (M33: form 0401). They are
+-- copied here in SQL from form 0101 (stubs/db/form0101.sql, made with the template editor): its layout with a few texts
+-- replaced, and its cell map. 0918 20220119 (the older layout) and 20260101 (the current one) differ in their titles and
+-- closing line. 0401 re-codes two of the fields the birth notice reads (Frm제증명.birthInfoSend), with their labels:
+-- dt발병일 -> dt출생일, tx비고 -> tx출생아성명; tx수진자명 stays (the mother). Then the hospital copy (cs2002) as the
+-- distribution makes it, and the rights of ADMINISTRATOR and clerk01 (ceruserauth, and authnew as data.sql mirrors them).
+-- Loaded by stubs/db/setup.sh after form0101.sql.
 USE certification;
 SET @t0101 = CAST(CONVERT(_utf8mb4'진    단    서' USING euckr) AS BINARY);
 REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
   SELECT '0918', '20220119', '손해보험진단서', '900',
-         REPLACE(cf_file, @t0101, CAST(CONVERT(_utf8mb4'손해보험 진단서 (2022년 서식)' USING euckr) AS BINARY)),
+         REPLACE(REPLACE(cf_file, @t0101, CAST(CONVERT(_utf8mb4'손해보험 진단서 (2022년 서식)' USING euckr) AS BINARY)),
+           CAST(CONVERT(_utf8mb4'위와 같이 진단합니다.' USING euckr) AS BINARY), CAST(CONVERT(_utf8mb4'위와 같이 진단함 (2022년 서식)' USING euckr) AS BINARY)),
          cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5
   FROM certificateform WHERE cf_form = '0101' AND cf_version = '20260101';
 REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
@@ -20,7 +21,8 @@ REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_fil
   FROM certificateform WHERE cf_form = '0101' AND cf_version = '20260101';
 REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
   SELECT '0401', '20260101', '출생증명서', '400',
-         REPLACE(REPLACE(REPLACE(REPLACE(cf_file, @t0101, CAST(CONVERT(_utf8mb4'출  생  증  명  서' USING euckr) AS BINARY)),
+         REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(cf_file, @t0101, CAST(CONVERT(_utf8mb4'출  생  증  명  서' USING euckr) AS BINARY)),
+           CAST(CONVERT(_utf8mb4'비 고' USING euckr) AS BINARY), CAST(CONVERT(_utf8mb4'출생아성명' USING euckr) AS BINARY)),
            CAST(CONVERT(_utf8mb4'발 병 일' USING euckr) AS BINARY), CAST(CONVERT(_utf8mb4'출 생 일' USING euckr) AS BINARY)),
            CAST(CONVERT(_utf8mb4'dt발병일' USING euckr) AS BINARY), CAST(CONVERT(_utf8mb4'dt출생일' USING euckr) AS BINARY)),
            CAST(CONVERT(_utf8mb4'tx비고' USING euckr) AS BINARY), CAST(CONVERT(_utf8mb4'tx출생아성명' USING euckr) AS BINARY)),
