@@ -76,6 +76,9 @@ Public Class FormVersionBirthTests
             LoadPatient(F, "00001234", "01", "정하늘")
             InputHelperTests.Cell(F, "tx출생아성명").Value = "정아기"
             InputHelperTests.Cell(F, "dt출생일").Value = New Date(2026, 12, 1)
+            Dim R, C As Integer
+            Assert.True(mod제증명.FormAttrSeek("0401", CertAttrRecord.Version, "co출생아성별", "", R, C, "", True, "001"))
+            F.sprForm.Sheets(0).Cells(R, C).Value = True  ' 여
             Fire(F, "dBtnSave_Click", F, EventArgs.Empty)
             Assert.Equal("0401|정아기", Scalar("SELECT CONCAT_WS('|', cl_form, cla_value) FROM certificatelist JOIN certificatelistattr ON cla_clauto = cl_auto " &
                                               "WHERE cla_attrcode = 'tx출생아성명' AND cl_auto > " & FirstAuto))
