@@ -90,6 +90,16 @@ Public Class DialogTests
         Return My_SELECT(DbConnection, Sql, WSREC.DBDir).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
     End Function
 
+    ''' <summary>Opens the quick search as a right click on ta상병코드 does (any one still open closed first).</summary>
+    Private Function RightClickDiagnosis() As FrmSkcode
+        For Each W In Application.OpenForms.OfType(Of FrmSkcode)().ToList()
+            W.Close()
+        Next
+        Dim C = InputHelperTests.Cell(F, "ta상병코드")
+        Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Right, False, False))
+        Return Application.OpenForms.OfType(Of FrmSkcode)().Single()
+    End Function
+
     Private Sub AddTestUser()
         My_EXECUTE(DbConnection, $"INSERT INTO member (user_id, user_name, user_part, user_jungji) VALUES ('{TestUser}', '시험사용자', '1', '99991231')", WSREC.DBDir)
     End Sub
@@ -151,7 +161,7 @@ Public Class DialogTests
     <Fact>
     Public Sub PrintOptionsPerFormAreSaved()
         Open()
-        Dim Kept = My_SELECT(DbConnection, "SELECT * FROM baselist WHERE bl_gubun = 'JJM' AND bl_code IN ('wonbonset', 'juminset', 'hosjikset')", WSREC.DBDir)
+        Dim Kept = PrintOptionRows()
         Try
             WithDialog(Of FrmCertPrintSet)(Sub() Fire(F, "CertPrintSetLoad"),
                 Sub(W)
@@ -166,13 +176,51 @@ Public Class DialogTests
             Assert.Equal("0101", Scalar("SELECT bl_etc1 FROM baselist WHERE bl_gubun = 'JJM' AND bl_code = 'juminset'"))
             Assert.Equal("0101", CerSetList.juminSetList)
         Finally
-            My_EXECUTE(DbConnection, "DELETE FROM baselist WHERE bl_gubun = 'JJM' AND bl_code IN ('wonbonset', 'juminset', 'hosjikset')", WSREC.DBDir)
-            For Each R As DataRow In Kept.Rows
-                My_EXECUTE(DbConnection, "INSERT INTO baselist (bl_gubun, bl_code, bl_myung, bl_etc1, bl_etc2, bl_etc3, bl_etc4, bl_etc5) VALUES ('" &
-                           String.Join("', '", Enumerable.Range(0, 8).Select(Function(i) MySql.Data.MySqlClient.MySqlHelper.EscapeString(R(i) & ""))) & "')", WSREC.DBDir)
-            Next
-            Fire(F, "CertSettingLoad")
+            PutBackPrintOptions(Kept)
         End Try
+    End Sub
+
+    ' P3 (서식별출력설정, 취소): boxes changed on screen are put back as saved (0401's resident number left out,
+    ' 0101's in), nothing is written, and the main screen keeps the saved lists.
+    <Fact>
+    Public Sub CancelledPrintOptionsAreReloaded()
+        Dim Kept = PrintOptionRows()
+        Try
+            My_EXECUTE(DbConnection, "REPLACE INTO baselist (bl_gubun, bl_code, bl_etc1) VALUES ('JJM', 'juminset', '0401')", WSREC.DBDir)
+            Open()
+            Dim Saved = String.Join(";", PrintOptionRows().Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
+            Dim Jumin As New List(Of String)
+            WithDialog(Of FrmCertPrintSet)(Sub() Fire(F, "CertPrintSetLoad"),
+                Sub(W)
+                    With W.sprList.Sheets(0)
+                        Dim Codes = ColumnValues(W.sprList.Sheets(0), .Columns("서식코드").Index), Col = .Columns("주민번호").Index
+                        .Cells(Codes.IndexOf("0101"), Col).Value = False
+                        .Cells(Codes.IndexOf("0401"), Col).Value = True
+                        Fire(W, "BtnCancel_Click", W.BtnCancel, EventArgs.Empty)
+                        Jumin.AddRange({.Cells(Codes.IndexOf("0101"), Col).Value & "", .Cells(Codes.IndexOf("0401"), Col).Value & ""})
+                    End With
+                End Sub)
+            Assert.Equal({"True", "False"}, Jumin)
+            Assert.Equal(Saved, String.Join(";", PrintOptionRows().Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray))))
+            Assert.Equal("0401", CerSetList.juminSetList)
+            Assert.Empty(Said)
+        Finally
+            PutBackPrintOptions(Kept)
+        End Try
+    End Sub
+
+    Private Shared Function PrintOptionRows() As DataTable
+        Return My_SELECT(DbConnection, "SELECT * FROM baselist WHERE bl_gubun = 'JJM' AND bl_code IN ('wonbonset', 'juminset', 'hosjikset') ORDER BY bl_code", WSREC.DBDir)
+    End Function
+
+    ''' <summary>Puts the print-option rows back as kept, and the main screen reads them again.</summary>
+    Private Sub PutBackPrintOptions(Kept As DataTable)
+        My_EXECUTE(DbConnection, "DELETE FROM baselist WHERE bl_gubun = 'JJM' AND bl_code IN ('wonbonset', 'juminset', 'hosjikset')", WSREC.DBDir)
+        For Each R As DataRow In Kept.Rows
+            My_EXECUTE(DbConnection, "INSERT INTO baselist (bl_gubun, bl_code, bl_myung, bl_etc1, bl_etc2, bl_etc3, bl_etc4, bl_etc5) VALUES ('" &
+                       String.Join("', '", Enumerable.Range(0, 8).Select(Function(i) MySql.Data.MySqlClient.MySqlHelper.EscapeString(R(i) & ""))) & "')", WSREC.DBDir)
+        Next
+        If F IsNot Nothing Then Fire(F, "CertSettingLoad")
     End Sub
 
     ' 기본프린터설정: the installed printers are listed (the CUPS queue PDF); the one picked is kept as mainPrinterName.
@@ -233,9 +281,7 @@ Public Class DialogTests
     <Fact>
     Public Sub QuickSearchWritesThePickedCodeAndName()
         Open()
-        Dim C = InputHelperTests.Cell(F, "ta상병코드")
-        Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Right, False, False))
-        Dim S = Application.OpenForms.OfType(Of FrmSkcode)().Single()
+        Dim S = RightClickDiagnosis()
         S.txtSkCode.Text = "j00"
         Fire(S, "txtSkCode_KeyDown", S.txtSkCode, New KeyEventArgs(Keys.Enter))
         Assert.Equal({"급성 비인두염[감기]", "감기"}, ColumnValues(S.sprSk.Sheets(0), 1))
@@ -266,6 +312,59 @@ Public Class DialogTests
             End Sub)
         Assert.Equal("J00" & vbCrLf & "I10", Cell("ta상병코드"))
         Assert.Equal("감기" & vbCrLf & "본태성(원발성) 고혈압", Cell("ta상병명칭"))
+    End Sub
+
+    ' FrmSkcode 한/영전환: until a choice is made the search box follows the form's language (0101: Hangul); the box
+    ' ticked is kept (SKHanEngSet, SKHanEng), and the search opened again starts ticked, typing in Latin letters.
+    <Fact>
+    Public Sub TheHanEngChoiceIsKeptForTheNextSearch()
+        Dim S = My.MySettings.Default
+        Dim Old = (S.SKHanEngSet, S.SKHanEng)
+        S.SKHanEngSet = False : S.SKHanEng = False : S.Save()
+        Try
+            Open()
+            Dim W = RightClickDiagnosis()
+            Fire(W, "txtSkCode_Enter", W.txtSkCode, EventArgs.Empty)
+            Assert.Equal((False, "가(한/영전환)", ImeMode.Hangul), (W.ChkHanEng.Checked, W.ChkHanEng.Text, W.txtSkCode.ImeMode))
+            W.ChkHanEng.Checked = True
+            W = RightClickDiagnosis()
+            Assert.Equal((True, "A(한/영전환)"), (W.ChkHanEng.Checked, W.ChkHanEng.Text))
+            Fire(W, "txtSkCode_Enter", W.txtSkCode, EventArgs.Empty)
+            Assert.Equal((True, ImeMode.Alpha), (W.ChkHanEng.Checked, W.txtSkCode.ImeMode))
+            Assert.Equal((True, True), (New My.MySettings().SKHanEngSet, New My.MySettings().SKHanEng))
+        Finally
+            S.SKHanEngSet = Old.Item1 : S.SKHanEng = Old.Item2 : S.Save()
+        End Try
+    End Sub
+
+    ' FrmSkcode 화면저장: the window's size and the list's column widths are kept (SKCode_ControlsSize) and the search
+    ' opens with them again; 화면초기화 forgets them, and it opens again as designed.
+    <Fact>
+    Public Sub TheSearchWindowLayoutIsSavedAndReset()
+        Dim Keep = Sub(Layout As Specialized.StringCollection)
+                       With New My.MySettings
+                           .SKCode_ControlsSize = Layout : .Save()
+                       End With
+                   End Sub
+        Dim Old = New My.MySettings().SKCode_ControlsSize
+        Keep(Nothing)
+        Try
+            Open()
+            Dim W = RightClickDiagnosis()
+            Dim Layout = Function() (W.Size, W.sprSk.Sheets(0).Columns("명칭").Width)
+            Dim Designed = Layout()
+            W.Size += New Drawing.Size(120, 80)
+            W.sprSk.Sheets(0).Columns("명칭").Width = 300
+            Fire(W, "bBtn화면저장_ItemClick", W.bBtn화면저장, New DevExpress.XtraBars.ItemClickEventArgs(W.bBtn화면저장))
+            Assert.Equal({"화면을 저장하였습니다. 재접속 시 적용됩니다."}, Said)
+            W = RightClickDiagnosis()
+            Assert.Equal((Designed.Item1 + New Drawing.Size(120, 80), 300.0F), Layout())
+            Fire(W, "bBtn화면초기화_ItemClick", W.bBtn화면초기화, New DevExpress.XtraBars.ItemClickEventArgs(W.bBtn화면초기화))
+            W = RightClickDiagnosis()
+            Assert.Equal(Designed, Layout())
+        Finally
+            Keep(Old)
+        End Try
     End Sub
 
     ' M18 (label 전문의, forms 0956/0957): the doctor picked fills the specialist block: name, specialty, number, signature.
