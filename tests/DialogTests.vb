@@ -33,10 +33,6 @@ Public Class DialogTests
         Next
     End Sub
 
-    Private Shared Function Fire(Target As Object, Name As String, ParamArray Args As Object()) As Object
-        Return InputHelperTests.Fire(Target, Name, Args)
-    End Function
-
     Private Function Cell(Code As String) As String
         Return InputHelperTests.Cell(F, Code).Value & ""
     End Function

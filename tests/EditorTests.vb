@@ -55,11 +55,7 @@ Public MustInherit Class EditorFixture
     End Function
 
     Protected Function Run(Name As String, ParamArray Args() As Object) As Object  ' a handler of the editor, as its control calls it
-        Try
-            Return E.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(E, Args)
-        Catch ex As TargetInvocationException
-            Throw ex.InnerException
-        End Try
+        Return Fire(E, Name, Args)
     End Function
 
     Protected Sub Click(Name As String)

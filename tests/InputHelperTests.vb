@@ -22,16 +22,6 @@ Public Class InputHelperTests
         Fire(F, "InjukSetting", Chart, Yuhyung, Name, False)
     End Sub
 
-    ' Calls one of the screen's own (private) members.
-    Friend Shared Function Fire(F As Object, Name As String, ParamArray Args As Object()) As Object
-        Dim M = F.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        Try
-            Return M.Invoke(F, Args)
-        Catch ex As TargetInvocationException
-            Throw ex.InnerException
-        End Try
-    End Function
-
     ' The sheet cell of an attribute of the loaded form.
     Friend Shared Function Cell(F As Frm제증명, AttrCode As String) As FarPoint.Win.Spread.Cell
         Dim R, C As Integer

@@ -32,11 +32,7 @@ Public Class MainScreenTests
 
     ''' <summary>Calls a handler or routine of the screen by name, as its control would.</summary>
     Private Function Run(Name As String, ParamArray Args() As Object) As Object
-        Try
-            Return F.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(F, Args)
-        Catch ex As TargetInvocationException
-            Throw ex.InnerException
-        End Try
+        Return Fire(F, Name, Args)
     End Function
 
     Private Sub Click(Name As String)

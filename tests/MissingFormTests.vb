@@ -3,10 +3,6 @@ Imports FarPoint.Win.Spread
 
 ''' <summary>The six dialogs the first commit lacked, each opened the way the program opens it and doing its job.</summary>
 Public Class MissingFormTests
-    ''' <summary>Runs a form's private handler as its event would.</summary>
-    Private Shared Sub Fire(Target As Object, Handler As String, ParamArray Args() As Object)
-        Target.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Target, Args)
-    End Sub
 
     Private Shared Function Click(Row As Integer) As CellClickEventArgs
         Return New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False)

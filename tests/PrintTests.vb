@@ -33,11 +33,7 @@ Public Class PrintTests
     End Sub
 
     Private Function Run(Name As String, ParamArray Args() As Object) As Object
-        Try
-            Return F.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(F, Args)
-        Catch ex As TargetInvocationException
-            Throw ex.InnerException
-        End Try
+        Return Fire(F, Name, Args)
     End Function
 
     ''' <summary>The main screen with 진단서 (0101) picked from the tree and the patient 00001234 loaded, as the user has it.</summary>

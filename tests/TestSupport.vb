@@ -18,6 +18,15 @@ Module TestSupport
         Next
     End Sub
 
+    ''' <summary>Calls one of a form's own (private) handlers or routines by name, as its control would.</summary>
+    Function Fire(Target As Object, Name As String, ParamArray Args As Object()) As Object
+        Try
+            Return Target.GetType().GetMethod(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Target, Args)
+        Catch ex As Reflection.TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
     ''' <summary>The first column of the first row of a query in the hospital database ("" when there is none).</summary>
     Function Scalar(sql As String, Optional dbName As String = "") As String
         Dim dt = My_SELECT(DbConnection, sql, If(dbName = "", WSREC.DBDir, dbName))
