@@ -30,21 +30,21 @@ Partial Public Class Frm서식편집
         ' with nothing chosen, leaves tsideType at the zero value of ComplexBorderSideStyle.
         Select Case nTypeIndex
             Case 0
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.DoubleLine
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThinLine
             Case 1
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThickLine
-            Case 2
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumLine
-            Case 3
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.Dotted
-            Case 4
                 tsideType = FarPoint.Win.ComplexBorderSideStyle.Dashed
-            Case 5
+            Case 2
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.Dotted
+            Case 3
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.DashDot
+            Case 4
                 tsideType = FarPoint.Win.ComplexBorderSideStyle.DashDotDot
+            Case 5
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumLine
             Case 6
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumDashDotDot
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThickLine
             Case 7
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.SlantedDashDot
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.DoubleLine
         End Select
 
         tcolor = Color.Black
@@ -172,21 +172,21 @@ Partial Public Class Frm서식편집
 
         Select Case nTypeIndex
             Case 0
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.DoubleLine
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThinLine
             Case 1
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThickLine
-            Case 2
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumLine
-            Case 3
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.Dotted
-            Case 4
                 tsideType = FarPoint.Win.ComplexBorderSideStyle.Dashed
-            Case 5
+            Case 2
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.Dotted
+            Case 3
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.DashDot
+            Case 4
                 tsideType = FarPoint.Win.ComplexBorderSideStyle.DashDotDot
+            Case 5
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumLine
             Case 6
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumDashDotDot
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThickLine
             Case 7
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.SlantedDashDot
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.DoubleLine
         End Select
 
         tcolor = Color.Black
@@ -327,21 +327,21 @@ Partial Public Class Frm서식편집
 
         Select Case nTypeIndex
             Case 0
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.DoubleLine
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThinLine
             Case 1
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThickLine
-            Case 2
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumLine
-            Case 3
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.Dotted
-            Case 4
                 tsideType = FarPoint.Win.ComplexBorderSideStyle.Dashed
-            Case 5
+            Case 2
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.Dotted
+            Case 3
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.DashDot
+            Case 4
                 tsideType = FarPoint.Win.ComplexBorderSideStyle.DashDotDot
+            Case 5
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumLine
             Case 6
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumDashDotDot
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThickLine
             Case 7
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.SlantedDashDot
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.DoubleLine
         End Select
 
         tcolor = Color.Black
@@ -470,21 +470,21 @@ Partial Public Class Frm서식편집
 
         Select Case nTypeIndex
             Case 0
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.DoubleLine
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThinLine
             Case 1
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThickLine
-            Case 2
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumLine
-            Case 3
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.Dotted
-            Case 4
                 tsideType = FarPoint.Win.ComplexBorderSideStyle.Dashed
-            Case 5
+            Case 2
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.Dotted
+            Case 3
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.DashDot
+            Case 4
                 tsideType = FarPoint.Win.ComplexBorderSideStyle.DashDotDot
+            Case 5
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumLine
             Case 6
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.MediumDashDotDot
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.ThickLine
             Case 7
-                tsideType = FarPoint.Win.ComplexBorderSideStyle.SlantedDashDot
+                tsideType = FarPoint.Win.ComplexBorderSideStyle.DoubleLine
         End Select
 
         tcolor = Color.Black

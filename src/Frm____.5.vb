@@ -28,21 +28,21 @@ Partial Public Class Frm서식편집
         ' BorderStyle at its enum default.
         Select Case cmbBorder.SelectedIndex
             Case 0
-                BorderStyle = ComplexBorderSideStyle.Dotted
+                BorderStyle = ComplexBorderSideStyle.ThinLine
             Case 1
-                BorderStyle = ComplexBorderSideStyle.HairLine
+                BorderStyle = ComplexBorderSideStyle.Dashed
             Case 2
-                BorderStyle = ComplexBorderSideStyle.MediumLine
+                BorderStyle = ComplexBorderSideStyle.Dotted
             Case 3
-                BorderStyle = ComplexBorderSideStyle.DoubleLine
+                BorderStyle = ComplexBorderSideStyle.DashDot
             Case 4
-                BorderStyle = ComplexBorderSideStyle.ThickLine
+                BorderStyle = ComplexBorderSideStyle.DashDotDot
             Case 5
-                BorderStyle = ComplexBorderSideStyle.MediumDashDot
+                BorderStyle = ComplexBorderSideStyle.MediumLine
             Case 6
-                BorderStyle = ComplexBorderSideStyle.MediumDashDotDot
+                BorderStyle = ComplexBorderSideStyle.ThickLine
             Case 7
-                BorderStyle = ComplexBorderSideStyle.SlantedDashDot
+                BorderStyle = ComplexBorderSideStyle.DoubleLine
         End Select
 
         ' One NewBorder instance, always black, is shared by every cell that receives it.

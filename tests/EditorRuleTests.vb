@@ -75,4 +75,22 @@ Public Class EditorRuleTests
         Assert.Equal("txT8시험", Layout.Cells(4, 1).Tag)
         Assert.Equal("4,1", Spr("sprAttribute").ActiveSheet.GetText(0, 2) & "," & Spr("sprAttribute").ActiveSheet.GetText(0, 3))
     End Sub
+
+    ' cmbBorder: each entry of the line-style list draws the style it names, on each side and around the selection.
+    <Fact>
+    Public Sub EachLineStyleDrawsTheStyleItNames()
+        Dim Named = {"Solid:ThinLine", "Dash:Dashed", "Dot:Dotted", "Dash Dot:DashDot", "Dash Dot Dot:DashDotDot", "Medium Line:MediumLine", "Thick:ThickLine", "Double Line:DoubleLine"}
+        Dim Box = Ctl(Of DevComponents.DotNetBar.ComboBoxItem)("cmbBorder")
+        Assert.Equal(Named.Length, Box.Items.Count)
+        For i = 0 To Named.Length - 1
+            Box.SelectedIndex = i
+            Layout.ClearSelection() : Layout.AddSelection(i, 0, 1, 1)
+            For Each Side In {"btTopLine_Click", "btLeftLine_Click", "btRightLine_Click", "btBottomLine_Click"} : Click(Side) : Next
+            Layout.ClearSelection() : Layout.AddSelection(i, 2, 1, 1)
+            Click("btOutLine_Click")
+            For Each B As FarPoint.Win.ComplexBorder In {Layout.Cells(i, 0).Border, Layout.Cells(i, 2).Border}
+                Assert.Equal(Enumerable.Repeat(Named(i), 4), {B.Top, B.Left, B.Right, B.Bottom}.Select(Function(S) Box.SelectedItem.ToString() & ":" & S.Style.ToString()))
+            Next
+        Next
+    End Sub
 End Class
