@@ -262,8 +262,13 @@ Partial Public Class Frm서식편집
 
     Private Sub AttributeDelete(Row As Integer, Col As Integer, AttSprRow As Integer)
 
-        ' An AttSprRow of -1 clears only the form cell and leaves the attribute grid alone.
-        If AttSprRow > -1 Then sprAttribute.ActiveSheet.RemoveRows(AttSprRow, 1)
+        ' An AttSprRow of -1 clears only the form cell and leaves the attribute grid alone. A removed
+        ' row moves the rows below up: no field stays chosen, as after 적용, so 적용 can't write over the next.
+        If AttSprRow > -1 Then
+            sprAttribute.ActiveSheet.RemoveRows(AttSprRow, 1)
+            lblRow.Text = ""
+            sprProperty.ActiveSheet.ClearRange(0, 0, sprProperty.ActiveSheet.RowCount, sprProperty.ActiveSheet.ColumnCount, True)
+        End If
         With sprForm.Sheets(0)
             ' The formula is cleared before the value, so no formula is left to recompute the
             ' cell.

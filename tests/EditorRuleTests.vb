@@ -93,4 +93,17 @@ Public Class EditorRuleTests
             Next
         Next
     End Sub
+
+    ' AttributeDelete: after a field is deleted in the field list no field stays chosen, so 적용 writes over no other.
+    <Fact>
+    Public Sub ApplyAfterADeleteChangesNoOtherField()
+        Place("tx의사성명", 8, 4)
+        Place("txT8시험", 3, 2)
+        Run("sprAttribute_CellClick", Spr("sprAttribute"), Cell(0))
+        Spr("sprAttribute").ActiveSheet.SetActiveCell(0, 0)
+        Run("sprAttribute_KeyDown", Spr("sprAttribute"), New KeyEventArgs(Keys.Delete))
+        Click("cmdSummit_Click")
+        Assert.Equal({"txT8시험"}, Placed())
+        Assert.Equal("3,2,30", String.Join(",", Enumerable.Range(2, 3).Select(Function(c) Spr("sprAttribute").ActiveSheet.GetText(0, c))))
+    End Sub
 End Class
