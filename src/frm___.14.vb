@@ -190,6 +190,7 @@ Partial Public Class Frm제증명
 
         '텍스트박스를 셋팅한다음 다음줄로 커서를 이동시키면 텍스트박스가 내용과 함께 셀에 입력되고 visible=false로 변경
         With sprForm.Sheets(0)
+            TxtTextArea.SelectionLength = 0   ' Mono's TextBox throws when its text is replaced while a selection covers scrolled text
             If TxtTextArea.Text <> "" Then
                 '셀에 개행문자 포함 텍스트 입력하려면 .Multiline =True 속성 주어야한다.
                 Static _textBoxCellType As New GrapeCity.Win.Spread.InputMan.CellType.GcTextBoxCellType With {.Multiline = True}
