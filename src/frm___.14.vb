@@ -198,7 +198,7 @@ Partial Public Class Frm제증명
                 '        tooltip에 입력셀에 대할 도움말을 뿌려주고자 할때는  Text_return 을 ture로 설정하여
                 'txt.text를 담고있던 tooltipText를 .Text에 대입한다.
                 Text_Return(TxtTextArea)
-                .Cells(TxtCellRecord.TxtCellRow, TxtCellRecord.TxtCellCol).Value = TxtTextArea.Text
+                .Cells(TxtCellRecord.TxtCellRow, TxtCellRecord.TxtCellCol).Value = TxtTextArea.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)   ' Enter gives a bare LF under Mono: the cell gets CR LF as on Windows
             Else
                 ' An empty box clears the cell, so deleting all the text also erases the stored
                 ' value.

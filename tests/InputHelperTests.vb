@@ -584,4 +584,21 @@ Public Class InputHelperTests
             F.Close()
         End Try
     End Sub
+
+    ' M10: Enter typed in the overlay reaches the cell as CR LF (Mono's TextBox gives a bare LF).
+    <Fact>
+    Public Sub EnterInTheOverlayIsWrittenAsCrLf()
+        Dim F = Open0101()
+        Try
+            Dim C = Cell(F, "ta치료소견")
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+            F.TxtTextArea.Focus()
+            SendKeys.SendWait("I10{ENTER}M54.5")
+            Application.DoEvents()
+            Fire(F, "TxtTextArea_PreviewKeyDown", F.TxtTextArea, New PreviewKeyDownEventArgs(Keys.Tab))
+            Assert.Equal("I10" & vbCrLf & "M54.5", C.Value & "")
+        Finally
+            F.Close()
+        End Try
+    End Sub
 End Class
