@@ -161,7 +161,7 @@ Partial Public Class Frm제증명
         ' Same FormLoad rule as ChkSettingChanged: the option is persisted only while FormLoad is
         ' True.
         If FormLoad Then
-            Dim setting As New My.MySettings
+            Dim setting As My.MySettings = My.Settings   ' every setting is written on Save: a second instance's value would be overwritten by the next option saved
             setting.skHistoryNotClose = bChk병명과거력연속입력.Checked
             setting.Save()
         End If

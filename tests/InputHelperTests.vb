@@ -406,6 +406,26 @@ Public Class InputHelperTests
         End Try
     End Sub
 
+    ' M36: 병명과거력연속입력 ticked stays ticked when 상병내역불러오기제한 is then toggled and after a restart.
+    <Fact>
+    Public Sub DiagnosisHistoryOptionIsKept()
+        Dim F = Open0101()
+        Dim SkRead = My.Settings.SKCodeRead
+        Try
+            F.bChk병명과거력연속입력.Checked = True
+            Fire(F, "BarManager1_ItemClick", F.BarManager1, New DevExpress.XtraBars.ItemClickEventArgs(F.bChk병명과거력연속입력))
+            F.bChk상병내역불러오기제한.Checked = Not SkRead
+            Fire(F, "BarManager1_ItemClick", F.BarManager1, New DevExpress.XtraBars.ItemClickEventArgs(F.bChk상병내역불러오기제한))
+            F.Close()
+            My.Settings.Reload()
+            F = Open0101()
+            Assert.True(F.bChk병명과거력연속입력.Checked)
+        Finally
+            My.Settings.skHistoryNotClose = False : My.Settings.SKCodeRead = SkRead : My.Settings.Save()
+            F.Close()
+        End Try
+    End Sub
+
     ' M37: the layout is saved and reset; 종료 closes the screen and writes the sign-out time.
     <Fact>
     Public Sub LayoutIsSavedAndResetAndExitCloses()
