@@ -315,6 +315,7 @@ Partial Public Class Frm제증명
 
         If Trim(CertAttrRecord.Form) = "0301" Then
             sBtnIbHistory.Visible = True
+            sBtnIbHistory.BringToFront()   ' it lies under the disabled sBtnTongSeek, and Mono passes no click through a disabled button
         Else
             sBtnIbHistory.Visible = False
         End If

@@ -406,6 +406,21 @@ Public Class InputHelperTests
         End Try
     End Sub
 
+    ' 입원과거력, shown for 0301 as TongSeekBtnEnabled shows it, lies where the disabled 통원내역 lies: a click there reaches it.
+    <Fact>
+    Public Sub AdmissionHistoryButtonIsOnTopWhenShown()
+        Dim F = Open0101()
+        Try
+            mod제증명.CertAttrRecord.Form = "0301"
+            Fire(F, "TongSeekBtnEnabled")
+            Dim B = F.sBtnIbHistory
+            Assert.True(B.Visible And Not F.sBtnTongSeek.Enabled)
+            Assert.Same(B, B.Parent.GetChildAtPoint(B.Location + New Drawing.Size(B.Width \ 2, B.Height \ 2)))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     ' M36: 병명과거력연속입력 ticked stays ticked when 상병내역불러오기제한 is then toggled and after a restart.
     <Fact>
     Public Sub DiagnosisHistoryOptionIsKept()
