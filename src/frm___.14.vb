@@ -190,6 +190,7 @@ Partial Public Class Frm제증명
 
         '텍스트박스를 셋팅한다음 다음줄로 커서를 이동시키면 텍스트박스가 내용과 함께 셀에 입력되고 visible=false로 변경
         With sprForm.Sheets(0)
+            TxtTextArea.SelectionLength = 0   ' Mono's TextBox throws when its text is replaced while a selection covers scrolled text
             If TxtTextArea.Text <> "" Then
                 '셀에 개행문자 포함 텍스트 입력하려면 .Multiline =True 속성 주어야한다.
                 Static _textBoxCellType As New GrapeCity.Win.Spread.InputMan.CellType.GcTextBoxCellType With {.Multiline = True}
@@ -197,7 +198,7 @@ Partial Public Class Frm제증명
                 '        tooltip에 입력셀에 대할 도움말을 뿌려주고자 할때는  Text_return 을 ture로 설정하여
                 'txt.text를 담고있던 tooltipText를 .Text에 대입한다.
                 Text_Return(TxtTextArea)
-                .Cells(TxtCellRecord.TxtCellRow, TxtCellRecord.TxtCellCol).Value = TxtTextArea.Text
+                .Cells(TxtCellRecord.TxtCellRow, TxtCellRecord.TxtCellCol).Value = TxtTextArea.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)   ' Enter gives a bare LF under Mono: the cell gets CR LF as on Windows
             Else
                 ' An empty box clears the cell, so deleting all the text also erases the stored
                 ' value.
@@ -314,6 +315,7 @@ Partial Public Class Frm제증명
 
         If Trim(CertAttrRecord.Form) = "0301" Then
             sBtnIbHistory.Visible = True
+            sBtnIbHistory.BringToFront()   ' it lies under the disabled sBtnTongSeek, and Mono passes no click through a disabled button
         Else
             sBtnIbHistory.Visible = False
         End If

@@ -406,6 +406,41 @@ Public Class InputHelperTests
         End Try
     End Sub
 
+    ' 입원과거력, shown for 0301 as TongSeekBtnEnabled shows it, lies where the disabled 통원내역 lies: a click there reaches it.
+    <Fact>
+    Public Sub AdmissionHistoryButtonIsOnTopWhenShown()
+        Dim F = Open0101()
+        Try
+            mod제증명.CertAttrRecord.Form = "0301"
+            Fire(F, "TongSeekBtnEnabled")
+            Dim B = F.sBtnIbHistory
+            Assert.True(B.Visible And Not F.sBtnTongSeek.Enabled)
+            Assert.Same(B, B.Parent.GetChildAtPoint(B.Location + New Drawing.Size(B.Width \ 2, B.Height \ 2)))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M36: 병명과거력연속입력 ticked stays ticked when 상병내역불러오기제한 is then toggled and after a restart.
+    <Fact>
+    Public Sub DiagnosisHistoryOptionIsKept()
+        Dim F = Open0101()
+        Dim SkRead = My.Settings.SKCodeRead
+        Try
+            F.bChk병명과거력연속입력.Checked = True
+            Fire(F, "BarManager1_ItemClick", F.BarManager1, New DevExpress.XtraBars.ItemClickEventArgs(F.bChk병명과거력연속입력))
+            F.bChk상병내역불러오기제한.Checked = Not SkRead
+            Fire(F, "BarManager1_ItemClick", F.BarManager1, New DevExpress.XtraBars.ItemClickEventArgs(F.bChk상병내역불러오기제한))
+            F.Close()
+            My.Settings.Reload()
+            F = Open0101()
+            Assert.True(F.bChk병명과거력연속입력.Checked)
+        Finally
+            My.Settings.skHistoryNotClose = False : My.Settings.SKCodeRead = SkRead : My.Settings.Save()
+            F.Close()
+        End Try
+    End Sub
+
     ' M37: the layout is saved and reset; 종료 closes the screen and writes the sign-out time.
     <Fact>
     Public Sub LayoutIsSavedAndResetAndExitCloses()
@@ -562,6 +597,41 @@ Public Class InputHelperTests
             Fire(F, "TextInCell")
             Assert.Equal("안정 가료 요함", C.Value & "")
             Assert.False(F.TxtTextArea.Visible)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M10 under Mono: Tab leaves the overlay with all of a scrolled text selected (Ctrl+A); the text is written, no crash.
+    <Fact>
+    Public Sub OverlayIsLeftWithASelectionOverScrolledText()
+        Dim F = Open0101()
+        Try
+            Dim C = Cell(F, "ta치료소견")
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+            F.TxtTextArea.Focus()
+            F.TxtTextArea.AppendText(String.Join(vbCrLf, Enumerable.Range(1, 30)))
+            Fire(F, "TxtTextArea_KeyDown", F.TxtTextArea, New KeyEventArgs(Keys.Control Or Keys.A))
+            Fire(F, "TxtTextArea_PreviewKeyDown", F.TxtTextArea, New PreviewKeyDownEventArgs(Keys.Tab))
+            Assert.False(F.TxtTextArea.Visible)
+            Assert.Equal(String.Join(vbCrLf, Enumerable.Range(1, 30)), C.Value & "")
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' M10: Enter typed in the overlay reaches the cell as CR LF (Mono's TextBox gives a bare LF).
+    <Fact>
+    Public Sub EnterInTheOverlayIsWrittenAsCrLf()
+        Dim F = Open0101()
+        Try
+            Dim C = Cell(F, "ta치료소견")
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+            F.TxtTextArea.Focus()
+            SendKeys.SendWait("I10{ENTER}M54.5")
+            Application.DoEvents()
+            Fire(F, "TxtTextArea_PreviewKeyDown", F.TxtTextArea, New PreviewKeyDownEventArgs(Keys.Tab))
+            Assert.Equal("I10" & vbCrLf & "M54.5", C.Value & "")
         Finally
             F.Close()
         End Try
