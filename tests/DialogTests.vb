@@ -147,9 +147,10 @@ Public Class DialogTests
                 Fire(W, "모두이동_Click", Nothing, EventArgs.Empty)
                 Fire(W, "cmdSave_Click", W.cmdSave, EventArgs.Empty)
             End Sub)
-        Assert.Equal({"0101|진단서|1|1|1|1|1|0", "0401|출생증명서|1|1|1|1|1|0", "0918|손해보험진단서|1|1|1|1|1|0"}, Rows($"SELECT CONCAT_WS('|', cua_form, cua_formname, cua_auth, cua_read, cua_insert, cua_delete, cua_print, cua_dc) FROM ceruserauth WHERE cua_id = '{TestUser}'"))
-        Assert.Equal({"1|0101|C|1|1|1|0|1|1", "1|0401|C|1|1|1|0|1|1", "1|0918|C|1|1|1|0|1|1"}, Rows($"SELECT CONCAT_WS('|', auth_index, auth_procode, auth_gubun, auth_auth, auth_select, auth_insert, auth_update, auth_delete, auth_print) FROM authnew WHERE auth_user = '{TestUser}'"))
-        Assert.Equal({"0101|A", "0401|A", "0918|A"}, Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))
+        Dim Forms = Rows("SELECT DISTINCT CONCAT_WS('|', cf_form, cf_formname) FROM certificateform ORDER BY cf_form")
+        Assert.Equal(Forms.Select(Function(x) x & "|1|1|1|1|1|0"), Rows($"SELECT CONCAT_WS('|', cua_form, cua_formname, cua_auth, cua_read, cua_insert, cua_delete, cua_print, cua_dc) FROM ceruserauth WHERE cua_id = '{TestUser}'"))
+        Assert.Equal(Forms.Select(Function(x) "1|" & Split(x, "|")(0) & "|C|1|1|1|0|1|1"), Rows($"SELECT CONCAT_WS('|', auth_index, auth_procode, auth_gubun, auth_auth, auth_select, auth_insert, auth_update, auth_delete, auth_print) FROM authnew WHERE auth_user = '{TestUser}'"))
+        Assert.Equal(Forms.Select(Function(x) Split(x, "|")(0) & "|A"), Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))
     End Sub
 
     ' P1 + P2 (서식별출력설정): unticking 주민번호 for 0101 and saving stores the unticked code in baselist, and the main

@@ -63,12 +63,11 @@ Public Class FormVersionBirthTests
         End Try
     End Sub
 
-    ' M33: with birth-notice linking on (baselist JJM/birthinfo), 0401 shows the birth-notice button; a saved 0401 goes
+    ' M33: with birth-notice linking on (baselist JJM/birthinfo in the try data), 0401 shows the birth-notice button; a saved 0401 goes
     ' through the notice's send (its stand-in sends nothing) and the screen closes, no notice being left pending.
     <Fact>
     Public Sub BirthNoticeFormShowsItsButtonAndSavesThroughTheSend()
         Dim FirstAuto = Scalar("SELECT IFNULL(MAX(cl_auto), 0) FROM certificatelist")
-        BaseListR.Replace("JJM", "birthinfo")
         Dim F As Frm제증명 = Nothing
         Try
             F = OpenForm("0401")
@@ -86,7 +85,6 @@ Public Class FormVersionBirthTests
             Assert.True(F.IsDisposed)
         Finally
             If F IsNot Nothing AndAlso Not F.IsDisposed Then F.Close()
-            BaseListR.Delete("JJM", "birthinfo")
             My_EXECUTE(DbConnection, "DELETE FROM certificatelistattr WHERE cla_clauto > " & FirstAuto, WSREC.DBDir)
             My_EXECUTE(DbConnection, "DELETE FROM certificatelist WHERE cl_auto > " & FirstAuto, WSREC.DBDir)
         End Try

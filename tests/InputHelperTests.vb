@@ -272,18 +272,20 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M16: a click on a cb용도 combo fills its list with the usages of kt (42xx, not 4200).
+    ' M16: a click on a combo fills its list: cb용도 with the usages of kt (42xx, not 4200), cb향후치료 with its items
+    ' (certificateattrsitem).
     <Fact>
     Public Sub UsageComboIsFilledOnClick()
         Dim F = Open0101()
         Try
-            Dim C = Cell(F, "tx비고")
-            C.CellType = New CellType.ComboBoxCellType
-            C.Tag = "cb용도"
-            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
-            Dim Items = DirectCast(C.CellType, CellType.ComboBoxCellType).Items
-            Assert.Equal(7, Items.Length)
-            Assert.Equal("보험회사 제출용", Items(0))
+            Dim Items = Function(Code As String)
+                            Dim C = Cell(F, Code)
+                            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+                            Return DirectCast(C.CellType, CellType.ComboBoxCellType).Items
+                        End Function
+            Assert.Equal(7, Items("cb용도").Length)
+            Assert.Equal("보험회사 제출용", Items("cb용도")(0))
+            Assert.Equal({"통원 치료", "입원 치료", "경과 관찰"}, Items("cb향후치료"))
         Finally
             F.Close()
         End Try
@@ -450,21 +452,18 @@ Public Class InputHelperTests
         My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_version = '20260101' AND cfa_seq >= 950", WSREC.DBDir)
     End Sub
 
-    ' M19: a click on a "tt" look-up cell takes the address picked in the post-code search into the field its attribute names.
+    ' M19: a click on a "tt" look-up cell takes the post code and address picked in the post-code search into the fields its
+    ' attribute names (tt주소검색: tx우편번호, tx주소AREA).
     <Fact>
     Public Sub AddressLookUpFillsTheAddressField()
-        My_EXECUTE(DbConnection, "REPLACE INTO certificateattr (ca_attrcode, ca_attrname, ca_type, ca_etc1, ca_etc2) VALUES ('tt주소검색', '주소검색', 'TEXT', 'tx주소', '')", WSREC.DBDir)
         Dim F = Open0101()
         Try
-            Dim C = F.sprForm.Sheets(0).Cells(29, 3)
-            C.CellType = New CellType.EmptyCellType
-            C.Tag = "tt주소검색"
+            Dim C = Cell(F, "tt주소검색")
             WhenShown("PickDialog", Sub(W) PickFirst(W, "동교로"))
-            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, 29, 3, 0, 0, MouseButtons.Left, False, False))
-            Assert.Equal("서울특별시 마포구 동교로 45 101동 1203호", Cell(F, "tx주소").Value & "")
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+            Assert.Equal("03992|서울특별시 마포구 동교로 45 101동 1203호", Cell(F, "tx우편번호").Value & "|" & Cell(F, "tx주소AREA").Value)
         Finally
             F.Close()
-            My_EXECUTE(DbConnection, "DELETE FROM certificateattr WHERE ca_attrcode = 'tt주소검색'", WSREC.DBDir)
         End Try
     End Sub
 

@@ -6,38 +6,29 @@ Imports ralrito.InputHelperTests
 ''' code formatting and the typed-code replacement in the overlay. Run through the screen on the 0101 template.
 ''' </summary>
 Public Class InputRuleTests
-    ' M20: two check boxes of one CHECKONLY item (cells added to the 0101 layout for the test) exclude each other, and on
-    ' 0101 the item "coilbanadd" switches the title between 추가진단서 and 진단서.
+    ' M20: the two check boxes of the 0101 item "coilbanadd" exclude each other and switch the title (cell (1,1)) between
+    ' 추가진단서 and 진단서.
     <Fact>
     Public Sub CheckBoxesOfOneItemExcludeEachOtherAndSwitchThe0101Title()
-        Dim Rows = {"000|29|3", "001|29|6"}
-        For Each R In Rows
-            Dim P = Split(R, "|")
-            ParamExecute(DbConnection, WSREC.DBDir, "INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_index, cfa_type, cfa_row, cfa_col) " &
-                         "VALUES ('0101', '20260101', @p0, '진단서', 'coilbanadd', @p1, 'CHECKONLY', @p2, @p3)", 900 + Val(P(0)), P(0), P(1), P(2))
-        Next
         Dim F = Open0101()
         Try
             Dim Sh = F.sprForm.Sheets(0)
-            If Sh.RowCount < 30 Then Sh.RowCount = 30
-            For Each R In Rows
-                Dim P = Split(R, "|")
-                Sh.Cells(CInt(P(1)), CInt(P(2))).CellType = New CellType.CheckBoxCellType
-                Sh.Cells(CInt(P(1)), CInt(P(2))).Tag = P(0) & "coilbanadd"
-                Sh.Cells(CInt(P(1)), CInt(P(2))).Locked = False
-            Next
-            Dim Click = Sub(Col As Integer) Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, 29, Col, 0, 0, MouseButtons.Left, False, False))
-            Click(3)
+            Dim Box = Function(Index As String)
+                          Dim R, C As Integer
+                          Assert.True(mod제증명.FormAttrSeek("0101", mod제증명.CertAttrRecord.Version, "coilbanadd", "", R, C, "", True, Index))
+                          Return Sh.Cells(R, C)
+                      End Function
+            Dim Click = Sub(Index As String) Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, Box(Index).Row.Index, Box(Index).Column.Index, 0, 0, MouseButtons.Left, False, False))
+            Click("000")
             Assert.Equal("추   가   진   단   서", Sh.Cells(1, 1).Value & "")
-            Click(6)
-            Assert.True(CBool(Sh.Cells(29, 6).Value))
-            Assert.False(CBool(Sh.Cells(29, 3).Value))
+            Click("001")
+            Assert.True(CBool(Box("001").Value))
+            Assert.False(CBool(Box("000").Value))
             Assert.Equal("진   단   서", Sh.Cells(1, 1).Value & "")
-            Click(6)
-            Assert.False(CBool(Sh.Cells(29, 6).Value))
+            Click("001")
+            Assert.False(CBool(Box("001").Value))
         Finally
             F.Close()
-            My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_form = '0101' AND cfa_attrcode = 'coilbanadd'", WSREC.DBDir)
         End Try
     End Sub
 

@@ -138,7 +138,7 @@ Public Class MainScreenTests
         Assert.Equal("정하늘", Field("tx수진자명"))
         Assert.StartsWith("850312-2", Field("lb주민번호"))
         Assert.Equal("00001234", Field("lb차트번호"))
-        Assert.NotEqual("", Field("tx주소"))
+        Assert.NotEqual("", Field("tx주소AREA"))
         Assert.Equal("김민수", Field("tx의사성명"))
         Assert.Equal("정하늘", F.txtSinchungUser.Text)
     End Sub

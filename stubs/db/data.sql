@@ -67,10 +67,11 @@ REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_g
  ('1', 'clerk01', '제증명', '제증명', '', 1, '1', '1', '1', '1', '0', '1', 'ADMINISTRATOR');
 
 -- Settings of this program (JJM): search period 30 days, doctor's signature and seal, mobile number,
--- the patient's diagnoses, hospital seal; per-form lists empty.
+-- the patient's diagnoses, hospital seal; per-form lists empty; the birth-notice link on (birthinfo).
 REPLACE INTO baselist (bl_gubun, bl_code, bl_myung, bl_etc1) VALUES
  ('JJM', 'Date', '', '30'), ('JJM', 'docsign', '', ''), ('JJM', 'docjik', '', ''), ('JJM', 'tel', '', ''),
- ('JJM', 'jinryosklist', '', ''), ('JJM', 'hospitaljik', '', ''), ('JJM', 'wonbonset', '', ''), ('JJM', 'juminset', '', '');
+ ('JJM', 'jinryosklist', '', ''), ('JJM', 'hospitaljik', '', ''), ('JJM', 'wonbonset', '', ''), ('JJM', 'juminset', '', ''),
+ ('JJM', 'birthinfo', '', '');
 
 -- Workplaces / insurers and insurance companies.
 REPLACE INTO jh (jh_saupkiho, jh_yuhyung, jh_saupmyung, jh_etc1) VALUES

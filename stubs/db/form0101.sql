@@ -1,8 +1,14 @@
 -- Form 0101 (진단서), made with the program's template editor Frm서식편집 and saved by it to the central form server:
 -- its catalog attributes (certificateattr), the layout (certificateform.cf_file: the editor's SpreadSerializer.SaveXml
--- output as code page 949 bytes, written here as text converted to euckr, which gives the same bytes) and the cell map (certificateformattr), version 20260101. Then the hospital copy the
--- main screen reads (cs2002), as the program's distribution (cls제증명.FormDownLoad/FormAttrDownLoad/AttrDownLoad)
--- makes it: the same layout with cf_etc1..5 empty, the cell map and the catalog rows. Loaded by stubs/db/setup.sh.
+-- output as code page 949 bytes, written here as text converted to euckr, which gives the same bytes) and the cell map
+-- (certificateformattr), version 20260101. The title is at (1,1), where the 추가진단서/진단서 boxes (coilbanadd) write it;
+-- the address row holds tx우편번호, tx주소AREA and the look-up cell tt주소검색 (its catalog row names the two); rows
+-- 30-34 hold tx유형, tx피보주민번호, the combos cb용도, cb보험회사명, cb의뢰진료과목, cb향후치료 (its items in
+-- certificateattrsitem) and the treatment period co치료기간, dt치료기간, tx치료기간, each with its label. 0103 (상해진단서,
+-- whose rule computes that period) is 0101 retitled, with its cell map. Then the hospital copies the main screen reads
+-- (cs2002), as the program's distribution (cls제증명.FormDownLoad/FormAttrDownLoad/AttrDownLoad/AttrItemDownLoad)
+-- makes them: the same layouts with cf_etc1..5 empty, the cell maps, the catalog rows and the items. Loaded by
+-- stubs/db/setup.sh.
 USE certification;
 REPLACE INTO `certificateattr` (`ca_attrcode`, `ca_attrname`, `ca_type`, `ca_encoding`, `ca_base`, `ca_length`, `ca_basetext`, `ca_button`, `ca_multiline`, `ca_negdigit`, `ca_textinput`, `ca_width`, `ca_height`, `ca_etc1`, `ca_etc2`, `ca_etc3`, `ca_etc4`, `ca_etc5`) VALUES ('dt발병일','발병일','DATE/TIME','','0',20,'yyyy년 MM월 dd일','','0',0,'',0,0,'','','','','');
 REPLACE INTO `certificateattr` (`ca_attrcode`, `ca_attrname`, `ca_type`, `ca_encoding`, `ca_base`, `ca_length`, `ca_basetext`, `ca_button`, `ca_multiline`, `ca_negdigit`, `ca_textinput`, `ca_width`, `ca_height`, `ca_etc1`, `ca_etc2`, `ca_etc3`, `ca_etc4`, `ca_etc5`) VALUES ('dt발행일','발행일','DATE/TIME','','0',20,'yyyy년 MM월 dd일','','0',0,'',0,0,'','','','','');
@@ -55,6 +61,36 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <CellType id="21" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="50" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
       <CellType id="22" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="20" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
       <CellType id="23" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="10" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
+      <CellType id="24" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="10" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
+      <CellType id="25" class="FarPoint.Win.Spread.CellType.EmptyCellType" />
+      <CellType id="26" class="FarPoint.Win.Spread.CellType.CheckBoxCellType" Caption="" TextAlign="TextRightPictureLeft" FocusRectangle="Auto">
+        <CheckBoxPicture />
+      </CellType>
+      <CellType id="27" class="FarPoint.Win.Spread.CellType.CheckBoxCellType" Caption="" TextAlign="TextRightPictureLeft" FocusRectangle="Auto">
+        <CheckBoxPicture />
+      </CellType>
+      <CellType id="28" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="10" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
+      <CellType id="29" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="20" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
+      <CellType id="30" class="FarPoint.Win.Spread.CellType.ComboBoxCellType" Editable="False">
+        <Items />
+      </CellType>
+      <CellType id="31" class="FarPoint.Win.Spread.CellType.ComboBoxCellType" Editable="False">
+        <Items />
+      </CellType>
+      <CellType id="32" class="FarPoint.Win.Spread.CellType.ComboBoxCellType" Editable="False">
+        <Items />
+      </CellType>
+      <CellType id="33" class="FarPoint.Win.Spread.CellType.ComboBoxCellType" Editable="False">
+        <Items />
+      </CellType>
+      <CellType id="34" class="FarPoint.Win.Spread.CellType.CheckBoxCellType" Caption="" TextAlign="TextRightPictureLeft" FocusRectangle="Auto">
+        <CheckBoxPicture />
+      </CellType>
+      <CellType id="35" class="FarPoint.Win.Spread.CellType.CheckBoxCellType" Caption="" TextAlign="TextRightPictureLeft" FocusRectangle="Auto">
+        <CheckBoxPicture />
+      </CellType>
+      <CellType id="36" class="FarPoint.Win.Spread.CellType.DateTimeCellType" DateTimeFormat="UserDefined" UserDefinedFormat="yyyy년 MM월 dd일" NullDisplay="" CalendarSurroundingDaysColor="FF808080" />
+      <CellType id="37" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="3" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
     </CellTypes>
     <HorizontalGridLine type="Flat" color="FFFFFFFF" />
     <VerticalGridLine type="Flat" color="FFFFFFFF" />
@@ -170,7 +206,7 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <Row i="52" size="20" />
       <Row i="53" size="20" />
       <Row i="54" size="20" />
-      <Cell r="0" c="1" value="진    단    서" font="DejaVu Sans|20|1|3|1" halign="Center" valign="Center" />
+      <Cell r="0" c="1" halign="Center" valign="Center" />
       <Cell r="0" c="2" halign="Center" valign="Center" />
       <Cell r="0" c="3" halign="Center" valign="Center" />
       <Cell r="0" c="4" halign="Center" valign="Center" />
@@ -204,7 +240,7 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <Cell r="0" c="32" halign="Center" valign="Center" />
       <Cell r="0" c="33" halign="Center" valign="Center" />
       <Cell r="0" c="34" halign="Center" valign="Center" />
-      <Cell r="1" c="1" halign="Center" valign="Center" />
+      <Cell r="1" c="1" value="진    단    서" font="DejaVu Sans|20|1|3|1" halign="Center" valign="Center" />
       <Cell r="1" c="2" halign="Center" valign="Center" />
       <Cell r="1" c="3" halign="Center" valign="Center" />
       <Cell r="1" c="4" halign="Center" valign="Center" />
@@ -1022,7 +1058,7 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="MediumLine" color="FF000000" width="1" />
         </Border>
       </Cell>
-      <Cell r="6" c="7" value="tx주소" tag="tx주소" type="7" valign="Center">
+      <Cell r="6" c="7" value="tx우편번호" tag="tx우편번호" type="24" valign="Center">
         <Border>
           <Left style="MediumLine" color="FF000000" width="1" />
           <Top style="MediumLine" color="FF000000" width="1" />
@@ -1054,9 +1090,9 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="MediumLine" color="FF000000" width="1" />
         </Border>
       </Cell>
-      <Cell r="6" c="11" valign="Center">
+      <Cell r="6" c="11" value="tx주소AREA" tag="tx주소AREA" type="7" valign="Center">
         <Border>
-          <Left style="None" color="00FFFFFF" width="0" />
+          <Left style="ThinLine" color="FF000000" width="1" />
           <Top style="MediumLine" color="FF000000" width="1" />
           <Right style="None" color="00FFFFFF" width="0" />
           <Bottom style="MediumLine" color="FF000000" width="1" />
@@ -1222,9 +1258,9 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="MediumLine" color="FF000000" width="1" />
         </Border>
       </Cell>
-      <Cell r="6" c="32" valign="Center">
+      <Cell r="6" c="32" value="주소 검색" tag="tt주소검색" type="25" halign="Center" valign="Center">
         <Border>
-          <Left style="None" color="00FFFFFF" width="0" />
+          <Left style="ThinLine" color="FF000000" width="1" />
           <Top style="MediumLine" color="FF000000" width="1" />
           <Right style="None" color="00FFFFFF" width="0" />
           <Bottom style="MediumLine" color="FF000000" width="1" />
@@ -5916,8 +5952,146 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="MediumLine" color="FF000000" width="1" />
         </Border>
       </Cell>
+      <Cell r="30" c="1" value="구 분" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="30" c="7" tag="000coilbanadd" type="26" valign="Center" />
+      <Cell r="30" c="8" value="추가진단서" halign="Center" valign="Center" />
+      <Cell r="30" c="12" tag="001coilbanadd" type="27" valign="Center" />
+      <Cell r="30" c="13" value="진단서" halign="Center" valign="Center" />
+      <Cell r="30" c="17" value="보험 유형" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="30" c="23" value="tx유형" tag="tx유형" type="28" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="31" c="1" value="피보험자 주민번호" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="31" c="7" value="tx피보주민번호" tag="tx피보주민번호" type="29" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="31" c="17" value="제출 용도" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="31" c="23" tag="cb용도" type="30" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="32" c="1" value="보험회사" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="32" c="7" tag="cb보험회사명" type="31" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="32" c="17" value="의뢰 진료과목" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="32" c="23" tag="cb의뢰진료과목" type="32" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="33" c="1" value="향후 치료" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="33" c="7" tag="cb향후치료" type="33" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="34" c="1" value="치료 기간" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="34" c="7" tag="000co치료기간" type="34" valign="Center" />
+      <Cell r="34" c="8" value="발병일부터" halign="Center" valign="Center" />
+      <Cell r="34" c="12" tag="001co치료기간" type="35" valign="Center" />
+      <Cell r="34" c="13" value="진단일부터" halign="Center" valign="Center" />
+      <Cell r="34" c="17" tag="dt치료기간" type="36" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="34" c="25" value="까지" halign="Center" valign="Center" />
+      <Cell r="34" c="27" value="tx치료기간" tag="tx치료기간" type="37" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="34" c="30" value="일간" halign="Center" valign="Center" />
       <Cell r="54" c="49" value="" />
-      <Span r="0" c="1" rc="2" cc="34" />
+      <Span r="1" c="1" rc="2" cc="34" />
       <Span r="3" c="1" rc="1" cc="4" />
       <Span r="3" c="5" rc="1" cc="8" />
       <Span r="3" c="23" rc="1" cc="4" />
@@ -5933,7 +6107,9 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <Span r="5" c="17" rc="1" cc="6" />
       <Span r="5" c="23" rc="1" cc="12" />
       <Span r="6" c="1" rc="1" cc="6" />
-      <Span r="6" c="7" rc="1" cc="28" />
+      <Span r="6" c="7" rc="1" cc="4" />
+      <Span r="6" c="11" rc="1" cc="21" />
+      <Span r="6" c="32" rc="1" cc="3" />
       <Span r="7" c="1" rc="1" cc="6" />
       <Span r="7" c="7" rc="1" cc="10" />
       <Span r="7" c="17" rc="1" cc="6" />
@@ -5962,6 +6138,28 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <Span r="28" c="19" rc="1" cc="8" />
       <Span r="28" c="27" rc="1" cc="4" />
       <Span r="28" c="31" rc="1" cc="4" />
+      <Span r="30" c="1" rc="1" cc="6" />
+      <Span r="30" c="8" rc="1" cc="4" />
+      <Span r="30" c="13" rc="1" cc="4" />
+      <Span r="30" c="17" rc="1" cc="6" />
+      <Span r="30" c="23" rc="1" cc="12" />
+      <Span r="31" c="1" rc="1" cc="6" />
+      <Span r="31" c="7" rc="1" cc="10" />
+      <Span r="31" c="17" rc="1" cc="6" />
+      <Span r="31" c="23" rc="1" cc="12" />
+      <Span r="32" c="1" rc="1" cc="6" />
+      <Span r="32" c="7" rc="1" cc="10" />
+      <Span r="32" c="17" rc="1" cc="6" />
+      <Span r="32" c="23" rc="1" cc="12" />
+      <Span r="33" c="1" rc="1" cc="6" />
+      <Span r="33" c="7" rc="1" cc="10" />
+      <Span r="34" c="1" rc="1" cc="6" />
+      <Span r="34" c="8" rc="1" cc="4" />
+      <Span r="34" c="13" rc="1" cc="4" />
+      <Span r="34" c="17" rc="1" cc="8" />
+      <Span r="34" c="25" rc="1" cc="2" />
+      <Span r="34" c="27" rc="1" cc="3" />
+      <Span r="34" c="30" rc="1" cc="2" />
     </Data>
     <ColumnHeader rows="1" cols="50" visible="0" autoText="Numbers">
       <DefaultRow i="-1" size="20" />
@@ -5984,7 +6182,7 @@ REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_f
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',5,'진단서','lb성별','','성별','TEXT','',5,7,10,0,'','','','','','','');
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',6,'진단서','tx나이','','나이','TEXT','',5,14,10,0,'','','','','','','');
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',7,'진단서','tx전화번호','','전화번호','TEXT','',5,23,50,0,'','','','','','','');
-REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',8,'진단서','tx주소','','주소','TEXT','',6,7,200,0,'','','','','','','');
+REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',8,'진단서','tx우편번호','','우편번호','TEXT','',6,7,10,0,'','','','','','','');
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',9,'진단서','dt발병일','','발병일','DATE/TIME','',7,7,20,0,'','','','','','','');
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',10,'진단서','dt진단일','','진단일','DATE/TIME','',7,23,20,0,'','','','','','','');
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',11,'진단서','ta상병명칭','','병명','TEXTAREA','',8,7,2000,0,'','','','','','','');
@@ -6000,11 +6198,52 @@ REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_f
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',21,'진단서','tx의사성명','','의사 성명','TEXT','',28,19,50,0,'','','','','','','');
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',22,'진단서','txDocSign','','의사 서명','TEXT','',28,27,20,0,'','','','','','','');
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0101','20260101',23,'진단서','tx병원직인','','병원 직인','TEXT','',28,31,10,0,'','','655,548,50,50','','','','');
+REPLACE INTO certificateattr (ca_attrcode, ca_attrname, ca_type, ca_encoding, ca_base, ca_length, ca_basetext, ca_button, ca_multiline, ca_negdigit, ca_textinput, ca_width, ca_height, ca_etc1, ca_etc2, ca_etc3, ca_etc4, ca_etc5) VALUES
+ ('tx우편번호','우편번호','TEXT','','0',10,'','','0',0,'',0,0,'','','','',''),
+ ('tx주소AREA','주소','TEXT','','0',200,'','','0',0,'',0,0,'','','','',''),
+ ('tt주소검색','주소 검색','TITLE','','0',0,'','','0',0,'',0,0,'tx우편번호','tx주소AREA','','',''),
+ ('coilbanadd','추가진단서 여부','CHECKONLY','','0',0,'','','0',0,'',0,0,'','','','',''),
+ ('tx유형','보험 유형','TEXT','','0',10,'','','0',0,'',0,0,'','','','',''),
+ ('tx피보주민번호','피보험자 주민번호','TEXT','','0',20,'','','0',0,'',0,0,'','','','',''),
+ ('cb용도','제출 용도','COMBO','','0',100,'','','0',0,'',0,0,'','','','',''),
+ ('cb보험회사명','보험회사','COMBO','','0',100,'','','0',0,'',0,0,'','','','',''),
+ ('cb의뢰진료과목','의뢰 진료과목','COMBO','','0',100,'','','0',0,'',0,0,'','','','',''),
+ ('cb향후치료','향후 치료','COMBO','','0',100,'','','0',0,'',0,0,'','','','',''),
+ ('co치료기간','치료기간 기준','CHECKONLY','','0',0,'','','0',0,'',0,0,'','','','',''),
+ ('dt치료기간','치료 종료일','DATE/TIME','','0',20,'yyyy년 MM월 dd일','','0',0,'',0,0,'','','','',''),
+ ('tx치료기간','치료 일수','TEXT','','0',3,'','','0',0,'',0,0,'','','','','');
+REPLACE INTO certificateattrsitem (cai_attrcode, cai_seq, cai_item, cai_etc1, cai_etc2, cai_etc3, cai_etc4, cai_etc5) VALUES
+ ('cb향후치료',1,'통원 치료','','','','',''), ('cb향후치료',2,'입원 치료','','','','',''), ('cb향후치료',3,'경과 관찰','','','','','');
+REPLACE INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_index, cfa_attrname, cfa_type, cfa_encoding, cfa_row, cfa_col, cfa_size, cfa_maxrows, cfa_caltype, cfa_calculation, cfa_etc1, cfa_etc2, cfa_etc3, cfa_etc4, cfa_etc5) VALUES
+ ('0101','20260101',24,'진단서','tx주소AREA','','주소','TEXT','',6,11,200,0,'','','','','','',''),
+ ('0101','20260101',25,'진단서','tt주소검색','','주소 검색','TITLE','',6,32,0,0,'','','','','','',''),
+ ('0101','20260101',26,'진단서','coilbanadd','000','추가진단서 여부','CHECKONLY','',30,7,0,0,'','','','','','',''),
+ ('0101','20260101',27,'진단서','coilbanadd','001','추가진단서 여부','CHECKONLY','',30,12,0,0,'','','','','','',''),
+ ('0101','20260101',28,'진단서','tx유형','','보험 유형','TEXT','',30,23,10,0,'','','','','','',''),
+ ('0101','20260101',29,'진단서','tx피보주민번호','','피보험자 주민번호','TEXT','',31,7,20,0,'','','','','','',''),
+ ('0101','20260101',30,'진단서','cb용도','','제출 용도','COMBO','',31,23,100,0,'','','','','','',''),
+ ('0101','20260101',31,'진단서','cb보험회사명','','보험회사','COMBO','',32,7,100,0,'','','','','','',''),
+ ('0101','20260101',32,'진단서','cb의뢰진료과목','','의뢰 진료과목','COMBO','',32,23,100,0,'','','','','','',''),
+ ('0101','20260101',33,'진단서','cb향후치료','','향후 치료','COMBO','',33,7,100,0,'','','','','','',''),
+ ('0101','20260101',34,'진단서','co치료기간','000','치료기간 기준','CHECKONLY','',34,7,0,0,'','','','','','',''),
+ ('0101','20260101',35,'진단서','co치료기간','001','치료기간 기준','CHECKONLY','',34,12,0,0,'','','','','','',''),
+ ('0101','20260101',36,'진단서','dt치료기간','','치료 종료일','DATE/TIME','',34,17,20,0,'','','','','','',''),
+ ('0101','20260101',37,'진단서','tx치료기간','','치료 일수','TEXT','',34,27,3,0,'','','','','','','');
+-- 0103 (상해진단서): 0101's layout retitled and its cell map, for the treatment-period rule of 0103 (co치료기간).
+REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
+  SELECT '0103', cf_version, '상해진단서', cf_class, REPLACE(cf_file, CAST(CONVERT(_utf8mb4'진    단    서' USING euckr) AS BINARY),
+         CAST(CONVERT(_utf8mb4'상  해  진  단  서' USING euckr) AS BINARY)), cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5
+  FROM certificateform WHERE cf_form = '0101' AND cf_version = '20260101';
+DELETE FROM certificateformattr WHERE cfa_form = '0103';
+INSERT INTO certificateformattr SELECT '0103', cfa_version, cfa_seq, '상해진단서', cfa_attrcode, cfa_index, cfa_attrname, cfa_type, cfa_encoding,
+  cfa_row, cfa_col, cfa_size, cfa_maxrows, cfa_caltype, cfa_calculation, cfa_etc1, cfa_etc2, cfa_etc3, cfa_etc4, cfa_etc5
+  FROM certificateformattr WHERE cfa_form = '0101' AND cfa_version = '20260101';
 USE cs2002;
 REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
   SELECT cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, '', '', '', '', ''
-  FROM certification.certificateform WHERE cf_form = '0101' AND cf_version = '20260101';
-DELETE FROM certificateformattr WHERE cfa_form = '0101' AND cfa_version = '20260101';
-INSERT INTO certificateformattr SELECT * FROM certification.certificateformattr WHERE cfa_form = '0101' AND cfa_version = '20260101';
+  FROM certification.certificateform WHERE cf_form IN ('0101', '0103') AND cf_version = '20260101';
+DELETE FROM certificateformattr WHERE cfa_form IN ('0101', '0103') AND cfa_version = '20260101';
+INSERT INTO certificateformattr SELECT * FROM certification.certificateformattr WHERE cfa_form IN ('0101', '0103') AND cfa_version = '20260101';
 REPLACE INTO certificateattr SELECT * FROM certification.certificateattr
   WHERE ca_attrcode IN (SELECT cfa_attrcode FROM certification.certificateformattr WHERE cfa_form = '0101' AND cfa_version = '20260101');
+REPLACE INTO certificateattrsitem SELECT cai_attrcode, cai_seq, cai_item, '', '', '', '', '' FROM certification.certificateattrsitem;

@@ -6,7 +6,8 @@
 -- form server, like 0101: 0101's layout opened from the list, retitled (and its closing line), and the fields the birth
 -- notice reads (Frm제증명.birthInfoSend) placed from the catalog in rows 30-34, merged and framed, with their labels:
 -- tx출생아성명, dt출생일, dt출생시간, co출생아성별 (boxes 000 남, 001 여, 002 미상), co다태 (000 쌍태, 001 삼태, 002 그 이상
--- with tx다태수), co출산순위 (000-003: 1-4); tx수진자명 (the mother) is 0101's. Its catalog rows, layout (code page 949
+-- with tx다태수), co출산순위 (000-003: 1-4); tx수진자명 (the mother) is 0101's; in row 35 dt부생년월일 and tx부나이
+-- (the father's age, which the screen computes from his birth date). Its catalog rows, layout (code page 949
 -- bytes, as text converted to euckr) and cell map follow, as the editor stored them.
 -- Then the hospital copy (cs2002) as the distribution makes it, and the rights of ADMINISTRATOR and clerk01
 -- (ceruserauth, and authnew as data.sql mirrors them). Loaded by stubs/db/setup.sh after form0101.sql.
@@ -98,6 +99,8 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <CellType id="37" class="FarPoint.Win.Spread.CellType.CheckBoxCellType" Caption="" TextAlign="TextRightPictureLeft" FocusRectangle="Auto">
         <CheckBoxPicture />
       </CellType>
+      <CellType id="38" class="FarPoint.Win.Spread.CellType.DateTimeCellType" DateTimeFormat="UserDefined" UserDefinedFormat="yyyy년 MM월 dd일" NullDisplay="" CalendarSurroundingDaysColor="FF808080" />
+      <CellType id="39" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="3" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
     </CellTypes>
     <HorizontalGridLine type="Flat" color="FFFFFFFF" />
     <VerticalGridLine type="Flat" color="FFFFFFFF" />
@@ -7319,6 +7322,38 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="DoubleLine" color="FF000000" width="1" />
         </Border>
       </Cell>
+      <Cell r="35" c="1" value="부 생년월일" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="35" c="7" tag="dt부생년월일" type="38" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="35" c="17" value="부 나이" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="35" c="23" value="tx부나이" tag="tx부나이" type="39" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
       <Cell r="54" c="49" value="" />
       <Span r="0" c="1" rc="2" cc="34" />
       <Span r="3" c="1" rc="1" cc="4" />
@@ -7385,6 +7420,10 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <Span r="34" c="12" rc="1" cc="3" />
       <Span r="34" c="16" rc="1" cc="3" />
       <Span r="34" c="20" rc="1" cc="3" />
+      <Span r="35" c="1" rc="1" cc="6" />
+      <Span r="35" c="7" rc="1" cc="10" />
+      <Span r="35" c="17" rc="1" cc="6" />
+      <Span r="35" c="23" rc="1" cc="12" />
     </Data>
     <ColumnHeader rows="1" cols="50" visible="0" autoText="Numbers">
       <DefaultRow i="-1" size="20" />
@@ -7439,6 +7478,12 @@ REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_f
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0401','20260101',36,'출생증명서','co출산순위','002','출산 순위','CHECKONLY','',34,15,0,0,'','','','','','','');
 REPLACE INTO `certificateformattr` (`cfa_form`, `cfa_version`, `cfa_seq`, `cfa_formname`, `cfa_attrcode`, `cfa_index`, `cfa_attrname`, `cfa_type`, `cfa_encoding`, `cfa_row`, `cfa_col`, `cfa_size`, `cfa_maxrows`, `cfa_caltype`, `cfa_calculation`, `cfa_etc1`, `cfa_etc2`, `cfa_etc3`, `cfa_etc4`, `cfa_etc5`) VALUES ('0401','20260101',37,'출생증명서','co출산순위','003','출산 순위','CHECKONLY','',34,19,0,0,'','','','','','','');
 
+REPLACE INTO certificateattr (ca_attrcode, ca_attrname, ca_type, ca_encoding, ca_base, ca_length, ca_basetext, ca_button, ca_multiline, ca_negdigit, ca_textinput, ca_width, ca_height, ca_etc1, ca_etc2, ca_etc3, ca_etc4, ca_etc5) VALUES
+ ('dt부생년월일','부 생년월일','DATE/TIME','','0',20,'yyyy년 MM월 dd일','','0',0,'',0,0,'','','','',''),
+ ('tx부나이','부 나이','TEXT','','0',3,'','','0',0,'',0,0,'','','','','');
+REPLACE INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_index, cfa_attrname, cfa_type, cfa_encoding, cfa_row, cfa_col, cfa_size, cfa_maxrows, cfa_caltype, cfa_calculation, cfa_etc1, cfa_etc2, cfa_etc3, cfa_etc4, cfa_etc5) VALUES
+ ('0401','20260101',38,'출생증명서','dt부생년월일','','부 생년월일','DATE/TIME','',35,7,20,0,'','','','','','',''),
+ ('0401','20260101',39,'출생증명서','tx부나이','','부 나이','TEXT','',35,23,3,0,'','','','','','','');
 USE cs2002;
 REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
   SELECT cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, '', '', '', '', ''
