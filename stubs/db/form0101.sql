@@ -1,9 +1,9 @@
 -- Form 0101 (진단서), made with the program's template editor Frm서식편집 and saved by it to the central form server:
 -- its catalog attributes (certificateattr), the layout (certificateform.cf_file: the editor's SpreadSerializer.SaveXml
 -- output as code page 949 bytes, written here as text converted to euckr, which gives the same bytes) and the cell map
--- (certificateformattr), version 20260101. The title is at (1,1), where the 추가진단서/진단서 boxes (coilbanadd) write it;
--- the address row holds tx우편번호, tx주소AREA and the look-up cell tt주소검색 (its catalog row names the two); rows
--- 30-34 hold tx유형, tx피보주민번호, the combos cb용도, cb보험회사명, cb의뢰진료과목, cb향후치료 (its items in
+-- (certificateformattr), version 20260101. The title is at (1,1), where the 추가진단서/진단서 boxes (coilbanadd, row 30,
+-- which printing hides) write it; the address row holds tx우편번호, tx주소AREA and the look-up cell tt주소검색 (its
+-- catalog row names the two); rows 31-34 hold tx유형, tx피보주민번호, the combos cb용도, cb보험회사명, cb의뢰진료과목, cb향후치료 (its items in
 -- certificateattrsitem) and the treatment period co치료기간, dt치료기간, tx치료기간, each with its label. 0103 (상해진단서,
 -- whose rule computes that period) is 0101 retitled, with its cell map. Then the hospital copies the main screen reads
 -- (cs2002), as the program's distribution (cls제증명.FormDownLoad/FormAttrDownLoad/AttrDownLoad/AttrItemDownLoad)
@@ -69,8 +69,10 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <CellType id="27" class="FarPoint.Win.Spread.CellType.CheckBoxCellType" Caption="" TextAlign="TextRightPictureLeft" FocusRectangle="Auto">
         <CheckBoxPicture />
       </CellType>
-      <CellType id="28" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="10" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
-      <CellType id="29" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="20" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
+      <CellType id="28" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="20" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
+      <CellType id="29" class="FarPoint.Win.Spread.CellType.ComboBoxCellType" Editable="False">
+        <Items />
+      </CellType>
       <CellType id="30" class="FarPoint.Win.Spread.CellType.ComboBoxCellType" Editable="False">
         <Items />
       </CellType>
@@ -80,9 +82,7 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <CellType id="32" class="FarPoint.Win.Spread.CellType.ComboBoxCellType" Editable="False">
         <Items />
       </CellType>
-      <CellType id="33" class="FarPoint.Win.Spread.CellType.ComboBoxCellType" Editable="False">
-        <Items />
-      </CellType>
+      <CellType id="33" class="FarPoint.Win.Spread.CellType.TextCellType" MaxLength="10" Multiline="False" WordWrap="False" ShrinkToFit="False" ScrollBars="None" />
       <CellType id="34" class="FarPoint.Win.Spread.CellType.CheckBoxCellType" Caption="" TextAlign="TextRightPictureLeft" FocusRectangle="Auto">
         <CheckBoxPicture />
       </CellType>
@@ -5964,22 +5964,6 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <Cell r="30" c="8" value="추가진단서" halign="Center" valign="Center" />
       <Cell r="30" c="12" tag="001coilbanadd" type="27" valign="Center" />
       <Cell r="30" c="13" value="진단서" halign="Center" valign="Center" />
-      <Cell r="30" c="17" value="보험 유형" halign="Center" valign="Center">
-        <Border>
-          <Left style="MediumLine" color="FF000000" width="1" />
-          <Top style="MediumLine" color="FF000000" width="1" />
-          <Right style="MediumLine" color="FF000000" width="1" />
-          <Bottom style="MediumLine" color="FF000000" width="1" />
-        </Border>
-      </Cell>
-      <Cell r="30" c="23" value="tx유형" tag="tx유형" type="28" valign="Center">
-        <Border>
-          <Left style="MediumLine" color="FF000000" width="1" />
-          <Top style="MediumLine" color="FF000000" width="1" />
-          <Right style="MediumLine" color="FF000000" width="1" />
-          <Bottom style="MediumLine" color="FF000000" width="1" />
-        </Border>
-      </Cell>
       <Cell r="31" c="1" value="피보험자 주민번호" halign="Center" valign="Center">
         <Border>
           <Left style="MediumLine" color="FF000000" width="1" />
@@ -5988,7 +5972,7 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="MediumLine" color="FF000000" width="1" />
         </Border>
       </Cell>
-      <Cell r="31" c="7" value="tx피보주민번호" tag="tx피보주민번호" type="29" valign="Center">
+      <Cell r="31" c="7" value="tx피보주민번호" tag="tx피보주민번호" type="28" valign="Center">
         <Border>
           <Left style="MediumLine" color="FF000000" width="1" />
           <Top style="MediumLine" color="FF000000" width="1" />
@@ -6004,7 +5988,7 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="MediumLine" color="FF000000" width="1" />
         </Border>
       </Cell>
-      <Cell r="31" c="23" tag="cb용도" type="30" valign="Center">
+      <Cell r="31" c="23" tag="cb용도" type="29" valign="Center">
         <Border>
           <Left style="MediumLine" color="FF000000" width="1" />
           <Top style="MediumLine" color="FF000000" width="1" />
@@ -6020,7 +6004,7 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="MediumLine" color="FF000000" width="1" />
         </Border>
       </Cell>
-      <Cell r="32" c="7" tag="cb보험회사명" type="31" valign="Center">
+      <Cell r="32" c="7" tag="cb보험회사명" type="30" valign="Center">
         <Border>
           <Left style="MediumLine" color="FF000000" width="1" />
           <Top style="MediumLine" color="FF000000" width="1" />
@@ -6036,7 +6020,7 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="MediumLine" color="FF000000" width="1" />
         </Border>
       </Cell>
-      <Cell r="32" c="23" tag="cb의뢰진료과목" type="32" valign="Center">
+      <Cell r="32" c="23" tag="cb의뢰진료과목" type="31" valign="Center">
         <Border>
           <Left style="MediumLine" color="FF000000" width="1" />
           <Top style="MediumLine" color="FF000000" width="1" />
@@ -6052,7 +6036,23 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
           <Bottom style="MediumLine" color="FF000000" width="1" />
         </Border>
       </Cell>
-      <Cell r="33" c="7" tag="cb향후치료" type="33" valign="Center">
+      <Cell r="33" c="7" tag="cb향후치료" type="32" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="33" c="17" value="보험 유형" halign="Center" valign="Center">
+        <Border>
+          <Left style="MediumLine" color="FF000000" width="1" />
+          <Top style="MediumLine" color="FF000000" width="1" />
+          <Right style="MediumLine" color="FF000000" width="1" />
+          <Bottom style="MediumLine" color="FF000000" width="1" />
+        </Border>
+      </Cell>
+      <Cell r="33" c="23" value="tx유형" tag="tx유형" type="33" valign="Center">
         <Border>
           <Left style="MediumLine" color="FF000000" width="1" />
           <Top style="MediumLine" color="FF000000" width="1" />
@@ -6141,8 +6141,6 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <Span r="30" c="1" rc="1" cc="6" />
       <Span r="30" c="8" rc="1" cc="4" />
       <Span r="30" c="13" rc="1" cc="4" />
-      <Span r="30" c="17" rc="1" cc="6" />
-      <Span r="30" c="23" rc="1" cc="12" />
       <Span r="31" c="1" rc="1" cc="6" />
       <Span r="31" c="7" rc="1" cc="10" />
       <Span r="31" c="17" rc="1" cc="6" />
@@ -6153,6 +6151,8 @@ REPLACE INTO `certificateform` (`cf_form`, `cf_version`, `cf_formname`, `cf_clas
       <Span r="32" c="23" rc="1" cc="12" />
       <Span r="33" c="1" rc="1" cc="6" />
       <Span r="33" c="7" rc="1" cc="10" />
+      <Span r="33" c="17" rc="1" cc="6" />
+      <Span r="33" c="23" rc="1" cc="12" />
       <Span r="34" c="1" rc="1" cc="6" />
       <Span r="34" c="8" rc="1" cc="4" />
       <Span r="34" c="13" rc="1" cc="4" />
@@ -6219,7 +6219,7 @@ REPLACE INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, 
  ('0101','20260101',25,'진단서','tt주소검색','','주소 검색','TITLE','',6,32,0,0,'','','','','','',''),
  ('0101','20260101',26,'진단서','coilbanadd','000','추가진단서 여부','CHECKONLY','',30,7,0,0,'','','','','','',''),
  ('0101','20260101',27,'진단서','coilbanadd','001','추가진단서 여부','CHECKONLY','',30,12,0,0,'','','','','','',''),
- ('0101','20260101',28,'진단서','tx유형','','보험 유형','TEXT','',30,23,10,0,'','','','','','',''),
+ ('0101','20260101',28,'진단서','tx유형','','보험 유형','TEXT','',33,23,10,0,'','','','','','',''),
  ('0101','20260101',29,'진단서','tx피보주민번호','','피보험자 주민번호','TEXT','',31,7,20,0,'','','','','','',''),
  ('0101','20260101',30,'진단서','cb용도','','제출 용도','COMBO','',31,23,100,0,'','','','','','',''),
  ('0101','20260101',31,'진단서','cb보험회사명','','보험회사','COMBO','',32,7,100,0,'','','','','','',''),
