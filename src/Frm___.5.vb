@@ -430,8 +430,8 @@ Partial Public Class Frm제증명
                         mJumin = CertAttrRecord.Jumin
                     ElseIf attr = "tx가입자주민등록번호" Or attr = "tx피보주민번호" Then
                         ' Resident numbers come from the cell's ErrorText, not its Value, with
-                        ' hyphens removed. Only the 가입자 and 피보 codes go through Encryptsql.
-                        mJumin = Encryptsql(Replace(.Cells(attrRow, attrCol).ErrorText, "-", ""))
+                        ' hyphens removed; SaveListAttr encrypts them (encrypted here too, they were stored twice encrypted).
+                        mJumin = Replace(.Cells(attrRow, attrCol).ErrorText, "-", "")
                     ElseIf attr = "tx소득자주민번호" Or attr = "tx세대주주민번호" Then
                         mJumin = Replace(.Cells(attrRow, attrCol).ErrorText, "-", "")
                     Else
@@ -453,7 +453,7 @@ Partial Public Class Frm제증명
                     If attr = "lb주민번호" Then
                         mJumin = CertAttrRecord.Jumin
                     ElseIf attr = "tx가입자주민등록번호" Or attr = "tx피보주민번호" Then
-                        mJumin = Encryptsql(Replace(.Cells(attrRow, attrCol).ErrorText, "-", ""))
+                        mJumin = Replace(.Cells(attrRow, attrCol).ErrorText, "-", "")   ' UpdateListAttr encrypts it
                     ElseIf attr = "tx소득자주민번호" Or attr = "tx세대주주민번호" Then
                         mJumin = Replace(.Cells(attrRow, attrCol).ErrorText, "-", "")
                     Else

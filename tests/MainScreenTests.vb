@@ -163,11 +163,16 @@ Public Class MainScreenTests
         Dim R, C As Integer
         FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "tx비고", "", R, C)
         F.sprForm.Sheets(0).Cells(R, C).Value = "보험 제출용"
+        FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "tx피보주민번호", "", R, C)
+        F.sprForm.Sheets(0).SetActiveCell(R, C)
+        F.sprForm.Sheets(0).Cells(R, C).Value = "6001011234567"
+        Run("sprForm_Change", F.sprForm, New ChangeEventArgs(Nothing, R, C))
         Click("dBtnSave_Click")
         Assert.Equal({Num & "|ADMINISTRATOR"}, Saved("cl_num, cl_upuser"))
         Assert.Equal("보험 제출용", Scalar("SELECT cla_value FROM certificatelistattr WHERE cla_attrcode = 'tx비고' AND cla_clauto > " & FirstAuto))
         Reopen(Num)
         Assert.Equal("보험 제출용", Field("tx비고"))
+        Assert.Equal("600101-1******", Field("tx피보주민번호"))
         Dim NextNum = Run("maxYeonNO", Format(Now, "yyyyMMdd"), "0101")
         Run("bBtn새로저장_ItemClick", F, Nothing)
         Assert.Equal({Num, NextNum}, Saved())
