@@ -104,6 +104,7 @@ Public Class DialogTests
 
     ' U2 + U3 + U4 + U6 (사용자별서식관리): the admin loads a user by ID, adds 진단서 from the form list (all rights
     ' ticked), takes the delete right away and saves: the rights row, its mirror in authnew and an 'A' log are stored.
+    ' 종료 (the dialog's own Me.Dispose(), again from its FormClosed) ends it and the main screen goes on.
     <Fact>
     Public Sub UserRightsAreGrantedAndSaved()
         AddTestUser()
@@ -122,7 +123,9 @@ Public Class DialogTests
                 List.Cells(0, 5).Value = False
                 Fire(W, "sprList_ButtonClicked", W.sprList, New EditorNotifyEventArgs(Nothing, Nothing, 0, 5))
                 Fire(W, "cmdSave_Click", W.cmdSave, EventArgs.Empty)
+                Fire(W, "cmdExit_Click", W.cmdExit, EventArgs.Empty)
             End Sub)
+        Assert.True(F.Visible AndAlso F.Enabled AndAlso Not Application.OpenForms.OfType(Of FrmCerUsersForm).Any())
         Assert.Equal({"0101|진단서|0|1|1|0|1|0"}, Rows($"SELECT CONCAT_WS('|', cua_form, cua_formname, cua_auth, cua_read, cua_insert, cua_delete, cua_print, cua_dc) FROM ceruserauth WHERE cua_id = '{TestUser}'"))
         Assert.Equal({"1|0101|C|0|1|1|0|0|1"}, Rows($"SELECT CONCAT_WS('|', auth_index, auth_procode, auth_gubun, auth_auth, auth_select, auth_insert, auth_update, auth_delete, auth_print) FROM authnew WHERE auth_user = '{TestUser}'"))
         Assert.Equal({"0101|A"}, Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))

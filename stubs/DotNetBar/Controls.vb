@@ -16,7 +16,8 @@ Namespace DevComponents.DotNetBar
             If disposing AndAlso Modal AndAlso Visible AndAlso Not disposeAfterDialog AndAlso IsHandleCreated Then
                 disposeAfterDialog = True
                 Close()
-                BeginInvoke(New MethodInvoker(AddressOf Dispose))
+                ' a dialog whose FormClosed disposes it (FrmCerUsersForm) is already gone here
+                If Not IsDisposed Then BeginInvoke(New MethodInvoker(AddressOf Dispose))
                 Return
             End If
             MyBase.Dispose(disposing)
