@@ -98,21 +98,23 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M12 disease search: the code and name picked in the hospital's search are written into the 0101 fields.
+    ' M12 disease search: the code and name picked in the hospital's search are written into the 0101 fields, the code
+    ' with its dot as every other route writes it.
     <Fact>
     Public Sub DiseaseSearchWritesCodeAndName()
         Dim F = Open0101()
         Try
-            WhenShown("PickDialog", Sub(W) PickFirst(W, "I10"))
+            WhenShown("PickDialog", Sub(W) PickFirst(W, "K297"))
             Fire(F, "sBtnSkSearch_Click", F.sBtnSkSearch, EventArgs.Empty)
-            Assert.Equal("I10", Cell(F, "ta상병코드").Value & "")
-            Assert.Equal("본태성(원발성) 고혈압", Cell(F, "ta상병명칭").Value & "")
+            Assert.Equal("K29.7", Cell(F, "ta상병코드").Value & "")
+            Assert.Equal("상세불명의 위염", Cell(F, "ta상병명칭").Value & "")
         Finally
             F.Close()
         End Try
     End Sub
 
-    ' M12 Ctrl+F: the diagnosis list editor opens with the codes of the sheet; the list it keeps replaces them.
+    ' M12 Ctrl+F: the diagnosis list editor opens with the codes of the sheet; Delete on a code removes its row; the
+    ' list it keeps replaces them.
     <Fact>
     Public Sub CtrlFListEditorRewritesTheSheetCodes()
         Dim F = Open0101()

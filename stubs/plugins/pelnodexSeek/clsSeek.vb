@@ -37,6 +37,7 @@ Public Class clsSeek
         code = "" : name = ""
         If rows.Count = 0 Then Return
         code = CStr(rows(0)("상병코드"))
+        If code.Length > 3 Then code = code.Insert(3, ".") ' in the form the program writes codes (FrmSkcode.MakeSkCode)
         name = CStr(rows(0)("한글명"))
         If english AndAlso Trim(CStr(rows(0)("영문명"))) <> "" Then name = CStr(rows(0)("영문명"))
     End Sub
