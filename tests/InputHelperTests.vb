@@ -126,7 +126,9 @@ Public Class InputHelperTests
             WhenShown("frmSKcodeInput", Sub(W)
                                             Dim L = DirectCast(W, frmSKcodeInput).sprSkcode.Sheets(0)
                                             Listed = L.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
-                                            L.RemoveRows(0, 1)
+                                            Dim G = DirectCast(W, frmSKcodeInput).sprSkcode, Key = Message.Create(G.Handle, &H100, New IntPtr(Keys.Delete), IntPtr.Zero)
+                                            L.SetActiveCell(0, 0) : G.Focus()
+                                            If Not G.PreProcessMessage(Key) Then Fire(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                                             Fire(W, "cmdSave_Click", Nothing, EventArgs.Empty)
                                         End Sub)
             Fire(F, "sprForm_DialogKey", F.sprForm, New DialogKeyEventArgs(Keys.F Or Keys.Control))

@@ -246,8 +246,7 @@ Namespace FarPoint.Win.Spread
         ''' <summary>Dialog and navigation keys, from the grid or from its editor. True when consumed.</summary>
         Friend Function HandleKey(keyData As Keys, fromEditor As Boolean, Optional multiline As Boolean = False) As Boolean
             Dim code = keyData And Keys.KeyCode
-            Dim ctrl = (keyData And Keys.Control) <> 0
-            Dim isDialog = code = Keys.Enter OrElse code = Keys.Tab OrElse code = Keys.Escape OrElse (ctrl AndAlso code >= Keys.A AndAlso code <= Keys.Z)
+            Dim isDialog = code = Keys.Enter OrElse code = Keys.Tab OrElse code = Keys.Escape OrElse Not IsInputKey(keyData) ' as .NET's ProcessDialogKey
             If fromEditor Then
                 If multiline AndAlso code = Keys.Enter AndAlso (keyData And (Keys.Alt Or Keys.Control)) <> 0 Then Return False
                 If code = Keys.Enter OrElse code = Keys.Tab OrElse code = Keys.Escape OrElse ((code = Keys.Up OrElse code = Keys.Down) AndAlso Not multiline AndAlso Not TypeOf _editor Is ComboBox) Then
@@ -312,14 +311,9 @@ Namespace FarPoint.Win.Spread
             If e.Handled OrElse _editor IsNot Nothing Then Return
             Dim sh = ActiveSheet
             If sh Is Nothing Then Return
+            ' Delete is no key of the grid's: it goes to DialogKey and KeyDown (the program's row removals)
             If e.KeyCode = Keys.F2 AndAlso CanEditText(sh.ActiveRowIndex, sh.ActiveColumnIndex) Then
                 StartEdit(Nothing, False) : e.Handled = True
-            ElseIf e.KeyCode = Keys.Delete AndAlso CanEditText(sh.ActiveRowIndex, sh.ActiveColumnIndex) Then
-                If sh.GetValue(sh.ActiveRowIndex, sh.ActiveColumnIndex) IsNot Nothing Then
-                    sh.SetValue(sh.ActiveRowIndex, sh.ActiveColumnIndex, Nothing)
-                    RaiseEvent Change(Me, New ChangeEventArgs(_view, sh.ActiveRowIndex, sh.ActiveColumnIndex))
-                End If
-                e.Handled = True
             End If
         End Sub
 
