@@ -234,6 +234,21 @@ Public Class InputHelperTests
         End Try
     End Sub
 
+    ' Text that is no date, typed into the issue-date cell, is not taken: the cell keeps its date.
+    <Fact>
+    Public Sub IssueDateCellTakesOnlyADate()
+        Dim F = Open0101()
+        Try
+            Dim C = Cell(F, "dt발행일"), Kept = C.Value
+            F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
+            F.sprForm.StartEdit("2026-13-45", False)
+            F.sprForm.StopCellEditing()
+            Assert.Equal(Kept, C.Value)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     ' A menu item of the cell menu MnuSub, as a click on it hands it to MnuSub_ItemClicked.
     Friend Shared Sub MenuClick(F As Frm제증명, Text As String)
         Fire(F, "MnuSub_ItemClicked", F.MnuSub, New ToolStripItemClickedEventArgs(New ToolStripMenuItem(Text)))
