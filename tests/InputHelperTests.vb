@@ -220,13 +220,18 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M28: a new issue date recomputes the age from the resident number and rewrites the issue-date cell.
+    ' M28: a new issue date, typed and moved with the arrow keys, recomputes the age from the resident number and
+    ' rewrites the issue-date cell.
     <Fact>
     Public Sub IssueDateChangeRecomputesAge()
         Dim F = Open0101()
         Try
             LoadPatient(F, "00001234", "01", "정하늘")
-            F.dtpBalhang.Value = New Date(2027, 3, 12)
+            F.dtpBalhang.Focus()
+            For Each K In "2027-3-13"
+                Fire(F.dtpBalhang, "OnKeyPress", New KeyPressEventArgs(K))
+            Next
+            Fire(F.dtpBalhang, "OnKeyDown", New KeyEventArgs(Keys.Down))
             Assert.Equal("42", Cell(F, "tx나이").Value & "")
             Assert.Equal(New Date(2027, 3, 12), CDate(Cell(F, "dt발행일").Value).Date)
         Finally

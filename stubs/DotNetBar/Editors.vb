@@ -138,6 +138,22 @@ Namespace DevComponents.Editors.DateTimeAdv
             MyBase.OnValueChanged(e)
         End Sub
 
+        ' As DotNetBar's: a part is taken on entry, so the arrow and digit keys act at once; a typed separator moves on
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            MyBase.OnGotFocus(e)
+            MyBase.OnKeyDown(New KeyEventArgs(Keys.Right))
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            ' a click right of the date (no part under it) takes its last part
+            If e.X > TextRenderer.MeasureText(Text, Font).Width + 4 AndAlso e.X < Width - 20 Then MyBase.OnKeyDown(New KeyEventArgs(Keys.Left))
+        End Sub
+
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            If "-/.".Contains(e.KeyChar) Then MyBase.OnKeyDown(New KeyEventArgs(Keys.Right)) Else MyBase.OnKeyPress(e)
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
