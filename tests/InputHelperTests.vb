@@ -98,21 +98,23 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M12 disease search: the code and name picked in the hospital's search are written into the 0101 fields.
+    ' M12 disease search: the code and name picked in the hospital's search are written into the 0101 fields, the code
+    ' with its dot as every other route writes it.
     <Fact>
     Public Sub DiseaseSearchWritesCodeAndName()
         Dim F = Open0101()
         Try
-            WhenShown("PickDialog", Sub(W) PickFirst(W, "I10"))
+            WhenShown("PickDialog", Sub(W) PickFirst(W, "K297"))
             Fire(F, "sBtnSkSearch_Click", F.sBtnSkSearch, EventArgs.Empty)
-            Assert.Equal("I10", Cell(F, "ta상병코드").Value & "")
-            Assert.Equal("본태성(원발성) 고혈압", Cell(F, "ta상병명칭").Value & "")
+            Assert.Equal("K29.7", Cell(F, "ta상병코드").Value & "")
+            Assert.Equal("상세불명의 위염", Cell(F, "ta상병명칭").Value & "")
         Finally
             F.Close()
         End Try
     End Sub
 
-    ' M12 Ctrl+F: the diagnosis list editor opens with the codes of the sheet; the list it keeps replaces them.
+    ' M12 Ctrl+F: the diagnosis list editor opens with the codes of the sheet; Delete on a code removes its row; the
+    ' list it keeps replaces them.
     <Fact>
     Public Sub CtrlFListEditorRewritesTheSheetCodes()
         Dim F = Open0101()
@@ -124,7 +126,9 @@ Public Class InputHelperTests
             WhenShown("frmSKcodeInput", Sub(W)
                                             Dim L = DirectCast(W, frmSKcodeInput).sprSkcode.Sheets(0)
                                             Listed = L.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
-                                            L.RemoveRows(0, 1)
+                                            Dim G = DirectCast(W, frmSKcodeInput).sprSkcode, Key = Message.Create(G.Handle, &H100, New IntPtr(Keys.Delete), IntPtr.Zero)
+                                            L.SetActiveCell(0, 0) : G.Focus()
+                                            If Not G.PreProcessMessage(Key) Then Fire(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                                             Fire(W, "cmdSave_Click", Nothing, EventArgs.Empty)
                                         End Sub)
             Fire(F, "sprForm_DialogKey", F.sprForm, New DialogKeyEventArgs(Keys.F Or Keys.Control))
@@ -216,15 +220,35 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M28: a new issue date recomputes the age from the resident number and rewrites the issue-date cell.
+    ' M28: a new issue date, typed and moved with the arrow keys, recomputes the age from the resident number and
+    ' rewrites the issue-date cell.
     <Fact>
     Public Sub IssueDateChangeRecomputesAge()
         Dim F = Open0101()
         Try
             LoadPatient(F, "00001234", "01", "정하늘")
-            F.dtpBalhang.Value = New Date(2027, 3, 12)
+            F.dtpBalhang.Focus()
+            For Each K In "2027-3-13"
+                Fire(F.dtpBalhang, "OnKeyPress", New KeyPressEventArgs(K))
+            Next
+            Fire(F.dtpBalhang, "OnKeyDown", New KeyEventArgs(Keys.Down))
             Assert.Equal("42", Cell(F, "tx나이").Value & "")
             Assert.Equal(New Date(2027, 3, 12), CDate(Cell(F, "dt발행일").Value).Date)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' Text that is no date, typed into the issue-date cell, is not taken: the cell keeps its date.
+    <Fact>
+    Public Sub IssueDateCellTakesOnlyADate()
+        Dim F = Open0101()
+        Try
+            Dim C = Cell(F, "dt발행일"), Kept = C.Value
+            F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
+            F.sprForm.StartEdit("2026-13-45", False)
+            F.sprForm.StopCellEditing()
+            Assert.Equal(Kept, C.Value)
         Finally
             F.Close()
         End Try
