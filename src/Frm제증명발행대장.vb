@@ -44,9 +44,10 @@ Public Class Frm제증명발행대장
         End If
         Dim key As String = Trim(txtSearch.Text)
         ' Rows are listed by the moment they were printed (cer_ymd, yyyyMMddHHmmss); the search text is a chart
-        ' number or part of a name. clauto is the saved certificate (0 when it was deleted since).
+        ' number or part of a name. clauto is the saved certificate (0 when it was deleted since), found by the row's chart
+        ' too: a voided serial is given again to the next patient (maxYeonNO).
         Dim dt = ParamSelect(DbConnection, WSREC.DBDir,
-            "SELECT c.*, IFNULL((SELECT MAX(cl_auto) FROM certificatelist WHERE cl_form = c.cer_form AND cl_num = c.cer_num AND cl_dc <> '1'), 0) clauto, " &
+            "SELECT c.*, IFNULL((SELECT MAX(cl_auto) FROM certificatelist WHERE cl_form = c.cer_form AND cl_num = c.cer_num AND cl_chart = c.cer_chart AND cl_dc <> '1'), 0) clauto, " &
             "(SELECT cf_formname FROM certificateform WHERE cf_form = c.cer_form ORDER BY cf_version DESC LIMIT 1) formname, " &
             "(SELECT doctor_name FROM doctor WHERE doctor_code = c.cer_jinchal ORDER BY doctor_ymd DESC LIMIT 1) doctorname " &
             "FROM cerlist c WHERE LEFT(c.cer_ymd, 8) BETWEEN @p0 AND @p1 AND (@p2 = '' OR c.cer_chart = @p2 OR c.cer_suname LIKE @p3) " &

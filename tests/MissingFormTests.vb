@@ -8,24 +8,35 @@ Public Class MissingFormTests
         Return New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False)
     End Function
 
-    ' The host's CertificationList (Start /list): the register lists the certificates printed in the period searched.
+    ' The host's CertificationList (Start /list): the register lists the certificates printed in the period searched, and
+    ' a double-click shows the row's own patient's certificate: 정하늘's voided serial T-REG-1 was given again to 최동현.
     <Fact>
-    Public Sub TheRegisterFindsTheCertificatesPrintedInThePeriod()
+    Public Sub TheRegisterShowsEachRowsOwnCertificate()
         Prepare()
+        My_EXECUTE(DbConnection, "INSERT INTO certificatelist (cl_form, cl_num, cl_chart, cl_suname, cl_dc) VALUES " &
+                   "('0101', 'T-REG-1', '00001234', '정하늘', '1'), ('0101', 'T-REG-1', '00001235', '최동현', '0')", WSREC.DBDir)
+        Dim Auto = Scalar("SELECT cl_auto FROM certificatelist WHERE cl_num = 'T-REG-1' AND cl_dc = '0'")
+        My_EXECUTE(DbConnection, $"INSERT INTO certificatelistattr (cla_clauto, cla_attrcode, cla_value, cla_dc) VALUES ({Auto}, 'tx수진자명', '최동현', '0')", WSREC.DBDir)
         My_EXECUTE(DbConnection, "INSERT INTO cerlist (cer_form, cer_num, cer_ymd, cer_balhang, cer_chart, cer_suname, cer_maesu) VALUES " &
-                   "('0101', 'T-REG-1', '20261110093000', '20261110', '00001234', '정하늘', 1), " &
+                   "('0101', 'T-REG-1', '20261110093000', '20261110', '00001234', '정하늘', 1), ('0101', 'T-REG-1', '20261111093000', '20261111', '00001235', '최동현', 1), " &
                    "('0101', 'T-REG-2', '20261010093000', '20261010', '00001234', '정하늘', 1)", WSREC.DBDir)
         Dim F = DirectCast(Start.OpenScreen("ADMINISTRATOR", True), Frm제증명발행대장)
         Try
             F.dtiSymd.Value = #11/1/2026# : F.dtiEymd.Value = #11/30/2026#
-            F.txtSearch.Text = "정하늘"
-            F.BtnSeek.PerformClick()
-            Dim Nums = ColumnValues(F.sprList.ActiveSheet, 4)
-            Assert.Contains("T-REG-1", Nums)
-            Assert.DoesNotContain("T-REG-2", Nums)
+            For Each Name In {"정하늘", "최동현"}
+                F.txtSearch.Text = Name
+                F.BtnSeek.PerformClick()
+                Assert.Equal({"T-REG-1"}, ColumnValues(F.sprList.ActiveSheet, 4))
+                Fire(F, "sprList_CellDoubleClick", F.sprList, Click(0))
+            Next
+            ' Her voided certificate is not shown (nor logged); his is, against his chart.
+            Assert.Equal("00001235:" & Auto, Scalar("SELECT GROUP_CONCAT(jl_chart, ':', jl_clauto) FROM jindanlist WHERE jl_num = 'T-REG-1'"))
         Finally
             F.Close()
             My_EXECUTE(DbConnection, "DELETE FROM cerlist WHERE cer_num LIKE 'T-REG-%'", WSREC.DBDir)
+            My_EXECUTE(DbConnection, "DELETE FROM certificatelistattr WHERE cla_clauto = " & Auto, WSREC.DBDir)
+            My_EXECUTE(DbConnection, "DELETE FROM certificatelist WHERE cl_num = 'T-REG-1'", WSREC.DBDir)
+            My_EXECUTE(DbConnection, "DELETE FROM jindanlist WHERE jl_num = 'T-REG-1'", WSREC.DBDir)
             My_EXECUTE(DbConnection, "DELETE FROM loginlog WHERE ll_auto = " & F.Logauto, WSREC.DBDir)
         End Try
     End Sub
