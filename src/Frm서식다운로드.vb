@@ -5,9 +5,10 @@ Imports pelnodexModComSpread.modComSpread
 
 ''' <summary>
 ''' 서식다운로드: lists the templates in use on the central server (database certification) next to the hospital's
-''' version and downloads the ticked ones through mod제증명's engine: the attribute dictionary and its pick-lists
-''' (AttrDownLoad, AttrItemDownLoad: a full download replaces the local ones), then per template the sheet
-''' (FormDownLoad) and its field map (FormAttrDownLoad, which reports into lblInfo and Bar).
+''' version and downloads the ticked ones through cls제증명's routines, as the start-up distribution does: the attribute
+''' dictionary (AttrDownLoad: local base attributes, the hospital's defaults, are kept) and its pick-lists
+''' (AttrItemDownLoad), then per template the sheet (FormDownLoad) and its field map (FormAttrDownLoad), reported
+''' into lblInfo and Bar.
 ''' Opened by Frm제증명.CertificateFormDownload.
 ''' </summary>
 Public Class Frm서식다운로드
@@ -104,13 +105,17 @@ Public Class Frm서식다운로드
         Me.Cursor = Cursors.WaitCursor
         BtnDownload.Enabled = False
         Try
-            mod제증명.AttrDownLoad(svCon)
-            mod제증명.AttrItemDownLoad(svCon)
+            ' As the start-up distribution: these keep the defaults (local base attributes) and the seal (cfa_etc1).
+            cls제증명.AttrDownLoad(svCon, True)
+            cls제증명.AttrDownLoad(svCon, False)
+            cls제증명.AttrItemDownLoad(svCon)
             With sprList.ActiveSheet
-                For Each r In rows
-                    Dim form As String = .Cells(r, ColForm).Value & "", ver As String = .Cells(r, ColSvVer).Value & ""
-                    mod제증명.FormDownLoad(svCon, form, ver)
-                    mod제증명.FormAttrDownLoad(form, ver, svCon, lblInfo, Bar)
+                For n = 0 To rows.Count - 1
+                    Dim form As String = .Cells(rows(n), ColForm).Value & "", ver As String = .Cells(rows(n), ColSvVer).Value & ""
+                    lblInfo.Text = " " & .Cells(rows(n), ColName).Value & " 변환 중입니다. "
+                    cls제증명.FormDownLoad(svCon, form, ver)
+                    cls제증명.FormAttrDownLoad(svCon, form, ver)
+                    Bar.Value = (n + 1) * 100 \ rows.Count
                 Next
             End With
             ListLoad()

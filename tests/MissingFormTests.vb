@@ -42,21 +42,19 @@ Public Class MissingFormTests
     End Sub
 
     ' 서식다운로드 (settings menu): a template the editor wrote to the central server (cp949 bytes) arrives in the
-    ' hospital database as its text, with its field map, through mod제증명's engine.
+    ' hospital database as its text, with its field map and the seal's place (cfa_etc1); the hospital's default of a
+    ' field (기본값저장: ca_base 1, ca_basetext) stays.
     <Fact>
-    Public Sub TheDownloadBringsAServerTemplateIntoTheHospital()
+    Public Sub TheDownloadBringsAServerTemplateAndKeepsTheDefaults()
         Prepare()
         Const Xml As String = "<?xml version=""1.0""?><Spread><Sheet Name=""시험 진단서"" /></Spread>"
-        ' A full download replaces the local attribute dictionary: keep it to put it back afterwards.
-        For Each T In {"certificateattr", "certificateattrsitem"}
-            My_EXECUTE(DbConnection, $"CREATE TEMPORARY TABLE keep_{T} SELECT * FROM {T}", WSREC.DBDir)
-        Next
         My_EXECUTE_P(DbConnection, "INSERT INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji) " &
                      "VALUES ('T901', '20261201', '시험 진단서', '1', @f, '99991231')", "certification", "@f", Text.Encoding.GetEncoding(949).GetBytes(Xml))
-        My_EXECUTE(DbConnection, "INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_attrname, cfa_type, cfa_row, cfa_col) VALUES " &
-                   "('T901', '20261201', 1, '시험 진단서', 'txT901시험', '시험항목', 'TEXT', 3, 2), ('T901', '20261201', 2, '시험 진단서', 'lb차트번호', '차트번호', 'LABEL', 4, 2)", "certification")
-        My_EXECUTE(DbConnection, "INSERT INTO certificateattr (ca_attrcode, ca_attrname, ca_type) VALUES ('txT901시험', '시험항목', 'TEXT')", "certification")
-        IO.Directory.CreateDirectory(BasePath & "/temp")  ' made by cls제증명.Certification (MakeDirectory) before the main screen opens
+        My_EXECUTE(DbConnection, "INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_attrname, cfa_type, cfa_row, cfa_col, cfa_etc1) VALUES " &
+                   "('T901', '20261201', 1, '시험 진단서', 'txT901시험', '시험항목', 'TEXT', 3, 2, ''), ('T901', '20261201', 2, '시험 진단서', 'tx병원직인', '병원 직인', 'TEXT', 4, 2, '655,548,50,50')", "certification")
+        For Each Row In {"certification|서버 기본값", WSREC.DBDir & "|안정 가료 요함"}
+            My_EXECUTE(DbConnection, $"INSERT INTO certificateattr (ca_attrcode, ca_attrname, ca_type, ca_base, ca_basetext) VALUES ('txT901시험', '시험항목', 'TEXT', '1', '{Split(Row, "|")(1)}')", Split(Row, "|")(0))
+        Next
         Dim F As New Frm서식다운로드
         Try
             F.Show()
@@ -67,22 +65,15 @@ Public Class MissingFormTests
             End With
             F.BtnDownload.PerformClick()
             Assert.Equal(Xml, Scalar("SELECT CAST(cf_file AS CHAR) FROM certificateform WHERE cf_form = 'T901' AND cf_version = '20261201'"))
-            Assert.Equal("2", Scalar("SELECT COUNT(*) FROM certificateformattr WHERE cfa_form = 'T901' AND cfa_version = '20261201'"))
-            Assert.Equal("시험항목", Scalar("SELECT ca_attrname FROM certificateattr WHERE ca_attrcode = 'txT901시험'"))
+            Assert.Equal("1:,2:655,548,50,50", Scalar("SELECT GROUP_CONCAT(cfa_seq, ':', cfa_etc1 ORDER BY cfa_seq) FROM certificateformattr WHERE cfa_form = 'T901' AND cfa_version = '20261201'"))
+            Assert.Equal("1|안정 가료 요함", Scalar("SELECT CONCAT(ca_base, '|', ca_basetext) FROM certificateattr WHERE ca_attrcode = 'txT901시험'"))
         Finally
             F.Close()
             For Each Db In {"certification", WSREC.DBDir}
                 My_EXECUTE(DbConnection, "DELETE FROM certificateform WHERE cf_form = 'T901'", Db)
                 My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_form = 'T901'", Db)
+                My_EXECUTE(DbConnection, "DELETE FROM certificateattr WHERE ca_attrcode = 'txT901시험'", Db)
             Next
-            My_EXECUTE(DbConnection, "DELETE FROM certificateattr WHERE ca_attrcode = 'txT901시험'", "certification")
-            For Each T In {"certificateattr", "certificateattrsitem"}
-                ' The guard makes the delete fail rather than empty the table should the kept copy be gone.
-                My_EXECUTE(DbConnection, $"DELETE FROM {T} WHERE (SELECT COUNT(*) FROM keep_{T}) >= 0", WSREC.DBDir)
-                My_EXECUTE(DbConnection, $"INSERT INTO {T} SELECT * FROM keep_{T}", WSREC.DBDir)
-                My_EXECUTE(DbConnection, $"DROP TEMPORARY TABLE keep_{T}", WSREC.DBDir)
-            Next
-            IO.File.Delete(BasePath & "/temp/FT901.xml")
         End Try
     End Sub
 
