@@ -690,9 +690,9 @@ Public Class cls제증명
             Dim caEtc2 As String = Trim(dRow("ca_etc2") & "")
             Dim caEtc3 As String = Trim(dRow("ca_etc3") & "")
 
-            ' Attributes the hospital holds as base are kept in both passes, so local changes to them
-            ' survive: a default saved by Frm기본값저장 makes a server non-base attribute base locally.
-            If CertificateAttrChk(caC) Then
+            ' Base attributes already present locally as base are kept, so local changes to them
+            ' survive. Non-base attributes are always overwritten.
+            If KibonDownload AndAlso CertificateAttrChk(caC) Then
                 '기본 변수 다운로드 기존 DATA 가 존재할 경우 PASS
             Else
                 '다운로드 리스트에 추가

@@ -43,7 +43,7 @@ Public Class MissingFormTests
 
     ' 서식다운로드 (settings menu): a template the editor wrote to the central server (cp949 bytes) arrives in the
     ' hospital database as its text, with its field map and the seal's place (cfa_etc1); the hospital's default of a
-    ' field (기본값저장: ca_base 1, ca_basetext) stays, though the field is no base attribute on the server.
+    ' field (기본값저장: ca_base 1, ca_basetext) stays.
     <Fact>
     Public Sub TheDownloadBringsAServerTemplateAndKeepsTheDefaults()
         Prepare()
@@ -52,9 +52,8 @@ Public Class MissingFormTests
                      "VALUES ('T901', '20261201', '시험 진단서', '1', @f, '99991231')", "certification", "@f", Text.Encoding.GetEncoding(949).GetBytes(Xml))
         My_EXECUTE(DbConnection, "INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_attrname, cfa_type, cfa_row, cfa_col, cfa_etc1) VALUES " &
                    "('T901', '20261201', 1, '시험 진단서', 'txT901시험', '시험항목', 'TEXT', 3, 2, ''), ('T901', '20261201', 2, '시험 진단서', 'tx병원직인', '병원 직인', 'TEXT', 4, 2, '655,548,50,50')", "certification")
-        For Each Row In {"certification|0|", WSREC.DBDir & "|1|안정 가료 요함"}
-            Dim V = Split(Row, "|")
-            My_EXECUTE(DbConnection, $"INSERT INTO certificateattr (ca_attrcode, ca_attrname, ca_type, ca_base, ca_basetext) VALUES ('txT901시험', '시험항목', 'TEXT', '{V(1)}', '{V(2)}')", V(0))
+        For Each Row In {"certification|서버 기본값", WSREC.DBDir & "|안정 가료 요함"}
+            My_EXECUTE(DbConnection, $"INSERT INTO certificateattr (ca_attrcode, ca_attrname, ca_type, ca_base, ca_basetext) VALUES ('txT901시험', '시험항목', 'TEXT', '1', '{Split(Row, "|")(1)}')", Split(Row, "|")(0))
         Next
         Dim F As New Frm서식다운로드
         Try
