@@ -4,8 +4,8 @@ Imports pelnodexModComSpread.modComSpread
 
 ''' <summary>
 ''' 기본값 저장: the default text of a certificate's input fields. Attrinit (Frm제증명) writes ca_basetext into a
-''' field when its certificateattr row has ca_base = '1'; a base attribute also survives the central distribution
-''' (cls제증명.AttrDownLoad keeps local base attributes). A default therefore is ca_basetext with ca_base = '1'
+''' field when its certificateattr row has ca_base = '1'; the central distribution (cls제증명.AttrDownLoad) keeps it
+''' where the server's attribute is base too (a non-base one is overwritten). A default therefore is ca_basetext with ca_base = '1'
 ''' in the hospital DB, and it holds for every certificate that has the field. Opened by Frm제증명.KibonLoad.
 ''' </summary>
 Public Class Frm기본값저장
