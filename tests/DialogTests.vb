@@ -2,21 +2,22 @@ Imports FarPoint.Win.Spread
 Imports pelnodexControls
 
 ''' <summary>
-''' The main screen's dialogs (jobs.md §2.2–§2.12): one job each, opened by the main screen's own handler on the 0101
-''' template of the try data (a modal one answered from a timer once it shows), then the rules they rest on. A test
-''' checks what the main screen reads back (cells, settings) or the rows the dialog stored; rows it adds are removed.
+''' The main screen's dialogs (jobs.md §2.2–§2.12): one job each, opened by the main screen's own handler on a try
+''' template (0101 unless a test names another; a modal one answered from a timer once it shows), then the rules they
+''' rest on. A test checks what the main screen reads back (cells, settings) or the rows the dialog stored; rows it
+''' adds are removed.
 ''' </summary>
 Public Class DialogTests
     Implements IDisposable
 
-    ' A member made for the rights tests, and a version no template has, under which the 0101 layout is lent to forms
-    ' the try data has no template of (the dialogs of 0301, 0302, 0956 write fields 0101 lacks).
-    Const TestUser = "dlgtest", LentVersion = "19000101"
+    ' A member made for the rights tests.
+    Const TestUser = "dlgtest"
     ReadOnly Said As New List(Of String)
     Dim F As Frm제증명
 
-    Private Sub Open(Optional User As String = "ADMINISTRATOR")
-        F = InputHelperTests.Open0101(User)
+    ' Opens the main screen on 0101 as the user, or on another try form as the admin.
+    Private Sub Open(Optional User As String = "ADMINISTRATOR", Optional Form As String = "0101")
+        F = If(Form = "0101", InputHelperTests.Open0101(User), FormVersionBirthTests.OpenForm(Form))
         MsgAnswer = Function(text, buttons, icon, caption)
                         Said.Add(text)
                         Return If(buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)
@@ -27,7 +28,6 @@ Public Class DialogTests
         For Each W In Application.OpenForms.Cast(Of Form)().ToList()
             W.Close()
         Next
-        My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_version = '" & LentVersion & "'", WSREC.DBDir)
         For Each T In {"member WHERE user_id", "ceruserauth WHERE cua_id", "authnew WHERE auth_user", "authlog WHERE auth_user"}
             My_EXECUTE(DbConnection, $"DELETE FROM {T} = '{TestUser}'", WSREC.DBDir)
         Next
@@ -66,20 +66,6 @@ Public Class DialogTests
         End Try
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
         Assert.True(Seen, GetType(T).Name & " was not shown")
-    End Sub
-
-    ''' <summary>Lends the open 0101 layout to another form code: its fields and the extra ones ("code" at row 31,
-    ''' columns 2, 6, 10, …) are registered under that code, and the screen works as that form.</summary>
-    Private Sub AsForm(Form As String, ParamArray Extra As String())
-        My_EXECUTE(DbConnection, $"INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_attrcode, cfa_type, cfa_row, cfa_col, cfa_index) " &
-                   $"SELECT '{Form}', '{LentVersion}', cfa_seq, cfa_attrcode, cfa_type, cfa_row, cfa_col, cfa_index FROM certificateformattr " &
-                   $"WHERE cfa_form = '0101' AND cfa_version = '{CertAttrRecord.Version}'", WSREC.DBDir)
-        For i = 0 To Extra.Length - 1
-            My_EXECUTE(DbConnection, $"INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_attrcode, cfa_type, cfa_row, cfa_col) " &
-                       $"VALUES ('{Form}', '{LentVersion}', {100 + i}, '{Extra(i)}', 'TEXT', 31, {2 + 4 * i})", WSREC.DBDir)
-        Next
-        CertAttrRecord.Form = Form
-        CertAttrRecord.Version = LentVersion
     End Sub
 
     Private Function Rows(Sql As String) As List(Of String)
@@ -147,9 +133,10 @@ Public Class DialogTests
                 Fire(W, "모두이동_Click", Nothing, EventArgs.Empty)
                 Fire(W, "cmdSave_Click", W.cmdSave, EventArgs.Empty)
             End Sub)
-        Assert.Equal({"0101|진단서|1|1|1|1|1|0", "0401|출생증명서|1|1|1|1|1|0", "0918|손해보험진단서|1|1|1|1|1|0"}, Rows($"SELECT CONCAT_WS('|', cua_form, cua_formname, cua_auth, cua_read, cua_insert, cua_delete, cua_print, cua_dc) FROM ceruserauth WHERE cua_id = '{TestUser}'"))
-        Assert.Equal({"1|0101|C|1|1|1|0|1|1", "1|0401|C|1|1|1|0|1|1", "1|0918|C|1|1|1|0|1|1"}, Rows($"SELECT CONCAT_WS('|', auth_index, auth_procode, auth_gubun, auth_auth, auth_select, auth_insert, auth_update, auth_delete, auth_print) FROM authnew WHERE auth_user = '{TestUser}'"))
-        Assert.Equal({"0101|A", "0401|A", "0918|A"}, Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))
+        Dim Forms = {"0101|진단서", "0105|사망진단서", "0301|입퇴원확인서", "0302|통원확인서", "0401|출생증명서", "0504|교통사고환자 진료의뢰서", "0918|손해보험진단서", "0956|소견서"}
+        Assert.Equal(Forms.Select(Function(x) x & "|1|1|1|1|1|0"), Rows($"SELECT CONCAT_WS('|', cua_form, cua_formname, cua_auth, cua_read, cua_insert, cua_delete, cua_print, cua_dc) FROM ceruserauth WHERE cua_id = '{TestUser}'"))
+        Assert.Equal(Forms.Select(Function(x) "1|" & Left(x, 4) & "|C|1|1|1|0|1|1"), Rows($"SELECT CONCAT_WS('|', auth_index, auth_procode, auth_gubun, auth_auth, auth_select, auth_insert, auth_update, auth_delete, auth_print) FROM authnew WHERE auth_user = '{TestUser}'"))
+        Assert.Equal(Forms.Select(Function(x) Left(x, 4) & "|A"), Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))
     End Sub
 
     ' P1 + P2 (서식별출력설정): unticking 주민번호 for 0101 and saving stores the unticked code in baselist, and the main
@@ -366,8 +353,7 @@ Public Class DialogTests
     ' M18 (label 전문의, forms 0956/0957): the doctor picked fills the specialist block: name, specialty, number, signature.
     <Fact>
     Public Sub TheSpecialistBlockIsFilled()
-        Open()
-        AsForm("0956", "tx전문의성명", "tx전문과목", "tx전문의번호", "txSpeDocSign")
+        Open(Form:="0956")
         WithDialog(Of FrmSurgeonLoad)(Sub() Fire(F, "SurgeonLoad"),
             Sub(W)
                 W.cmbCode.SelectedIndex = W.cmbCode.Items.Cast(Of Object)().ToList().FindIndex(Function(x) (x & "").StartsWith("01 "))
@@ -409,8 +395,7 @@ Public Class DialogTests
     ' M22 (입원과거력, form 0301): the admission picked gives the admission and discharge date fields.
     <Fact>
     Public Sub ThePickedAdmissionGivesItsDates()
-        Open()
-        AsForm("0301", "dt입원일", "dt퇴원일")
+        Open(Form:="0301")
         InputHelperTests.LoadPatient(F, "00001235", "05", "최동현")
         WithDialog(Of Frm입원과거력)(Sub() Fire(F, "sBtnIbHistory_Click", F.sBtnIbHistory, EventArgs.Empty),
             Sub(W)
@@ -424,8 +409,7 @@ Public Class DialogTests
     ' first and last into their date fields.
     <Fact>
     Public Sub TickedVisitDatesAreWritten()
-        Open()
-        AsForm("0302", "dt통원시작일", "dt통원종료일", "tx통원일수")
+        Open(Form:="0302")
         InputHelperTests.LoadPatient(F, "00001234", "01", "정하늘")
         WithDialog(Of Frm통원내역조회)(Sub() Fire(F, "sBtnTongSeek_Click", F.sBtnTongSeek, EventArgs.Empty),
             Sub(W)
@@ -572,8 +556,7 @@ Public Class DialogTests
     ' 입원과거력 opens only on a patient with an admission; without one the screen says so.
     <Fact>
     Public Sub AdmissionHistoryNeedsAnAdmission()
-        Open()
-        AsForm("0301")
+        Open(Form:="0301")
         InputHelperTests.LoadPatient(F, "00001234", "01", "정하늘")
         Fire(F, "sBtnIbHistory_Click", F.sBtnIbHistory, EventArgs.Empty)
         Assert.Equal({"정하늘님의 입원내역이 존재하지 않습니다.!!!"}, Said)

@@ -9,7 +9,7 @@ Imports ralrito.InputHelperTests
 ''' </summary>
 Public Class FormVersionBirthTests
     ' Opens the main screen as the user and loads the form as a double-click on its tree row does.
-    Private Shared Function OpenForm(Form As String) As Frm제증명
+    Friend Shared Function OpenForm(Form As String) As Frm제증명
         Prepare()
         Dim F = DirectCast(Start.OpenScreen("ADMINISTRATOR", False), Frm제증명)
         Dim List = F.sprFormList.Sheets(0)

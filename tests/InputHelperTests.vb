@@ -3,8 +3,9 @@ Imports FarPoint.Win.Spread
 Imports pelnodexVarSetup
 
 ''' <summary>
-''' The main screen's input helpers (jobs.md §2.1 M10–M28, M33–M38): each through the handler the screen joins, on the
-''' 0101 template of the try data, opened as the program opens it (Start.OpenScreen, then a double-click on the tree).
+''' The main screen's input helpers (jobs.md §2.1 M10–M28, M33–M38): each through the handler the screen joins, on a
+''' try template (0101 unless a test names another), opened as the program opens it (Start.OpenScreen, then a
+''' double-click on the tree).
 ''' </summary>
 Public Class InputHelperTests
     ' Opens the main screen as the user and loads form 0101 as a double-click on its tree row does.
@@ -289,10 +290,10 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M26: a 0101 issued earlier, double-clicked in FrmJindanLoad, fills the patient fields of the open form.
+    ' M26: a 0101 issued earlier, double-clicked in FrmJindanLoad, fills the patient fields of the open form (0301).
     <Fact>
     Public Sub EarlierDiagnosisCertificateIsCopied()
-        Dim F = Open0101()
+        Dim F = FormVersionBirthTests.OpenForm("0301")
         Dim Auto = ""
         Try
             My_EXECUTE(DbConnection, "INSERT INTO certificatelist (cl_saup, cl_form, cl_version, cl_formname, cl_num, cl_chart, cl_yuhyung, cl_suname, cl_jumin, cl_age, cl_sex, cl_ymd, cl_balhang, cl_dc, cl_etc10) " &
@@ -437,19 +438,6 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' Adds fields to the cell map of Form (spare cells of row 29 of the 0101 layout) for the length of a test; RemoveFields
-    ' takes them away.
-    Friend Shared Sub AddFields(Form As String, ParamArray Fields As String())
-        For i = 0 To Fields.Length - 1
-            ParamExecute(DbConnection, WSREC.DBDir, "INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_type, cfa_row, cfa_col) " &
-                         "VALUES (@p3, '20260101', @p0, '', @p1, 'TEXT', 29, @p2)", 950 + i, Fields(i), 3 + 6 * i, Form)
-        Next
-    End Sub
-
-    Friend Shared Sub RemoveFields()
-        My_EXECUTE(DbConnection, "DELETE FROM certificateformattr WHERE cfa_version = '20260101' AND cfa_seq >= 950", WSREC.DBDir)
-    End Sub
-
     ' M19: a click on a "tt" look-up cell takes the address picked in the post-code search into the field its attribute names.
     <Fact>
     Public Sub AddressLookUpFillsTheAddressField()
@@ -468,10 +456,10 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M23: the visit days ticked in Frm통원내역조회 are added to ta치료소견 with their count.
+    ' M23: the visit days ticked in Frm통원내역조회 are added to ta치료소견 of 0302 with their count.
     <Fact>
     Public Sub OutpatientDatesAreWrittenWithTheirCount()
-        Dim F = Open0101()
+        Dim F = FormVersionBirthTests.OpenForm("0302")
         Try
             LoadPatient(F, "00001234", "01", "정하늘")
             WhenShown("Frm통원내역조회", Sub(W) Fire(W, "btnOk_Click", Nothing, EventArgs.Empty))
@@ -482,11 +470,10 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M25: the surgery code picked in the item search and its name go into the surgery fields.
+    ' M25: the surgery code picked in the item search and its name go into the surgery fields of 0301.
     <Fact>
     Public Sub SurgeryCodeAndNameAreWritten()
-        AddFields("0101", "tx수술코드", "tx수술명칭")
-        Dim F = Open0101()
+        Dim F = FormVersionBirthTests.OpenForm("0301")
         Try
             WhenShown("PickDialog", Sub(W) PickFirst(W, "Q2861"))
             Fire(F, "sBtnSusul_Click", F.sBtnSusul, EventArgs.Empty)
@@ -494,30 +481,25 @@ Public Class InputHelperTests
             Assert.Equal("충수절제술", Cell(F, "tx수술명칭").Value & "")
         Finally
             F.Close()
-            RemoveFields()
         End Try
     End Sub
 
-    ' M18: a click on the label 전문의 opens the specialist window; the doctor chosen there fills the specialist block of a
-    ' 0956 (its fields added to the cell map, the 0101 layout standing in for it).
+    ' M18: a click on the label 전문의 (row 30 of 0956) opens the specialist window; the doctor chosen there fills the
+    ' specialist block.
     <Fact>
     Public Sub SpecialistBlockIsFilledFromTheChosenDoctor()
-        AddFields("0956", "tx전문의성명", "tx전문과목", "txSpeDocSign")
-        Dim F = Open0101()
+        Dim F = FormVersionBirthTests.OpenForm("0956")
         Try
-            mod제증명.CertAttrRecord.Form = "0956"
-            F.sprForm.Sheets(0).Cells(29, 1).Value = "전 문 의"
             WhenShown("FrmSurgeonLoad", Sub(W)
                                             Dim S = DirectCast(W, FrmSurgeonLoad)
                                             S.cmbCode.SelectedIndex = 0
                                             Fire(S, "BtnSave_Click", Nothing, EventArgs.Empty)
                                         End Sub)
-            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, 29, 1, 0, 0, MouseButtons.Left, False, False))
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, 30, 1, 0, 0, MouseButtons.Left, False, False))
             Assert.Equal("김민수", Cell(F, "tx전문의성명").Value & "")
             Assert.NotNull(DirectCast(Cell(F, "txSpeDocSign").CellType, CellType.TextCellType).BackgroundImage)
         Finally
             F.Close()
-            RemoveFields()
         End Try
     End Sub
 
@@ -534,11 +516,10 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M24: the reading chosen in the radiology-reading history (판독기록) goes into ta의사소견 (added to the 0101 cell map).
+    ' M24: the reading chosen in the radiology-reading history (판독기록) goes into ta의사소견 of 0301.
     <Fact>
     Public Sub RadiologyReadingIsWrittenToTheOpinion()
-        AddFields("0101", "ta의사소견")
-        Dim F = Open0101()
+        Dim F = FormVersionBirthTests.OpenForm("0301")
         Try
             LoadPatient(F, "00001234", "01", "정하늘")
             WhenShown("Frm판독소견과거력", Sub(W) Fire(W, "BtnSelect_Click", Nothing, EventArgs.Empty))
@@ -546,7 +527,6 @@ Public Class InputHelperTests
             Assert.Equal("특이 소견 없음. 이전 검사(2026.11.05)와 변화 없음.", Cell(F, "ta의사소견").Value & "")
         Finally
             F.Close()
-            RemoveFields()
         End Try
     End Sub
 

@@ -92,3 +92,88 @@ REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_g
   auth_select, auth_insert, auth_update, auth_delete, auth_print, auth_inuser)
  SELECT '1', cua_id, cua_form, cua_formname, 'C', cua_seq, '1', cua_read, cua_insert, cua_insert, cua_delete, cua_print, cua_inuser
  FROM ceruserauth WHERE cua_form IN ('0918', '0401');
+
+-- Forms for the main screen's jobs that act on given form codes or fields (jobs.md M18-M26): 0301 입퇴원확인서 (입원과거력,
+-- 진단서조회; 수술코드 tx수술코드/tx수술명칭, 판독기록 ta의사소견), 0302 통원확인서 (통원내역: dt통원시작일, dt통원종료일,
+-- tx통원일수 with 0101's ta치료소견), 0504 교통사고환자 진료의뢰서 (look-up cells tt의료기관1 -> tx의료기관, tt진료기간 ->
+-- dt진료기간/dt진료기간1/tx진료기간), 0956 소견서 (전문의: the label 전문의 and tx전문의성명, tx전문과목, tx전문의번호,
+-- txSpeDocSign) and 0105 사망진단서 (its title in row 1, which the 사망 check box switches). Each is 0101's layout and cell
+-- map copied here in SQL as 0918 is, retitled, with its closing line, and with its fields put in below the doctor's row:
+-- one row of tmp_field a field: its catalog row, a framed label cell (the catalog name unless given) and the field cell
+-- with its own cell type (a look-up cell, catalog type TITLE, is an EmptyCellType showing its name), merged over the
+-- columns given. Then the hospital copy and ADMINISTRATOR's rights, as for 0918 and 0401 above.
+USE certification;
+CREATE TEMPORARY TABLE tmp_form (f VARCHAR(4), n VARCHAR(50), k VARCHAR(3), t VARCHAR(50), e VARCHAR(50), q INT);
+INSERT INTO tmp_form VALUES
+ ('0301', '입퇴원확인서', '300', '입 퇴 원 확 인 서', '위와 같이 입원하였음을 확인합니다.', 7),
+ ('0302', '통원확인서', '300', '통 원 확 인 서', '위와 같이 통원하였음을 확인합니다.', 8),
+ ('0504', '교통사고환자 진료의뢰서', '500', '교통사고환자 진료의뢰서', '위와 같이 진료를 의뢰합니다.', 9),
+ ('0956', '소견서', '900', '소    견    서', '위와 같이 소견합니다.', 10),
+ ('0105', '사망진단서', '100', '사망진단서', '위와 같이 진단합니다.', 0);
+-- form, seq, code, name, type, length, row, label column/width/text, field column/width, rows
+CREATE TEMPORARY TABLE tmp_field (f VARCHAR(4), s INT, a VARCHAR(50), n VARCHAR(50), ty VARCHAR(20), len INT, r INT,
+  lc INT, lw INT, lab VARCHAR(50), fc INT, fw INT, rc INT);
+INSERT INTO tmp_field VALUES
+ ('0301', 101, 'dt입원일', '입원일', 'DATE/TIME', 20, 30, 1, 6, '입 원 일', 7, 10, 1),
+ ('0301', 102, 'dt퇴원일', '퇴원일', 'DATE/TIME', 20, 30, 17, 6, '퇴 원 일', 23, 12, 1),
+ ('0301', 103, 'tx수술코드', '수술코드', 'TEXT', 20, 31, 1, 6, NULL, 7, 10, 1),
+ ('0301', 104, 'tx수술명칭', '수술명칭', 'TEXT', 100, 31, 17, 6, NULL, 23, 12, 1),
+ ('0301', 105, 'ta의사소견', '의사 소견', 'TEXTAREA', 2000, 32, 1, 6, NULL, 7, 28, 3),
+ ('0302', 101, 'dt통원시작일', '통원 시작일', 'DATE/TIME', 20, 30, 1, 6, NULL, 7, 10, 1),
+ ('0302', 102, 'dt통원종료일', '통원 종료일', 'DATE/TIME', 20, 30, 17, 6, NULL, 23, 12, 1),
+ ('0302', 103, 'tx통원일수', '통원 일수', 'TEXT', 10, 31, 1, 6, NULL, 7, 10, 1),
+ ('0504', 101, 'tx의료기관', '의료기관', 'TEXT', 100, 30, 1, 6, NULL, 7, 22, 1),
+ ('0504', 102, 'tt의료기관1', '의료기관 검색', 'TITLE', 0, 30, 0, 0, NULL, 29, 6, 1),
+ ('0504', 103, 'dt진료기간', '진료기간', 'DATE/TIME', 20, 31, 1, 6, NULL, 7, 8, 1),
+ ('0504', 104, 'dt진료기간1', '진료기간 끝', 'DATE/TIME', 20, 31, 15, 1, '~', 16, 8, 1),
+ ('0504', 105, 'tx진료기간', '진료일수', 'TEXT', 10, 31, 26, 3, '일간', 24, 2, 1),
+ ('0504', 106, 'tt진료기간', '입원내역 검색', 'TITLE', 0, 31, 0, 0, NULL, 29, 6, 1),
+ ('0956', 101, 'tx전문의성명', '전문의 성명', 'TEXT', 50, 30, 1, 6, '전 문 의', 7, 10, 1),
+ ('0956', 102, 'txSpeDocSign', '전문의 서명', 'TEXT', 20, 30, 17, 6, '서    명', 23, 12, 1),
+ ('0956', 103, 'tx전문과목', '전문과목', 'TEXT', 50, 31, 1, 6, NULL, 7, 10, 1),
+ ('0956', 104, 'tx전문의번호', '전문의번호', 'TEXT', 20, 31, 17, 6, NULL, 23, 12, 1);
+REPLACE INTO certificateattr (ca_attrcode, ca_attrname, ca_type, ca_base, ca_length, ca_basetext, ca_multiline)
+  SELECT a, n, ty, '0', len, IF(ty = 'DATE/TIME', 'yyyy년 MM월 dd일', ''), IF(ty = 'TEXTAREA', '1', '0') FROM tmp_field;
+SET @frame = '<Border><Left style="ThinLine" color="FF000000" width="1" /><Top style="ThinLine" color="FF000000" width="1" /><Right style="ThinLine" color="FF000000" width="1" /><Bottom style="ThinLine" color="FF000000" width="1" /></Border></Cell>';
+SET @last = '<Cell r="54" c="49" value="" />', @types = '</CellTypes>';
+SET @x = (SELECT CONVERT(CONVERT(cf_file USING euckr) USING utf8mb4) FROM certificateform WHERE cf_form = '0101' AND cf_version = '20260101');
+REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
+  SELECT f, '20260101', n, k, CAST(CONVERT(REPLACE(REPLACE(REPLACE(REPLACE(@x, '진    단    서', t), '위와 같이 진단합니다.', e),
+           @last, CONCAT((SELECT IFNULL(GROUP_CONCAT(
+             IF(lw = 0, '', CONCAT('<Cell r="', r, '" c="', lc, '" value="', IFNULL(lab, n), '" halign="Center" valign="Center">', @frame,
+                                   '<Span r="', r, '" c="', lc, '" rc="', rc, '" cc="', lw, '" />')),
+             '<Cell r="', r, '" c="', fc, '"', IF(ty = 'TITLE', CONCAT(' value="', n, '" halign="Center"'), ''), ' tag="', a, '" type="', 100 + s,
+             '" valign="Center">', @frame, '<Span r="', r, '" c="', fc, '" rc="', rc, '" cc="', fw, '" />' SEPARATOR ''), '')
+             FROM tmp_field WHERE tmp_field.f = tmp_form.f), @last)),
+           @types, CONCAT((SELECT IFNULL(GROUP_CONCAT('<CellType id="', 100 + s, '" class="FarPoint.Win.Spread.CellType.',
+             CASE ty WHEN 'TITLE' THEN 'EmptyCellType"' WHEN 'DATE/TIME' THEN 'DateTimeCellType" DateTimeFormat="UserDefined" UserDefinedFormat="yyyy년 MM월 dd일"'
+             ELSE CONCAT('TextCellType" MaxLength="', len, '"', IF(ty = 'TEXTAREA', ' Multiline="True" WordWrap="True"', '')) END, ' />' SEPARATOR ''), '')
+             FROM tmp_field WHERE tmp_field.f = tmp_form.f), @types)) USING euckr) AS BINARY),
+         cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5
+  FROM certificateform, tmp_form WHERE cf_form = '0101' AND cf_version = '20260101';
+-- 0105's title moves to row 1, the cell the 사망 check box (chkSamangTitle) writes.
+UPDATE certificateform SET cf_file = REPLACE(REPLACE(REPLACE(cf_file, '<Cell r="0" c="1" ', '<Cell r="1" c="1" '),
+    '<Span r="0" c="1" rc="2" ', '<Span r="1" c="1" rc="1" '), '<Row i="1" size="20" />', '<Row i="1" size="40" />')
+  WHERE cf_form = '0105';
+DELETE FROM certificateformattr WHERE cfa_form IN (SELECT f FROM tmp_form);
+INSERT INTO certificateformattr
+  SELECT f, '20260101', cfa_seq, n, cfa_attrcode, cfa_index, cfa_attrname, cfa_type, cfa_encoding, cfa_row, cfa_col,
+         cfa_size, cfa_maxrows, cfa_caltype, cfa_calculation, cfa_etc1, cfa_etc2, cfa_etc3, cfa_etc4, cfa_etc5
+  FROM certificateformattr, tmp_form WHERE cfa_form = '0101' AND cfa_version = '20260101';
+INSERT INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, cfa_attrcode, cfa_attrname, cfa_type, cfa_row, cfa_col, cfa_size)
+  SELECT f, '20260101', s, (SELECT n FROM tmp_form WHERE tmp_form.f = tmp_field.f), a, n, ty, r, fc, len FROM tmp_field;
+
+USE cs2002;
+REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
+  SELECT cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, '', '', '', '', ''
+  FROM certification.certificateform WHERE cf_form IN (SELECT f FROM certification.tmp_form);
+DELETE FROM certificateformattr WHERE cfa_form IN (SELECT f FROM certification.tmp_form);
+INSERT INTO certificateformattr SELECT * FROM certification.certificateformattr WHERE cfa_form IN (SELECT f FROM certification.tmp_form);
+REPLACE INTO certificateattr SELECT * FROM certification.certificateattr WHERE ca_attrcode IN (SELECT a FROM certification.tmp_field);
+REPLACE INTO ceruserauth (cua_form, cua_formname, cua_id, cua_seq, cua_auth, cua_read, cua_insert, cua_delete, cua_print,
+  cua_certyn, cua_dc, cua_inuser, cua_indate)
+  SELECT f, n, 'ADMINISTRATOR', q, '1', '1', '1', '1', '1', '0', '0', 'ADMINISTRATOR', '20261201090000' FROM certification.tmp_form WHERE q > 0;
+REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_gubun, auth_proseq, auth_auth,
+  auth_select, auth_insert, auth_update, auth_delete, auth_print, auth_inuser)
+ SELECT '1', cua_id, cua_form, cua_formname, 'C', cua_seq, '1', cua_read, cua_insert, cua_insert, cua_delete, cua_print, cua_inuser
+ FROM ceruserauth WHERE cua_form IN (SELECT f FROM certification.tmp_form);
