@@ -433,13 +433,11 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' 입원과거력, shown for 0301 as TongSeekBtnEnabled shows it, lies where the disabled 통원내역 lies: a click there reaches it.
+    ' 입원과거력, shown when 0301 is picked, lies where the disabled 통원내역 lies: a click there reaches it.
     <Fact>
     Public Sub AdmissionHistoryButtonIsOnTopWhenShown()
-        Dim F = Open0101()
+        Dim F = FormVersionBirthTests.OpenForm("0301")
         Try
-            mod제증명.CertAttrRecord.Form = "0301"
-            Fire(F, "TongSeekBtnEnabled")
             Dim B = F.sBtnIbHistory
             Assert.True(B.Visible And Not F.sBtnTongSeek.Enabled)
             Assert.Same(B, B.Parent.GetChildAtPoint(B.Location + New Drawing.Size(B.Width \ 2, B.Height \ 2)))
