@@ -6229,7 +6229,7 @@ REPLACE INTO certificateformattr (cfa_form, cfa_version, cfa_seq, cfa_formname, 
  ('0101','20260101',35,'진단서','co치료기간','001','치료기간 기준','CHECKONLY','',34,12,0,0,'','','','','','',''),
  ('0101','20260101',36,'진단서','dt치료기간','','치료 종료일','DATE/TIME','',34,17,20,0,'','','','','','',''),
  ('0101','20260101',37,'진단서','tx치료기간','','치료 일수','TEXT','',34,27,3,0,'','','','','','','');
--- 0103 (상해진단서): 0101's layout retitled and its cell map, for the treatment-period rule of 0103 (co치료기간).
+-- 0103 (상해진단서): 0101's layout retitled and its cell map but the title boxes, for the treatment-period rule of 0103 (co치료기간).
 REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
   SELECT '0103', cf_version, '상해진단서', cf_class, REPLACE(cf_file, CAST(CONVERT(_utf8mb4'진    단    서' USING euckr) AS BINARY),
          CAST(CONVERT(_utf8mb4'상  해  진  단  서' USING euckr) AS BINARY)), cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5
@@ -6237,7 +6237,7 @@ REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_fil
 DELETE FROM certificateformattr WHERE cfa_form = '0103';
 INSERT INTO certificateformattr SELECT '0103', cfa_version, cfa_seq, '상해진단서', cfa_attrcode, cfa_index, cfa_attrname, cfa_type, cfa_encoding,
   cfa_row, cfa_col, cfa_size, cfa_maxrows, cfa_caltype, cfa_calculation, cfa_etc1, cfa_etc2, cfa_etc3, cfa_etc4, cfa_etc5
-  FROM certificateformattr WHERE cfa_form = '0101' AND cfa_version = '20260101';
+  FROM certificateformattr WHERE cfa_form = '0101' AND cfa_version = '20260101' AND cfa_attrcode <> 'coilbanadd';  -- 0101's title boxes, which retitle (1,1) as 진단서
 USE cs2002;
 REPLACE INTO certificateform (cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, cf_etc1, cf_etc2, cf_etc3, cf_etc4, cf_etc5)
   SELECT cf_form, cf_version, cf_formname, cf_class, cf_file, cf_jungji, '', '', '', '', ''

@@ -29,7 +29,7 @@ INSERT INTO certificateformattr
   SELECT '0918', v.ver, cfa_seq, '손해보험진단서', cfa_attrcode, cfa_index, cfa_attrname, cfa_type, cfa_encoding, cfa_row, cfa_col,
          cfa_size, cfa_maxrows, cfa_caltype, cfa_calculation, cfa_etc1, cfa_etc2, cfa_etc3, cfa_etc4, cfa_etc5
   FROM certificateformattr, (SELECT '20220119' ver UNION SELECT '20260101') v
-  WHERE cfa_form = '0101' AND cfa_version = '20260101';
+  WHERE cfa_form = '0101' AND cfa_version = '20260101' AND cfa_attrcode <> 'coilbanadd';  -- not 0101's title boxes, which retitle (1,1) as 진단서
 REPLACE INTO `certificateattr` (`ca_attrcode`, `ca_attrname`, `ca_type`, `ca_encoding`, `ca_base`, `ca_length`, `ca_basetext`, `ca_button`, `ca_multiline`, `ca_negdigit`, `ca_textinput`, `ca_width`, `ca_height`, `ca_etc1`, `ca_etc2`, `ca_etc3`, `ca_etc4`, `ca_etc5`) VALUES ('co다태','다태 여부','CHECKONLY','','0',0,'','','0',0,'',0,0,'','','','','');
 REPLACE INTO `certificateattr` (`ca_attrcode`, `ca_attrname`, `ca_type`, `ca_encoding`, `ca_base`, `ca_length`, `ca_basetext`, `ca_button`, `ca_multiline`, `ca_negdigit`, `ca_textinput`, `ca_width`, `ca_height`, `ca_etc1`, `ca_etc2`, `ca_etc3`, `ca_etc4`, `ca_etc5`) VALUES ('co출산순위','출산 순위','CHECKONLY','','0',0,'','','0',0,'',0,0,'','','','','');
 REPLACE INTO `certificateattr` (`ca_attrcode`, `ca_attrname`, `ca_type`, `ca_encoding`, `ca_base`, `ca_length`, `ca_basetext`, `ca_button`, `ca_multiline`, `ca_negdigit`, `ca_textinput`, `ca_width`, `ca_height`, `ca_etc1`, `ca_etc2`, `ca_etc3`, `ca_etc4`, `ca_etc5`) VALUES ('co출생아성별','출생아 성별','CHECKONLY','','0',0,'','','0',0,'',0,0,'','','','','');
