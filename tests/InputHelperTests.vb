@@ -512,6 +512,28 @@ Public Class InputHelperTests
         End Try
     End Sub
 
+    ' M19 (0504): its look-up cells give the institution picked (code and name) and the period picked
+    ' in the loaded patient's admissions and visits, with its day count.
+    <Fact>
+    Public Sub InstitutionAndAdmissionLookUpsFill0504()
+        Dim F = FormVersionBirthTests.OpenForm("0504")
+        Try
+            Dim Click = Sub(Code As String)
+                            Dim C = Cell(F, Code)
+                            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+                        End Sub
+            WhenShown("PickDialog", Sub(W) PickFirst(W, "한빛"))
+            Click("tt의료기관1")
+            Assert.Equal("11312345 한빛병원", Cell(F, "tx의료기관").Value & "")
+            LoadPatient(F, "00001234", "01", "정하늘")
+            WhenShown("PickDialog", Sub(W) PickFirst(W, ""))
+            Click("tt진료기간")
+            Assert.Equal("2026-12-03|2026-12-03|1", Cell(F, "dt진료기간").Value & "|" & Cell(F, "dt진료기간1").Value & "|" & Cell(F, "tx진료기간").Value)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     ' M23: the visit days ticked in Frm통원내역조회 are added to ta치료소견 of 0302 with their count.
     <Fact>
     Public Sub OutpatientDatesAreWrittenWithTheirCount()

@@ -32,6 +32,20 @@ Public Class InputRuleTests
         End Try
     End Sub
 
+    ' M20 (0105): the 사망 box switches the title between 사망진단서 and 사망진단서(시체검안서).
+    <Fact>
+    Public Sub DeathBoxSwitchesThe0105Title()
+        Dim F = FormVersionBirthTests.OpenForm("0105")
+        Try
+            F.chkSamangTitle.Checked = True
+            Assert.Equal("사망진단서", F.sprForm.Sheets(0).Cells(1, 1).Value & "")
+            F.chkSamangTitle.Checked = False
+            Assert.Equal("사망진단서(시체검안서)", F.sprForm.Sheets(0).Cells(1, 1).Value & "")
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     ' M22: several picked periods are listed one a line, an admission without discharge by its date alone; the last
     ' period's days count both ends, across a month end.
     <Fact>
