@@ -625,36 +625,22 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M10 under Mono: Tab leaves the overlay with all of a scrolled text selected (Ctrl+A); the text is written, no crash.
+    ' M10 under Mono: Enter typed in the overlay reaches the cell as CR LF (Mono's TextBox gives a bare LF), and Tab
+    ' leaves the overlay with all of a scrolled text selected (Ctrl+A): the text is written, no crash.
     <Fact>
-    Public Sub OverlayIsLeftWithASelectionOverScrolledText()
+    Public Sub OverlayWritesCrLfAndIsLeftWithASelectionOverScrolledText()
         Dim F = Open0101()
         Try
             Dim C = Cell(F, "ta치료소견")
             Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
             F.TxtTextArea.Focus()
-            F.TxtTextArea.AppendText(String.Join(vbCrLf, Enumerable.Range(1, 30)))
+            SendKeys.SendWait("I10{ENTER}M54.5{ENTER}")
+            Application.DoEvents()
+            F.TxtTextArea.AppendText(String.Join(vbLf, Enumerable.Range(1, 30)))
             Fire(F, "TxtTextArea_KeyDown", F.TxtTextArea, New KeyEventArgs(Keys.Control Or Keys.A))
             Fire(F, "TxtTextArea_PreviewKeyDown", F.TxtTextArea, New PreviewKeyDownEventArgs(Keys.Tab))
             Assert.False(F.TxtTextArea.Visible)
-            Assert.Equal(String.Join(vbCrLf, Enumerable.Range(1, 30)), C.Value & "")
-        Finally
-            F.Close()
-        End Try
-    End Sub
-
-    ' M10: Enter typed in the overlay reaches the cell as CR LF (Mono's TextBox gives a bare LF).
-    <Fact>
-    Public Sub EnterInTheOverlayIsWrittenAsCrLf()
-        Dim F = Open0101()
-        Try
-            Dim C = Cell(F, "ta치료소견")
-            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
-            F.TxtTextArea.Focus()
-            SendKeys.SendWait("I10{ENTER}M54.5")
-            Application.DoEvents()
-            Fire(F, "TxtTextArea_PreviewKeyDown", F.TxtTextArea, New PreviewKeyDownEventArgs(Keys.Tab))
-            Assert.Equal("I10" & vbCrLf & "M54.5", C.Value & "")
+            Assert.Equal("I10" & vbCrLf & "M54.5" & vbCrLf & String.Join(vbCrLf, Enumerable.Range(1, 30)), C.Value & "")
         Finally
             F.Close()
         End Try
