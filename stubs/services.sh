@@ -12,12 +12,11 @@ if ! mariadb-admin ping >/dev/null 2>&1; then
   for i in $(seq 1 60); do mariadb-admin ping >/dev/null 2>&1 && break; sleep 1; done
   mariadb-admin ping >/dev/null 2>&1 || { echo "MariaDB did not start"; exit 1; }
 fi
-# the display and its window manager outlive this script: they keep no lock the caller holds (fd 9)
 if ! xdpyinfo -display :99 >/dev/null 2>&1; then
-  (Xvfb :99 -screen 0 1920x1080x24 >/dev/null 2>&1 9>&- &)
+  (Xvfb :99 -screen 0 1920x1080x24 >/dev/null 2>&1 &)
   for i in $(seq 1 20); do xdpyinfo -display :99 >/dev/null 2>&1 && break; sleep 0.5; done
 fi
-pgrep -x openbox >/dev/null || { (DISPLAY=:99 openbox >/dev/null 2>&1 9>&- &); sleep 1; }
+pgrep -x openbox >/dev/null || { (DISPLAY=:99 openbox >/dev/null 2>&1 &); sleep 1; }
 if ! lpstat -r >/dev/null 2>&1 || lpstat -r | grep -q "not running"; then
   (cupsd >/dev/null 2>&1); sleep 1
 fi
