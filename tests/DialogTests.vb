@@ -17,7 +17,7 @@ Public Class DialogTests
 
     ' Opens the main screen on 0101 as the user, or on another try form as the admin.
     Private Sub Open(Optional User As String = "ADMINISTRATOR", Optional Form As String = "0101")
-        F = If(Form = "0101", InputHelperTests.Open0101(User), FormVersionBirthTests.OpenForm(Form))
+        F = FormVersionBirthTests.OpenForm(Form, User)
         MsgAnswer = Function(text, buttons, icon, caption)
                         Said.Add(text)
                         Return If(buttons = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)

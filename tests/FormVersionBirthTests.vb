@@ -9,9 +9,9 @@ Imports ralrito.InputHelperTests
 ''' </summary>
 Public Class FormVersionBirthTests
     ' Opens the main screen as the user and loads the form as a double-click on its tree row does.
-    Friend Shared Function OpenForm(Form As String) As Frm제증명
+    Friend Shared Function OpenForm(Form As String, Optional User As String = "ADMINISTRATOR") As Frm제증명
         Prepare()
-        Dim F = DirectCast(Start.OpenScreen("ADMINISTRATOR", False), Frm제증명)
+        Dim F = DirectCast(Start.OpenScreen(User, False), Frm제증명)
         Dim List = F.sprFormList.Sheets(0)
         Dim Row = ColumnValues(List, List.Columns("Form").Index).IndexOf(Form)
         Assert.True(Row >= 0, "form " & Form & " not in the tree")

@@ -10,12 +10,7 @@ Imports pelnodexVarSetup
 Public Class InputHelperTests
     ' Opens the main screen as the user and loads form 0101 as a double-click on its tree row does.
     Friend Shared Function Open0101(Optional User As String = "ADMINISTRATOR") As Frm제증명
-        Prepare()
-        Dim F = DirectCast(Start.OpenScreen(User, False), Frm제증명)
-        Dim List = F.sprFormList.Sheets(0)
-        Dim Row = ColumnValues(List, List.Columns("Form").Index).IndexOf("0101")
-        Fire(F, "sprFormList_CellDoubleClick", F.sprFormList, New CellClickEventArgs(Nothing, Row, 1, 0, 0, MouseButtons.Left, False, False))
-        Return F
+        Return FormVersionBirthTests.OpenForm("0101", User)
     End Function
 
     ' Loads a patient as the patient search's pick does (InjukSetting).
