@@ -433,7 +433,8 @@ Namespace FarPoint.Win.Spread
             Controls.Remove(ed)
             Dim sh = ActiveSheet
             ' a date cell takes no text that is no date: it keeps its value
-            If sh IsNot Nothing AndAlso TypeOf sh.EffType(_editRow, _editCol) Is DateTimeCellType AndAlso TypeOf sh.EffType(_editRow, _editCol).ParseText(text) Is String Then commit = False
+            Dim dateType = If(sh Is Nothing, Nothing, TryCast(sh.EffType(_editRow, _editCol), DateTimeCellType))
+            If dateType IsNot Nothing AndAlso TypeOf dateType.ParseText(text) Is String Then commit = False
             If commit AndAlso sh IsNot Nothing AndAlso text <> _editStartText Then
                 sh.SetText(_editRow, _editCol, text)
                 sh.ActiveRowIndex = _editRow : sh.ActiveColumnIndex = _editCol
