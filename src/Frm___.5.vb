@@ -430,7 +430,7 @@ Partial Public Class Frm제증명
                         mJumin = CertAttrRecord.Jumin
                     ElseIf attr = "tx가입자주민등록번호" Or attr = "tx피보주민번호" Then
                         ' Resident numbers come from the cell's ErrorText, not its Value, with
-                        ' hyphens removed; SaveListAttr encrypts them (encrypted here too, they were stored twice encrypted).
+                        ' hyphens removed. SaveListAttr encrypts them, so they are not encrypted here.
                         mJumin = Replace(.Cells(attrRow, attrCol).ErrorText, "-", "")
                     ElseIf attr = "tx소득자주민번호" Or attr = "tx세대주주민번호" Then
                         mJumin = Replace(.Cells(attrRow, attrCol).ErrorText, "-", "")
