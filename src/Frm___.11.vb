@@ -205,11 +205,11 @@ Partial Public Class Frm제증명
                     str부생년월일 = .Cells(r, c).Value
                     Dim str오늘월일 As String = Format(DateTime.Now, "MMdd")
 
-                    str부생년월일4 = Mid(.Cells(r, c).Value, 4)
+                    str부생년월일4 = Format(CDate(.Cells(r, c).Value), "MMdd")
 
                     ' Starts at this year minus the birth year plus one, then takes off two or
                     ' one. If the difference is 40, the result is 39 when today's month and day
-                    ' are on or before the compared part, and 40 otherwise.
+                    ' (MMdd) are on or before the birth date's, and 40 otherwise.
                     str부나이 = Format(DateTime.Now, "yyyy") - Strings.Left(str부생년월일, 4) + 1
                     If Val(str오늘월일) <= Val(str부생년월일4) Then
                         str부나이 = Val(str부나이) - 2
@@ -256,7 +256,7 @@ Partial Public Class Frm제증명
         If DateValue1.CellType.ToString <> "DateTimeCellType" Or DateValue2.CellType.ToString <> "DateTimeCellType" Then Exit Sub
 
         Dim ts As TimeSpan
-        ts = CDate(DateValue2.Value) - CDate(DateValue1.Value)
+        ts = CDate(DateValue2.Value).Date - CDate(DateValue1.Value).Date   ' a default date holds the time of day: the count is taken on the dates
 
         ' The count includes both ends. The 1st to the 5th gives 5, the same day gives 1, and an
         ' end before the start gives 0 or less.

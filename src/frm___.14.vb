@@ -23,7 +23,7 @@ Partial Public Class Frm제증명
                     If AttrCode = "ta상병코드" And TxtTextArea.Text <> "" Then     '상병코드 클릭시 텍스트박스 내용이 있는경우
                         ' Codes are kept one per line, so a cell holding "A01<CRLF>B02" passes two
                         ' entries to the dialog. The box is only split when it is non-empty.
-                        Dim SkArr = Split(TxtTextArea.Text, vbCrLf)
+                        Dim SkArr = Split(TxtTextArea.Text.Replace(vbCrLf, vbLf), vbLf)   ' Enter in the box gives a bare LF under Mono: each line is one code
                         For Each sk In SkArr
                             m_SkList.Add(sk)
                         Next

@@ -109,15 +109,16 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M12 Ctrl+F: the diagnosis list editor opens with the codes of the sheet; Delete on a code removes its row; the
-    ' list it keeps replaces them.
+    ' M12 Ctrl+F in the open code box: the diagnosis list editor opens with the box's codes, one a line (lines broken as
+    ' Mono's Enter breaks them); Delete on a code removes its row; the list it keeps replaces them.
     <Fact>
     Public Sub CtrlFListEditorRewritesTheSheetCodes()
         Dim F = Open0101()
         Try
             Dim C = Cell(F, "ta상병코드")
-            C.Value = "J00" & vbCrLf & "I10"
-            F.sprForm.Sheets(0).SetActiveCell(C.Row.Index, C.Column.Index)
+            Fire(F, "sprForm_CellClick", F.sprForm, New CellClickEventArgs(Nothing, C.Row.Index, C.Column.Index, 0, 0, MouseButtons.Left, False, False))
+            Assert.True(F.TxtTextArea.Visible)
+            F.TxtTextArea.Text = "J00" & vbLf & "I10"
             Dim Listed = 0
             WhenShown("frmSKcodeInput", Sub(W)
                                             Dim L = DirectCast(W, frmSKcodeInput).sprSkcode.Sheets(0)
@@ -127,7 +128,7 @@ Public Class InputHelperTests
                                             If Not G.PreProcessMessage(Key) Then Fire(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                                             Fire(W, "cmdSave_Click", Nothing, EventArgs.Empty)
                                         End Sub)
-            Fire(F, "sprForm_DialogKey", F.sprForm, New DialogKeyEventArgs(Keys.F Or Keys.Control))
+            Fire(F, "TxtTextArea_KeyDown", F.TxtTextArea, New KeyEventArgs(Keys.F Or Keys.Control))
             Assert.Equal(2, Listed)
             Assert.Equal("I10", C.Value & "")
         Finally

@@ -73,6 +73,43 @@ Public Class InputRuleTests
         End Try
     End Sub
 
+    ' 0401: the father's age (tx부나이) from his birth date is one less before his birthday in the year than after it.
+    <Fact>
+    Public Sub FathersAgeCountsHisBirthday()
+        Dim F = FormVersionBirthTests.OpenForm("0401")
+        Try
+            Dim Birth = InputHelperTests.Cell(F, "dt부생년월일")
+            F.sprForm.Sheets(0).SetActiveCell(Birth.Row.Index, Birth.Column.Index)
+            Dim Age = Function(Born As Date)
+                          Birth.Value = Born
+                          Fire(F, "sprForm_Change", F.sprForm, New ChangeEventArgs(Nothing, Birth.Row.Index, Birth.Column.Index))
+                          Return InputHelperTests.Cell(F, "tx부나이").Value & ""
+                      End Function
+            Assert.Equal("40|41", Age(Date.Today.AddDays(5).AddYears(-41)) & "|" & Age(Date.Today.AddDays(-5).AddYears(-41)))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' 0103: the treatment period from the diagnosis date counts both ends on the dates, also from the 진단일 the form
+    ' starts with (now, with its time of day).
+    <Fact>
+    Public Sub TreatmentPeriodCountsDaysFromTheDefaultDiagnosisDate()
+        Dim F = FormVersionBirthTests.OpenForm("0103")
+        Try
+            Dim R, C As Integer
+            Assert.True(mod제증명.FormAttrSeek("0103", mod제증명.CertAttrRecord.Version, "co치료기간", "", R, C, "", True, "001"))
+            F.sprForm.Sheets(0).Cells(R, C).Value = True   ' 진단일부터
+            Dim EndDate = InputHelperTests.Cell(F, "dt치료기간")
+            EndDate.Value = Date.Today.AddDays(4)
+            F.sprForm.Sheets(0).SetActiveCell(EndDate.Row.Index, EndDate.Column.Index)
+            Fire(F, "sprForm_Change", F.sprForm, New ChangeEventArgs(Nothing, EndDate.Row.Index, EndDate.Column.Index))
+            Assert.Equal("5", InputHelperTests.Cell(F, "tx치료기간").Value & "")
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     ' M12: codes get a dot after the third character and upper case; short codes only upper case.
     <Fact>
     Public Sub CodesAreFormattedWithADotAfterTheThirdCharacter()

@@ -73,14 +73,9 @@ Namespace DevComponents.DotNetBar
         Inherits ToolStripComboBox
         Implements BaseItem
 
+        ' Kept, not handed to the list: its rows are drawn by the system (DrawMode Normal), which takes the font's height
+        ' as on Windows, and Mono draws rows of another height blank.
         Public Property ItemHeight As Integer
-            Get
-                Return ComboBox.ItemHeight
-            End Get
-            Set(value As Integer)
-                ComboBox.ItemHeight = value
-            End Set
-        End Property
     End Class
 
 End Namespace
