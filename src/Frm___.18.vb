@@ -205,6 +205,7 @@ Partial Public Class Frm제증명
             .BabyGubun = getIfCheck.Invoke("co다태")
             .BabySeq = getIfCheckNumber.Invoke("co출산순위")
             .BabyBirthday = getValue.Invoke("dt출생일")
+            If IsDate(.BabyBirthday) Then .BabyBirthday = Format(CDate(.BabyBirthday), "yyyyMMdd")   ' dt출생일 holds a date: as yyyyMMdd, as below
             .BabyBirthTime = getValue.Invoke("dt출생시간")
             .BabyName = getValue.Invoke("tx출생아성명")
             ' Example: birthday "20240315", sex "F" and BabyGubun "1" give "240315" & "4" &

@@ -63,10 +63,12 @@ Public Class FormVersionBirthTests
         End Try
     End Sub
 
-    ' M33: with birth-notice linking on (baselist JJM/birthinfo in the try data), 0401 shows the birth-notice button; a saved 0401 goes
-    ' through the notice's send (its stand-in sends nothing) and the screen closes, no notice being left pending.
+    ' M33: with birth-notice linking on (baselist JJM/birthinfo in the try data), 0401 shows the birth-notice button. A saved
+    ' 0401 keeps its birth time on reopen, and its notice goes to the notice service (whose stand-in keeps it) with the
+    ' baby's number made from the birth date. The main screen won't close while the notice is unsent; once it is sent from
+    ' the 출산통보관리시스템 list, it closes.
     <Fact>
-    Public Sub BirthNoticeFormShowsItsButtonAndSavesThroughTheSend()
+    Public Sub BirthNoticeIsKeptUntilSentAndHoldsTheClose()
         Dim FirstAuto = Scalar("SELECT IFNULL(MAX(cl_auto), 0) FROM certificatelist")
         Dim F As Frm제증명 = Nothing
         Try
@@ -74,16 +76,34 @@ Public Class FormVersionBirthTests
             Assert.True(F.sBtnBirth.Visible)
             LoadPatient(F, "00001234", "01", "정하늘")
             InputHelperTests.Cell(F, "tx출생아성명").Value = "정아기"
-            InputHelperTests.Cell(F, "dt출생일").Value = New Date(2026, 12, 1)
+            InputHelperTests.Cell(F, "dt출생일").Value = New Date(2026, 12, 14)
+            Dim Time = InputHelperTests.Cell(F, "dt출생시간")
+            F.sprForm.Sheets(0).SetText(Time.Row.Index, Time.Column.Index, "14:30")
             Dim R, C As Integer
             Assert.True(mod제증명.FormAttrSeek("0401", CertAttrRecord.Version, "co출생아성별", "", R, C, "", True, "001"))
             F.sprForm.Sheets(0).Cells(R, C).Value = True  ' 여
+            Dim Num = CertAttrRecord.Num
             Fire(F, "dBtnSave_Click", F, EventArgs.Empty)
-            Assert.Equal("0401|정아기", Scalar("SELECT CONCAT_WS('|', cl_form, cla_value) FROM certificatelist JOIN certificatelistattr ON cla_clauto = cl_auto " &
-                                              "WHERE cla_attrcode = 'tx출생아성명' AND cl_auto > " & FirstAuto))
+            Assert.Equal("정아기|2612144000000|N", Scalar("SELECT CONCAT_WS('|', bn_babyname, bn_babyjumin, bn_sent) FROM birthnotice"))
+            Dim List = F.sprList.Sheets(0)
+            Dim Row = Enumerable.Range(0, List.RowCount).First(Function(x) TypeOf List.Cells(x, 0).Tag Is CAttrRecord AndAlso DirectCast(List.Cells(x, 0).Tag, CAttrRecord).Num = Num)
+            Fire(F, "spr_CellDoubleClick", F.sprList, New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False))
+            Assert.Equal("1430|14:30", Scalar("SELECT cla_value FROM certificatelistattr WHERE cla_attrcode = 'dt출생시간' AND cla_clauto > " & FirstAuto) &
+                         "|" & F.sprForm.Sheets(0).GetText(Time.Row.Index, Time.Column.Index))
+            F.Close()
+            Assert.False(F.IsDisposed)
+            InputHelperTests.WhenShown("BirthNoticeDialog", Sub(W)
+                                                                 Dim Notices = InputHelperTests.Descendants(W).OfType(Of ListView)().Single()
+                                                                 Notices.Items(0).Checked = True
+                                                                 InputHelperTests.Descendants(W).OfType(Of Button)().First(Function(b) b.Text = "전송").PerformClick()
+                                                                 W.Close()
+                                                             End Sub)
+            Fire(F, "sBtnBirth_Click", F.sBtnBirth, EventArgs.Empty)
+            Assert.Equal("Y", Scalar("SELECT bn_sent FROM birthnotice"))
             F.Close()
             Assert.True(F.IsDisposed)
         Finally
+            My_EXECUTE(DbConnection, "DELETE FROM birthnotice", WSREC.DBDir)
             If F IsNot Nothing AndAlso Not F.IsDisposed Then F.Close()
             My_EXECUTE(DbConnection, "DELETE FROM certificatelistattr WHERE cla_clauto > " & FirstAuto, WSREC.DBDir)
             My_EXECUTE(DbConnection, "DELETE FROM certificatelist WHERE cl_auto > " & FirstAuto, WSREC.DBDir)

@@ -348,3 +348,23 @@ CREATE TABLE IF NOT EXISTS jinryo01.js202612 (
 CREATE TABLE IF NOT EXISTS jinryo01.js202611 LIKE jinryo01.js202612;
 CREATE TABLE IF NOT EXISTS mis01.js202612 LIKE jinryo01.js202612;
 CREATE TABLE IF NOT EXISTS mis01.js202611 LIKE jinryo01.js202612;
+
+-- The birth-notice service's stand-in (stubs/services/birthInfoListProcedure.vb): each notice birthInfoSubmit is given,
+-- with all its arguments, kept until birthInfoManagement sends it (bn_sent 'Y'; nothing leaves the machine).
+CREATE TABLE IF NOT EXISTS birthnotice (
+  bn_auto          INT           NOT NULL AUTO_INCREMENT,
+  bn_balymd        VARCHAR(8)    NOT NULL DEFAULT '',
+  bn_motherjumin   VARCHAR(20)   NOT NULL DEFAULT '',
+  bn_mothername    VARCHAR(100)  NOT NULL DEFAULT '',
+  bn_babyjumin     VARCHAR(20)   NOT NULL DEFAULT '',
+  bn_babyname      VARCHAR(100)  NOT NULL DEFAULT '',
+  bn_babybirthday  VARCHAR(40)   NOT NULL DEFAULT '',
+  bn_babysex       VARCHAR(1)    NOT NULL DEFAULT '',
+  bn_jinchal       VARCHAR(10)   NOT NULL DEFAULT '',
+  bn_user          VARCHAR(30)   NOT NULL DEFAULT '',
+  bn_babygubun     VARCHAR(10)   NOT NULL DEFAULT '',
+  bn_babyseq       VARCHAR(10)   NOT NULL DEFAULT '',
+  bn_birthtime     VARCHAR(40)   NOT NULL DEFAULT '',
+  bn_sent          VARCHAR(1)    NOT NULL DEFAULT 'N',
+  PRIMARY KEY (bn_auto)
+) DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
