@@ -85,9 +85,7 @@ Public Class FormVersionBirthTests
             Dim Num = CertAttrRecord.Num
             Fire(F, "dBtnSave_Click", F, EventArgs.Empty)
             Assert.Equal("정아기|2612144000000|N", Scalar("SELECT CONCAT_WS('|', bn_babyname, bn_babyjumin, bn_sent) FROM birthnotice"))
-            Dim List = F.sprList.Sheets(0)
-            Dim Row = Enumerable.Range(0, List.RowCount).First(Function(x) TypeOf List.Cells(x, 0).Tag Is CAttrRecord AndAlso DirectCast(List.Cells(x, 0).Tag, CAttrRecord).Num = Num)
-            Fire(F, "spr_CellDoubleClick", F.sprList, New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False))
+            MainScreenTests.Reopen(F, Num)
             Assert.Equal("1430|14:30", Scalar("SELECT cla_value FROM certificatelistattr WHERE cla_attrcode = 'dt출생시간' AND cla_clauto > " & FirstAuto) &
                          "|" & F.sprForm.Sheets(0).GetText(Time.Row.Index, Time.Column.Index))
             F.Close()

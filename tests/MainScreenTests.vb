@@ -60,10 +60,10 @@ Public Class MainScreenTests
     End Sub
 
     ''' <summary>Double-clicks a row of the issue list (M08): the row of the serial, or the given row.</summary>
-    Private Sub Reopen(Optional Num As String = "", Optional Row As Integer = -1)
+    Friend Shared Sub Reopen(F As Frm제증명, Optional Num As String = "", Optional Row As Integer = -1)
         Dim List = F.sprList.Sheets(0)
         If Row < 0 Then Row = Enumerable.Range(0, List.RowCount).First(Function(r) TypeOf List.Cells(r, 0).Tag Is CAttrRecord AndAlso DirectCast(List.Cells(r, 0).Tag, CAttrRecord).Num = Num)
-        Run("spr_CellDoubleClick", F.sprList, New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False))
+        Fire(F, "spr_CellDoubleClick", F.sprList, New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False))
     End Sub
 
     ''' <summary>The value of a field of the open certificate.</summary>
@@ -156,7 +156,7 @@ Public Class MainScreenTests
         Assert.NotEqual("8503122048213", Saved("cl_jumin")(0))
         Assert.Equal("8503122048213", Scalar("SELECT " & Decryptsql("cl_jumin", "") & " FROM certificatelist WHERE cl_num = '" & Num & "' AND cl_dc <> '1'"))
 
-        Reopen(Num)
+        Reopen(F, Num)
         Assert.Equal(Num, CertAttrRecord.Num)
         Assert.Equal("8503122048213", CertAttrRecord.Jumin)
         Assert.True(F.bBtn새로저장.Enabled)
@@ -170,7 +170,7 @@ Public Class MainScreenTests
         Click("dBtnSave_Click")
         Assert.Equal({Num & "|ADMINISTRATOR"}, Saved("cl_num, cl_upuser"))
         Assert.Equal("보험 제출용", Scalar("SELECT cla_value FROM certificatelistattr WHERE cla_attrcode = 'tx비고' AND cla_clauto > " & FirstAuto))
-        Reopen(Num)
+        Reopen(F, Num)
         Assert.Equal("보험 제출용", Field("tx비고"))
         Assert.Equal("600101-1******", Field("tx피보주민번호"))
         Dim NextNum = Run("maxYeonNO", Format(Now, "yyyyMMdd"), "0101")
@@ -223,7 +223,7 @@ Public Class MainScreenTests
         LoadPatient()
         Dim Num = CertAttrRecord.Num
         Click("dBtnSave_Click")
-        Reopen(Num)
+        Reopen(F, Num)
         Dim Listed = F.sprList.Sheets(0).RowCount
         SayNo = True
         Click("sBtnDelete_Click")
@@ -259,7 +259,7 @@ Public Class MainScreenTests
         Click("sBtnPrint_Click")
         F.sprList.Sheets(0).RowCount = 1
         F.sprList.Sheets(0).Cells(0, 0).Tag = New CAttrRecord With {.Form = "0105", .FormName = "사망진단서", .Chart = "00001234"}
-        Reopen(Row:=0)
+        Reopen(F, Row:=0)
         Assert.Equal({"저장", "삭제", "인쇄", "조회"}, Said.Select(Function(s) Mid(s, InStr(s, "`") + 1, 2)))
         Assert.Empty(Saved())
     End Sub
