@@ -207,6 +207,7 @@ Partial Public Class Frm제증명
             .BabyBirthday = getValue.Invoke("dt출생일")
             If IsDate(.BabyBirthday) Then .BabyBirthday = Format(CDate(.BabyBirthday), "yyyyMMdd")   ' dt출생일 holds a date: as yyyyMMdd, as below
             .BabyBirthTime = getValue.Invoke("dt출생시간")
+            If IsDate(.BabyBirthTime) Then .BabyBirthTime = Format(CDate(.BabyBirthTime), "HHmm")   ' dt출생시간 holds a time: as HHmm, as it is kept
             .BabyName = getValue.Invoke("tx출생아성명")
             ' Example: birthday "20240315", sex "F" and BabyGubun "1" give "240315" & "4" &
             ' "00000" & "0" = "2403154000000". With BabyGubun "2" and BabySeq "1" the last digit

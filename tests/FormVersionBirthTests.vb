@@ -65,8 +65,8 @@ Public Class FormVersionBirthTests
 
     ' M33: with birth-notice linking on (baselist JJM/birthinfo in the try data), 0401 shows the birth-notice button. A saved
     ' 0401 keeps its birth time on reopen, and its notice goes to the notice service (whose stand-in keeps it) with the
-    ' baby's number made from the birth date. The main screen won't close while the notice is unsent; once it is sent from
-    ' the 출산통보관리시스템 list, it closes.
+    ' baby's number made from the birth date and the birth time as HHmm. The main screen won't close while the notice is
+    ' unsent; once it is sent from the 출산통보관리시스템 list, it closes.
     <Fact>
     Public Sub BirthNoticeIsKeptUntilSentAndHoldsTheClose()
         Dim FirstAuto = Scalar("SELECT IFNULL(MAX(cl_auto), 0) FROM certificatelist")
@@ -84,7 +84,7 @@ Public Class FormVersionBirthTests
             F.sprForm.Sheets(0).Cells(R, C).Value = True  ' 여
             Dim Num = CertAttrRecord.Num
             Fire(F, "dBtnSave_Click", F, EventArgs.Empty)
-            Assert.Equal("정아기|2612144000000|N", Scalar("SELECT CONCAT_WS('|', bn_babyname, bn_babyjumin, bn_sent) FROM birthnotice"))
+            Assert.Equal("정아기|2612144000000|1430|N", Scalar("SELECT CONCAT_WS('|', bn_babyname, bn_babyjumin, bn_birthtime, bn_sent) FROM birthnotice"))
             MainScreenTests.Reopen(F, Num)
             Assert.Equal("1430|14:30", Scalar("SELECT cla_value FROM certificatelistattr WHERE cla_attrcode = 'dt출생시간' AND cla_clauto > " & FirstAuto) &
                          "|" & F.sprForm.Sheets(0).GetText(Time.Row.Index, Time.Column.Index))
