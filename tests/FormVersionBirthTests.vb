@@ -85,6 +85,12 @@ Public Class FormVersionBirthTests
             Dim Num = CertAttrRecord.Num
             Fire(F, "dBtnSave_Click", F, EventArgs.Empty)
             Assert.Equal("정아기|2612144000000|1430|N", Scalar("SELECT CONCAT_WS('|', bn_babyname, bn_babyjumin, bn_birthtime, bn_sent) FROM birthnotice"))
+            ' A baby not yet named, born at a time not given: its notice is kept with those fields empty.
+            LoadPatient(F, "00001234", "01", "정하늘")
+            InputHelperTests.Cell(F, "dt출생일").Value = New Date(2026, 12, 12)
+            F.sprForm.Sheets(0).Cells(R, C).Value = True
+            Fire(F, "dBtnSave_Click", F, EventArgs.Empty)
+            Assert.Equal("|2612124000000||N", Scalar("SELECT CONCAT_WS('|', bn_babyname, bn_babyjumin, bn_birthtime, bn_sent) FROM birthnotice ORDER BY bn_auto DESC LIMIT 1"))
             MainScreenTests.Reopen(F, Num)
             Assert.Equal("1430|14:30", Scalar("SELECT cla_value FROM certificatelistattr WHERE cla_attrcode = 'dt출생시간' AND cla_clauto > " & FirstAuto) &
                          "|" & F.sprForm.Sheets(0).GetText(Time.Row.Index, Time.Column.Index))
@@ -92,12 +98,14 @@ Public Class FormVersionBirthTests
             Assert.False(F.IsDisposed)
             InputHelperTests.WhenShown("BirthNoticeDialog", Sub(W)
                                                                  Dim Notices = InputHelperTests.Descendants(W).OfType(Of ListView)().Single()
-                                                                 Notices.Items(0).Checked = True
+                                                                 For Each Notice As ListViewItem In Notices.Items
+                                                                     Notice.Checked = True
+                                                                 Next
                                                                  InputHelperTests.Descendants(W).OfType(Of Button)().First(Function(b) b.Text = "전송").PerformClick()
                                                                  W.Close()
                                                              End Sub)
             Fire(F, "sBtnBirth_Click", F.sBtnBirth, EventArgs.Empty)
-            Assert.Equal("Y", Scalar("SELECT bn_sent FROM birthnotice"))
+            Assert.Equal("Y,Y", Scalar("SELECT GROUP_CONCAT(bn_sent) FROM birthnotice"))
             F.Close()
             Assert.True(F.IsDisposed)
         Finally

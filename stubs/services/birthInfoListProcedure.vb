@@ -15,16 +15,17 @@ Namespace pelnodexModCommon
             Return True
         End Function
 
-        ' Keeps the notice, all that it is given, as not sent yet; True when it is kept.
+        ' Keeps the notice, all that it is given, as not sent yet (a field the certificate left empty kept empty); True when
+        ' it is kept.
         Public Shared Function birthInfoSubmit(balYmd As String, motherJumin As String, motherName As String, babyJumin As String,
                                                babyName As String, babyBirthday As String, babySex As String, jinchal As String,
                                                user As clsVarSetup.userRecord, babyGubun As String, babySeq As String,
                                                birthTime As String) As Boolean
             Return My_EXECUTE_P(DbConnection, "INSERT INTO birthnotice (bn_balymd, bn_motherjumin, bn_mothername, bn_babyjumin, bn_babyname, " &
                                 "bn_babybirthday, bn_babysex, bn_jinchal, bn_user, bn_babygubun, bn_babyseq, bn_birthtime) VALUES (@bal, @mj, @mn, " &
-                                "@bj, @bn, @bb, @bs, @jin, @user, @bg, @seq, @bt)", "", "@bal", balYmd, "@mj", motherJumin, "@mn", motherName,
-                                "@bj", babyJumin, "@bn", babyName, "@bb", babyBirthday, "@bs", babySex, "@jin", jinchal, "@user", user.ID,
-                                "@bg", babyGubun, "@seq", babySeq, "@bt", birthTime) = 1
+                                "@bj, @bn, @bb, @bs, @jin, @user, @bg, @seq, @bt)", "", "@bal", balYmd & "", "@mj", motherJumin & "",
+                                "@mn", motherName & "", "@bj", babyJumin & "", "@bn", babyName & "", "@bb", babyBirthday & "", "@bs", babySex & "",
+                                "@jin", jinchal & "", "@user", user.ID, "@bg", babyGubun & "", "@seq", babySeq & "", "@bt", birthTime & "") = 1
         End Function
 
         ' The list of the user's notices; 전송 sends the ticked ones that are not sent yet.
