@@ -85,6 +85,7 @@ Partial Public Class CertificateController
                     SprObj.ActiveSheet.Cells(iRow, iCol).CellType = DateCellView
                     If IsDate(Format(Val(s속성값), "0000-00-00")) Then
                         SprObj.ActiveSheet.Cells(iRow, iCol).Value = CDate(Format(Val(s속성값), "0000-00-00"))
+                        If s속성명 = "dt영문발행일" Or s속성명 = "dt영문발행일1" Then carLR.BalhangYmd = Format(Val(s속성값), "0000-00-00")
                         Continue For
                     End If
                 End If
@@ -241,7 +242,7 @@ Partial Public Class CertificateController
                     ElseIf Trim(tcaR.Form) = "0928" Or Trim(tcaR.Form) = "0932" Then '신속항원/pcr검사결과
                         ' Finds the wording cells and colours them by result: 양성 makes them white,
                         ' 음성 makes them black, and any other value changes nothing. Positions that
-                        ' are not looked up stay at 0, so cell (0,0) gets the same colour.
+                        ' are not looked up are not coloured.
                         If s속성명 = "cb검사결과" Then
                             Dim iRow양성A As Integer = 0 '신속 양성
                             Dim iCol양성A As Integer = 0
@@ -249,6 +250,7 @@ Partial Public Class CertificateController
                             Dim iCol양성B As Integer = 0
                             Dim iRow음성A As Integer = 0
                             Dim iCol음성A As Integer = 0
+                            Dim bPcr추가 As Boolean = False
                             If Trim(tcaR.Form) = "0928" Then
                                 FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "tx신속항원검사문구", "", iRow양성A, iCol양성A, "", False, "")
                             ElseIf Trim(tcaR.Form) = "0932" Then
@@ -257,6 +259,7 @@ Partial Public Class CertificateController
                                 If CertAttrRecord.Version < "20220926" Then
                                     FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "txpcr검사확인서문구", "", iRow양성A, iCol양성A, "", False, "")
                                 Else
+                                    bPcr추가 = True
                                     FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "cbpcr검사확인서문구", "", iRow양성A, iCol양성A, "", False, "")
                                     FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "txpcr검사확인서문구1", "", iRow양성B, iCol양성B, "", False, "")
                                     FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "txpcr검사확인서문구2", "", iRow음성A, iCol음성A, "", False, "")
@@ -265,12 +268,16 @@ Partial Public Class CertificateController
 
                             If s속성값 = "양성" Then
                                 SprObj.ActiveSheet.Cells(iRow양성A, iCol양성A).ForeColor = Color.White
-                                SprObj.ActiveSheet.Cells(iRow양성B, iCol양성B).ForeColor = Color.White
-                                SprObj.ActiveSheet.Cells(iRow음성A, iCol음성A).ForeColor = Color.White
+                                If bPcr추가 Then
+                                    SprObj.ActiveSheet.Cells(iRow양성B, iCol양성B).ForeColor = Color.White
+                                    SprObj.ActiveSheet.Cells(iRow음성A, iCol음성A).ForeColor = Color.White
+                                End If
                             ElseIf s속성값 = "음성" Then
                                 SprObj.ActiveSheet.Cells(iRow양성A, iCol양성A).ForeColor = Color.Black
-                                SprObj.ActiveSheet.Cells(iRow양성B, iCol양성B).ForeColor = Color.Black
-                                SprObj.ActiveSheet.Cells(iRow음성A, iCol음성A).ForeColor = Color.Black
+                                If bPcr추가 Then
+                                    SprObj.ActiveSheet.Cells(iRow양성B, iCol양성B).ForeColor = Color.Black
+                                    SprObj.ActiveSheet.Cells(iRow음성A, iCol음성A).ForeColor = Color.Black
+                                End If
                             End If
                         End If
                     End If
