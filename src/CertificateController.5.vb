@@ -158,7 +158,7 @@ Partial Public Class CertificateController
     ''' <param name="VisibleBool"></param>
     ''' <param name="hideHeight"></param>
     Public Shared Sub WonbonHeaderVisible(sv As SheetView, VisibleBool As Boolean, Optional ByRef hideHeight As Integer = 0)
-        Dim headerRow As Integer = 0
+        Dim headerRow As Integer = -1
         Dim height As Integer = 0
 
         With sv
@@ -174,7 +174,7 @@ Partial Public Class CertificateController
                 Next
                 ' A header row of 0 counts as no header, so a tagged cell in row 0 hides nothing
                 ' and hideHeight comes back 0.
-                If headerRow > 0 Then Exit For
+                If headerRow >= 0 Then Exit For
             Next
 
             If headerRow > 0 Then
