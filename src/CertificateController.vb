@@ -79,7 +79,7 @@ Partial Public Class CertificateController
 
         ' The form, form name and version on caR are overwritten with the values from the
         ' certificateform row that was found.
-        OneFormLoad(sprObj, caR.Form, caR.FormName, caR, caR.Version, wonbonView)
+        If OneFormLoad(sprObj, caR.Form, caR.FormName, caR, caR.Version, wonbonView) = False Then Return Nothing
 
         If CertificateList_Content(sprObj, caR, tcarLR) = False Then Return Nothing
         FormAttrPInfoSet(sprObj, caR, caR.Form, caR.Version, True, True)
@@ -152,7 +152,7 @@ WHERE cf_form = '{MySql.Data.MySqlClient.MySqlHelper.EscapeString(Form & "")}' "
                         For r As Integer = 0 To .RowCount - 1
                             ' Only the first row with text in column 1 is merged. Its span is read
                             ' before the spans are cleared, because clearing would reset it.
-                            If .Cells(r, 1).Value <> "" Then
+                            If (.Cells(r, 1).Value & "") <> "" Then
                                 rowSpan = .Cells(r, 1).RowSpan
                                 For c As Integer = 0 To .ColumnCount - 1
                                     .RemoveSpanCell(r, c)
@@ -170,7 +170,7 @@ WHERE cf_form = '{MySql.Data.MySqlClient.MySqlHelper.EscapeString(Form & "")}' "
                     Case "0908", "0909", "0910", "0911", "0912", "0913", "0915", "0916", "0919", "0920", "0921"
                         Dim count As Integer = 0
                         For r As Integer = 0 To .RowCount - 1
-                            If .Cells(r, 1).Value <> "" Then
+                            If (.Cells(r, 1).Value & "") <> "" Then
                                 count += 1
                                 If count = 2 Then
                                     rowSpan = .Cells(r, 1).RowSpan
