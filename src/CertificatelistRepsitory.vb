@@ -38,9 +38,9 @@ NULL, '{caR.Saup}' , '{caR.Form}' , '{caR.Version}' , '{modCommon.SqlStr(caR.For
     Public Shared Sub UpdateList(ByVal caR As CAttrRecord, ByVal clAuto As Long)
         Dim sqlstr As String = $" UPDATE certificatelist SET 
       cl_saup = '{caR.Saup}' ,
-      cl_num = '{modCommon.SqlStr(caR.Num, 0)}',
+      cl_num = '{modCommon.SqlStr(Replace(caR.Num, "-", ""), 0)}',
       cl_yuhyung = '{modCommon.SqlStr(caR.Yuhyung, 0)}' ,
-      cl_jumin = {Encryptsql(caR.Jumin)} ,
+      cl_jumin = {Encryptsql(Replace(caR.Jumin, "-", ""))} ,
       cl_birth = '{Format(caR.Birth, "yyyyMMdd")}' ,
       cl_age = '{caR.Age}' ,
       cl_sex = '{modCommon.SqlStr(caR.Sex, 0)}' ,
