@@ -22,8 +22,9 @@ Partial Public Class FrmCerUsersForm
 
         sprAdd = sprList.ActiveSheet
 
+        ' A row removed from the list but not yet saved is hidden and does not block the form.
         For Row = 0 To sprAdd.RowCount - 1
-            If UCase(Form) = UCase(sprAdd.Cells(Row, sprAdd.Columns("조회").Index).Value) Then Return
+            If sprAdd.GetRowVisible(Row) AndAlso UCase(Form) = UCase(sprAdd.Cells(Row, sprAdd.Columns("서식코드").Index).Value) Then Return
         Next
 
         ' InserRow ignores this row index and appends.
