@@ -6,6 +6,8 @@ Imports FarPoint.Win.Spread.CellType
 Partial Public Class FrmCerUsersForm
     Inherits DevComponents.DotNetBar.OfficeForm
 
+    Private usersSaveDone As Boolean = False
+
 #Region "사용자설정 저장,삭제,FORM Clear"
     '사용자 FORM  관련
     ''' <summary>
@@ -197,7 +199,7 @@ Partial Public Class FrmCerUsersForm
                     ' ceruserauth is only marked deleted, but the matching authnew row below is
                     ' removed outright.
                     strQuery = strQuery & " cua_dc = '1' "
-                    strQuery = strQuery & " WHERE cua_id = '" & SqlEscape(txtUsID.Text) & "' "
+                    strQuery = strQuery & " WHERE cua_id = '" & SqlEscape(UsersID) & "' "
                     strQuery = strQuery & " AND cua_form = '" & SqlEscape(ProMyung) & "' "
                     My_EXECUTE(DbConnection, strQuery, WSREC.DBDir)
                     '삭제(Mark) authnew에서
@@ -211,6 +213,7 @@ Partial Public Class FrmCerUsersForm
                 End If
             Next
         End With
+        usersSaveDone = True
 
     End Sub
     Private Function DataChk(ByVal form As String) As Boolean
@@ -253,6 +256,7 @@ Partial Public Class FrmCerUsersForm
 
             Next
         End With
+        usersSaveDone = True
     End Sub
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
         UsersClear()
@@ -278,14 +282,15 @@ Partial Public Class FrmCerUsersForm
 
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
 
+        usersSaveDone = False
         Select Case tabList.SelectedTabIndex
             Case 0
                 UsersSave()
             Case 1
                 UsersSaveBatch()
         End Select
-        ' This clears the form even when the save stopped at a validation message.
-        UsersClear()
+        ' The form is cleared only when the save ran to the end.
+        If usersSaveDone Then UsersClear()
 
     End Sub
 
