@@ -69,10 +69,13 @@ Public Class FrmCertPrintSet
         ' Lists one row per form code with its highest cf_version, only for rows whose cf_jungji
         ' equals this value.
         strQuery = " " & vbCrLf &
-                   "SELECT cf_form, cf_formname, MAX(cf_version) AS cf_version FROM certificateform " & vbCrLf &
-                   "WHERE cf_jungji = '99991231' " & vbCrLf &
-                   "GROUP BY cf_form " & vbCrLf &
-                   "ORDER BY cf_form ASC "
+                   "SELECT a.cf_form, MAX(a.cf_formname) AS cf_formname, b.mv AS cf_version FROM certificateform a " & vbCrLf &
+                   "INNER JOIN (SELECT cf_form, MAX(cf_version) AS mv FROM certificateform " & vbCrLf &
+                   "            WHERE cf_jungji = '99991231' GROUP BY cf_form) b " & vbCrLf &
+                   "        ON a.cf_form = b.cf_form AND a.cf_version = b.mv " & vbCrLf &
+                   "WHERE a.cf_jungji = '99991231' " & vbCrLf &
+                   "GROUP BY a.cf_form, b.mv " & vbCrLf &
+                   "ORDER BY a.cf_form ASC "
         dt = My_SELECT(DbConnection, strQuery, WSREC.DBDir)
         ' When nothing comes back the sheet keeps whatever rows it already had, and CertSetRead
         ' then applies the lists to those rows.
