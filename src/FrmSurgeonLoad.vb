@@ -66,7 +66,11 @@ Public Class FrmSurgeonLoad
                 GetDoctorInfo(Code)
             End If
         Catch ex As Exception
-
+            txtDocName.Text = ""
+            txtKwamok.Text = ""
+            txtKwamok.Tag = ""
+            Call imgReset(pbSign)
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub GetDoctorInfo(Code As String)
