@@ -219,7 +219,7 @@ Partial Public Class Frm제증명
         If e.Control = True AndAlso e.KeyCode = Keys.V Then
             ' Rewrites the clipboard with its own plain text, so the paste that follows brings in
             ' text only.
-            My.Computer.Clipboard.SetText(My.Computer.Clipboard.GetText)
+            If My.Computer.Clipboard.ContainsText Then My.Computer.Clipboard.SetText(My.Computer.Clipboard.GetText)
             Exit Sub
         End If
 
@@ -300,7 +300,7 @@ Partial Public Class Frm제증명
                             ' changed.
                             NewCode = FormatFunc.Invoke(SkCode)
                             FrontText = Mid(FrontText, 1, FrontText.Length - Words(LastIndex).Length)
-                            TxtTextArea.Text = FrontText & NewCode & BackText & vbCrLf
+                            TxtTextArea.Text = FrontText & NewCode & vbCrLf & BackText
                             TxtTextArea.SelectionStart = (FrontText & NewCode & vbCrLf).Length
                         End If
                         oDataTable.Dispose()
@@ -340,9 +340,9 @@ Partial Public Class Frm제증명
             Exit Sub
         End If
 
-        ' Xor binds after =, so plain Tab or Enter goes forward. Shift+Tab makes the Xor false and
-        ' falls through to the Prev branch.
-        If e.KeyCode = Keys.Enter Or (e.Shift Xor e.KeyCode = Keys.Tab) Then
+        ' Plain Tab or Enter goes forward. Shift+Tab does not match here and falls through to the
+        ' Prev branch.
+        If e.KeyCode = Keys.Enter Or (Not e.Shift And e.KeyCode = Keys.Tab) Then
             If e.KeyCode = Keys.Tab Then
                 e.Handled = True
             End If
@@ -374,7 +374,7 @@ Partial Public Class Frm제증명
             NextRow = RowIndex
             ' NextCol is the column to start from: one left of the active cell for Prev, one right
             ' for Next.
-            If ColIndex = .RowCount Then
+            If ColIndex = .ColumnCount Then
                 NextCol = ColIndex
             ElseIf Kijun = "Prev" Then
                 NextCol = ColIndex - 1
@@ -527,6 +527,7 @@ Partial Public Class Frm제증명
                          WHERE cfa_form = '{1}'
                          AND cfa_version = '{2}'
                          AND cfa_seq > '{3}'
+                         ORDER BY cfa_seq
                          LIMIT 1
                          ", TblName, SqlEscape(Form), SqlEscape(Version), ColSeq)
 

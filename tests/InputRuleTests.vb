@@ -132,7 +132,7 @@ Public Class InputRuleTests
                          Fire(F, "TxtTextArea_KeyDown", F.TxtTextArea, New KeyEventArgs(Keys.F9))
                      End Sub
             F9("I10" & vbCrLf & "j20.9 X", 10)
-            Assert.Equal("I10" & vbCrLf & "J20.9 X" & vbCrLf, F.TxtTextArea.Text)
+            Assert.Equal("I10" & vbCrLf & "J20.9" & vbCrLf & " X", F.TxtTextArea.Text)
             Assert.Equal("상세불명의 급성 기관지염", InputHelperTests.Cell(F, "ta상병명칭").Value & "")
             F9("zz99", 4)
             Assert.Equal("zz99", F.TxtTextArea.Text)
