@@ -359,10 +359,13 @@ Partial Public Class Frm제증명
                 Case "0201", "0202", "0206", "0504", "0505", "0503", "0501" '정보로만 송출한양식은 기존 서식 가져오지않음.
                     IbSearchAdd("", "") '환자정보가 있으면 수행.
                     sBtn이전서식불러오기.Visible = False
+                    sBtnBirth.Visible = False
                 Case "0205", "0918"
                     '2023-02-15 0205양식으로 발행하면 같은양식 내용 불러오기.
                     sBtn이전서식불러오기.Visible = True
+                    sBtnBirth.Visible = False
                 Case "0401" '2024-03-27 출생통보서 출생연동 사용.
+                    sBtn이전서식불러오기.Visible = False
                     If pelnodexModCommon.BaseListData.연동관련.출생통보연동 = True Then
                         sBtnBirth.Visible = True
                     End If
