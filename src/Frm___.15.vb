@@ -102,7 +102,7 @@ Partial Public Class Frm제증명
                 End With
             End If
             '*** 의사소견
-            If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "ta의사소견", "", Row, Col, "", False, "") Then
+            If Text <> "" AndAlso FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "ta의사소견", "", Row, Col, "", False, "") Then
                 .Cells(Row, Col).Value = Text
             End If
         End With
