@@ -284,6 +284,7 @@ Partial Public Class Frm제증명
             JuminChange(sprForm.Sheets(0), CertAttrRecord.Form, CertAttrRecord.Version, ChkJuminPrintchk.Checked)
 
             If Not FormListSave(Gubun) Then
+                ControlsEnable(True)
                 Exit Sub
             End If
 
@@ -350,6 +351,7 @@ Partial Public Class Frm제증명
 
         '출력후 다시 쉬트에서 직인 이미지 제거
         HospitalJikIn(sprForm, False)
+        sheet.Dispose()
     End Sub
 
     Private Sub HospitalJikIn(spread As FarPoint.Win.Spread.FpSpread, Optional printSet As Boolean = False)
