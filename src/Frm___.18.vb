@@ -17,7 +17,7 @@ Partial Public Class Frm제증명
             Dim fchk As Form = Application.OpenForms("Frm입원과거력")
             If fchk IsNot Nothing Then fchk.Close()
 
-            Dim frm As New Frm입원과거력
+            Using frm As New Frm입원과거력
             If CertAttrRecord.Chart = "" Then
                 Msg("인적사항을 먼저 선택하세요.!!!", MessageBoxButtons.OK, 1, "")
                 Exit Sub
@@ -38,6 +38,7 @@ Partial Public Class Frm제증명
                 Call InjukSetting(CertAttrRecord.Chart, CertAttrRecord.Yuhyung, CertAttrRecord.Suname, True)
                 Call IbSearchAdd(.AdmissionDate, .Teymd)
             End With
+            End Using
         End If
 
     End Sub
