@@ -72,9 +72,9 @@ Partial Public Class Frm제증명
         ' serial-number key for every row.
         Dim mingo = Format(Date.Now, "yyyyMMdd")
         cnt = 0
-        ' cnt counts successful downloads. The loop repeats only while exactly one has succeeded,
-        ' so a failed first download or a second successful download ends the screen with an
-        ' error.
+        ' cnt counts successful downloads and is cleared by a failed one. The loop repeats only
+        ' while exactly one has succeeded, so any failed download or a second successful download
+        ' ends the screen with an error.
         Do While (1)
             SQL = " SELECT * FROM certificateformattr "
             SQL = SQL & " INNER JOIN certificateattr ON cfa_attrcode = ca_attrcode "
@@ -90,6 +90,8 @@ Partial Public Class Frm제증명
 
             If DownLoad_ServerFormAttr(Form, Version) = True Then
                 cnt = cnt + 1
+            Else
+                cnt = 0
             End If
 
             If (cnt <> 1) Then
