@@ -111,6 +111,7 @@ Partial Public Class Frm제증명
                                 strsk상병코드ta(sCode, SkRow, SkCol)
                                 FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "ta상병명칭1", "", SkRow, SkCol, "", False, "")
                                 .Cells(SkRow, SkCol).Value = SK_Name
+                                strSk상병명칭ta = "ta상병명칭1"
 
                             ElseIf .Cells(SkRow, SkCol).Value <> "" And .Cells(R, C).Value = "" Then
 
