@@ -105,7 +105,7 @@ Partial Public Class Frm제증명
                             Call mod제증명.FormAttrSeek(mod제증명.CertAttrRecord.Form, mod제증명.CertAttrRecord.Version, "dt진료기간", "", dtiRow, dtiCol)
                             Call mod제증명.FormAttrSeek(mod제증명.CertAttrRecord.Form, mod제증명.CertAttrRecord.Version, "dt진료기간1", "", dteRow, dteCol)
                             If IsDate(SheetX.Cells(dtiRow, dtiCol).Value) And IsDate(SheetX.Cells(dteRow, dteCol).Value) And _
-                                (mod제증명.CertAttrRecord.Form <> "0504" Or mod제증명.CertAttrRecord.Form <> "0505") Then
+                                (mod제증명.CertAttrRecord.Form <> "0504" And mod제증명.CertAttrRecord.Form <> "0505") Then
                                 Call DateCalculation(SheetX.Cells(dtiRow, dtiCol), SheetX.Cells(dteRow, dteCol), txValue)
                                 Call mod제증명.FormAttrSeek(mod제증명.CertAttrRecord.Form, mod제증명.CertAttrRecord.Version, "tx진료기간", "", txRow, txCol)
                                 SheetX.Cells(txRow, txCol).Value = txValue
