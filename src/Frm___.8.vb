@@ -388,8 +388,8 @@ Partial Public Class Frm제증명
 
                             ' When both source dates are empty, nothing is written.
                             If Not (Dt1 = "" And Dt2 = "") Then
-                                spr.Cells(iRow1, iCol1).Value = CDate(Dt1)
-                                spr.Cells(iRow2, iCol2).Value = CDate(Dt2)
+                                If Dt1 <> "" Then spr.Cells(iRow1, iCol1).Value = CDate(Dt1)
+                                If Dt2 <> "" Then spr.Cells(iRow2, iCol2).Value = CDate(Dt2)
                                 spr = Nothing
                             End If
                         End If
