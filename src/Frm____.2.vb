@@ -99,7 +99,7 @@ Partial Public Class Frm서식편집
                     .Cells(Row, Col).Tag = faR.AttrName
                 Case "NUMERIC"
                     Dim CtNum As New NumberCellType : CtNum.FixedPoint = False
-                    .Cells(Row, Col).CellType = New NumberCellType
+                    .Cells(Row, Col).CellType = CtNum
                 Case "DATE/TIME"
                     Dim CtDate As New DateTimeCellType
                     .Cells(Row, Col).CellType = CtDate
