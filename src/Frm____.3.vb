@@ -12,7 +12,7 @@ Partial Public Class Frm서식편집
         ' The new entry goes in the first row after the last one holding data. On an empty grid
         ' GetLastNonEmptyRow gives -1, so this is row 0.
         Dim SpRowCount As Integer = sp.GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) + 1
-        If SpRowCount > sp.RowCount Then sp.RowCount = SpRowCount
+        If SpRowCount >= sp.RowCount Then sp.RowCount = SpRowCount + 1
         sp.Cells(SpRowCount, 0).Value = faR.AttrName
         sp.Cells(SpRowCount, 1).Value = faR.Type
         sp.Cells(SpRowCount, 2).Value = faR.Row
@@ -124,7 +124,7 @@ Partial Public Class Frm서식편집
             ' into 0.
             ParamArr = Split(Trim(R.Item("cfa_etc1") & ""), ",")
 
-            If AttributeRow > SP.RowCount Then SP.RowCount = AttributeRow
+            If AttributeRow >= SP.RowCount Then SP.RowCount = AttributeRow + 1
             SP.Cells(AttributeRow, 0).Value = faRec.AttrName
             SP.Cells(AttributeRow, 1).Value = faRec.Type
             SP.Cells(AttributeRow, 2).Value = faRec.Row
@@ -202,9 +202,9 @@ Partial Public Class Frm서식편집
         Return rtn
     End Function
     ''' <summary>
-    ''' Compares the candidate name against the Type column, ignoring case, and skips rows whose Row
+    ''' Compares the candidate name against the name column, ignoring case, and skips rows whose Row
     ''' or Col is not numeric. On a match it warns, removes the attribute at tRow, tCol and returns
-    ''' True. The grid must have columns named Row, Col and Type.
+    ''' True. The grid must have columns named Row and Col.
     ''' </summary>
     Private Function AttributeNameCheck(ByVal tRow As Integer, ByVal tCol As Integer, ByVal attType As String) As Boolean
         Dim sp As FarPoint.Win.Spread.SheetView = sprAttribute.Sheets(0)
@@ -218,7 +218,7 @@ Partial Public Class Frm서식편집
             c = -1
             If IsNumeric(sp.Cells(ctr, sp.Columns("Col").Index).Value) Then c = Val(sp.Cells(ctr, sp.Columns("Col").Index).Value)
 
-            AttrName = Trim(sp.Cells(ctr, sp.Columns("Type").Index).Value)
+            AttrName = Trim(sp.Cells(ctr, 0).Value)
             If Not (r = -1 Or c = -1) Then
                 If LCase(attType) = LCase(AttrName) Then
                     Msg("변수명: `" & attType & "`은 이미 존재합니다.", MessageBoxButtons.OK, 1, "")
