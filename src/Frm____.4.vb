@@ -115,6 +115,14 @@ Partial Public Class Frm서식편집
                         sheet.Cells(i, q).Border = DotBorderTemp
                     Else
                         '테두리 제거
+                        tt = False
+                        tr = False
+                        tl = False
+                        tc = False
+                        tBottom = Nothing
+                        tTop = Nothing
+                        tLeft = Nothing
+                        tRight = Nothing
                         BorderCell = sheet.Cells(i, q).Border
                         If Not BorderCell Is Nothing Then
                             If Not BorderCell.Bottom Is Nothing Then tr = True
@@ -249,6 +257,14 @@ Partial Public Class Frm서식편집
 
                         '테두리 제거
                     Else
+                        tt = False
+                        tr = False
+                        tl = False
+                        tc = False
+                        tBottom = Nothing
+                        tTop = Nothing
+                        tLeft = Nothing
+                        tRight = Nothing
                         BorderCell = sheet.Cells(i, q).Border
                         If Not BorderCell Is Nothing Then
                             If Not BorderCell.Bottom Is Nothing Then tr = True
@@ -544,6 +560,14 @@ Partial Public Class Frm서식편집
                         sheet.Cells(i, q).Border = DotBorderTemp
                     Else
                         '테두리 제거
+                        tt = False
+                        tr = False
+                        tl = False
+                        tc = False
+                        tBottom = Nothing
+                        tTop = Nothing
+                        tLeft = Nothing
+                        tRight = Nothing
                         BorderCell = sheet.Cells(i, q).Border
                         If Not BorderCell Is Nothing Then
                             If Not BorderCell.Bottom Is Nothing Then tr = True
