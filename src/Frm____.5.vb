@@ -195,11 +195,11 @@ Partial Public Class Frm서식편집
                     With sprForm.Sheets(0)
                         ObjRange = .GetSelection(0)
 
-                        ' Nothing is painted when the first range has no rows. The range is not
-                        ' re-read inside the K loop, so only cells of the first range change,
-                        ' however many ranges are selected.
+                        ' Nothing is painted when the first range has no rows. The range is
+                        ' re-read inside the K loop, so every selected range is painted.
                         If ObjRange.RowCount > 0 Then
                             For K As Integer = 0 To .SelectionCount - 1
+                                ObjRange = .GetSelection(K)
                                 For N As Integer = 0 To ObjRange.RowCount - 1
                                     For W As Integer = 0 To ObjRange.ColumnCount - 1
                                         RowPos = ObjRange.Row + N
@@ -230,8 +230,9 @@ Partial Public Class Frm서식편집
                 ObjRange = .GetSelection(0)
 
                 If ObjRange.RowCount > 0 Then
-                    ' As with the colours, only cells of the first range get this alignment.
+                    ' As with the colours, every selected range gets this alignment.
                     For K As Integer = 0 To .SelectionCount - 1
+                        ObjRange = .GetSelection(K)
                         For N As Integer = 0 To ObjRange.RowCount - 1
                             For W As Integer = 0 To ObjRange.ColumnCount - 1
                                 RowPos = ObjRange.Row + N
@@ -272,6 +273,7 @@ Partial Public Class Frm서식편집
 
                 If ObjRange.RowCount > 0 Then
                     For K As Integer = 0 To .SelectionCount - 1
+                        ObjRange = .GetSelection(K)
                         For N As Integer = 0 To ObjRange.RowCount - 1
                             For W As Integer = 0 To ObjRange.ColumnCount - 1
                                 RowPos = ObjRange.Row + N
@@ -300,11 +302,9 @@ Partial Public Class Frm서식편집
             Change_AttributeRowCol(Col, , True)
 
             .AddColumns(Col, 1)
-            ' Width 20 goes to the active column and every column to its right, so widths set
-            ' earlier on those columns are reset.
-            For M As Integer = .ActiveColumnIndex To .ColumnCount
-                .SetColumnWidth(M, 20)
-            Next
+            ' Width 20 goes to the new column only, so widths set earlier on other columns are
+            ' kept.
+            .SetColumnWidth(Col, 20)
         End With
     End Sub
 
@@ -371,6 +371,7 @@ Partial Public Class Frm서식편집
 
                         If ObjRange.RowCount > 0 Then
                             For K As Integer = 0 To .SelectionCount - 1
+                                ObjRange = .GetSelection(K)
                                 For N As Integer = 0 To ObjRange.RowCount - 1
                                     For W As Integer = 0 To ObjRange.ColumnCount - 1
                                         RowPos = ObjRange.Row + N
@@ -403,6 +404,7 @@ Partial Public Class Frm서식편집
 
                 If ObjRange.RowCount > 0 Then
                     For K As Integer = 0 To .SelectionCount - 1
+                        ObjRange = .GetSelection(K)
                         For N As Integer = 0 To ObjRange.RowCount - 1
                             For W As Integer = 0 To ObjRange.ColumnCount - 1
                                 RowPos = ObjRange.Row + N
