@@ -67,11 +67,11 @@ Public Class InputHistoryLogic
         Private Function GetConvertJsMyung() As String
             Dim tbl As String = String.Format("{0}{1}", If(parent.hanbang, WSREC.MisDir, WSREC.JinryoDir), dd.saup)
             ' The first six characters of ymd select the monthly table, so yyyyMMdd gives
-            ' jsyyyyMM. A missing table keeps the stored name instead of querying.
+            ' jsyyyyMM. A missing table returns an empty name instead of querying.
             Dim table As String = String.Format("js{0}", Left(dd.ymd, 6))
-            If Not TableExists(tbl, table) Then Return dd.myung
+            If Not TableExists(tbl, table) Then Return ""
             Dim jsRecord As clsCalculateStructure.jsRecord = JsReopository.GetSkJsModel(tbl, table, dd.code, dd.saup, dd.chart, dd.yuhyung, dd.ymd)
-            If jsRecord.Etc4 = "" AndAlso jsRecord.Etc5 = "" Then Return dd.myung
+            If jsRecord.Etc4 = "" AndAlso jsRecord.Etc5 = "" Then Return ""
             Return Frm제증명.GetSkMyungFromJs(parent.isEngForm, jsRecord)
         End Function
     End Class
@@ -137,15 +137,15 @@ Public Class InputHistoryLogic
         Dim prevYmd As String = ""
         For Each dd As DdModel In ddList
             Dim ymd = dd.ymd
-            ' Converts the first item and any item sharing the previous item's ymd. With ymds A,
-            ' A, B, B, items 1, 2 and 4 are converted.
+            ' Converts the first item and any item sharing the first item's ymd. With ymds A,
+            ' A, B, B, items 1 and 2 are converted.
             If prevYmd = "" OrElse prevYmd = ymd Then
                 dd.myung = New ConvertLogic(Me, dd).GetConvertMyung()
                 Yield dd
             Else
                 Yield dd
             End If
-            prevYmd = ymd
+            If prevYmd = "" Then prevYmd = ymd
         Next
     End Function
 End Class
