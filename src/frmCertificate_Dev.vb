@@ -113,9 +113,9 @@ Partial Public Class Frm제증명
 
             YeonNo = Trim(Replace(Trim(.Cells(RowIndex, ColIndex).Value & ""), "-", "") & "")
 
-            ' After the dashes are removed the value must be exactly ten characters, e.g.
-            ' "2024-000013" becomes "2024000013".
-            If YeonNo.Length <> 10 Then
+            ' After the dashes are removed the value must be exactly ten digits, e.g.
+            ' "2024-000013" becomes "2024000013". A new record may leave it empty.
+            If Not (YeonNo Like "##########") And Not (YeonNo = "" And CertAttrRecord.Auto = 0) Then
                 YeonNoCheck = False : Exit Function
             End If
 
