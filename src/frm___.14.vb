@@ -199,7 +199,7 @@ Partial Public Class Frm제증명
                 'txt.text를 담고있던 tooltipText를 .Text에 대입한다.
                 Text_Return(TxtTextArea)
                 .Cells(TxtCellRecord.TxtCellRow, TxtCellRecord.TxtCellCol).Value = TxtTextArea.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)   ' Enter gives a bare LF under Mono: the cell gets CR LF as on Windows
-            Else
+            ElseIf TxtTextArea.Visible Then
                 ' An empty box clears the cell, so deleting all the text also erases the stored
                 ' value.
                 .Cells(TxtCellRecord.TxtCellRow, TxtCellRecord.TxtCellCol).Value = ""   '텍스트박스가 visible = False  상태로 변경되면서 마지막으로 입력된 셀위치를 기억
