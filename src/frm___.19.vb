@@ -49,7 +49,7 @@ Partial Public Class Frm제증명
 
                         dtValue = CDate(Sheet.Cells(Row, Col).Value)
 
-                        sReturnValue = dtValue.Hour.ToString & dtValue.Minute.ToString & "00"
+                        sReturnValue = dtValue.Hour.ToString("00") & dtValue.Minute.ToString("00") & "00"
 
                     Else
                         ' Four characters such as "1430" become "143000".
