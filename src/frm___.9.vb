@@ -198,7 +198,10 @@ Partial Public Class Frm제증명
                 ' Codes fill 코드1 to 코드4 in order, one code per empty slot. All names collect in
                 ' the single ta상병명칭 field. A slot takes a code only while it is empty, so with all
                 ' four filled the call changes nothing and shows no message.
+                ' The codes of the slots passed so far, one per line; a code matches only a whole line.
+                Dim UsedCodes As String = vbNewLine
                 If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "ta상병코드1", "", A_Row1, A_Col1, "", False, "") Then
+                    UsedCodes &= Sh.Cells(A_Row1, A_Col1).Value & vbNewLine
                     If Sh.Cells(A_Row1, A_Col1).Value = "" Then
                         If InStr(Replace(Sh.Cells(A_Row1, A_Col1).Value, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 And InStr(Replace(TxtTextArea.Text, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 Then
                             If Sh.Cells(A_Row1, A_Col1).Value = "" Then
@@ -238,8 +241,9 @@ Partial Public Class Frm제증명
                     End If
 
                     If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "ta상병코드2", "", A_Row1, A_Col1, "", False, "") Then
+                        UsedCodes &= Sh.Cells(A_Row1, A_Col1).Value & vbNewLine
                         If Sh.Cells(A_Row1, A_Col1).Value = "" Then
-                            If InStr(Replace(Sh.Cells(A_Row1, A_Col1).Value, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 And InStr(Replace(TxtTextArea.Text, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 Then
+                            If InStr(Replace(UsedCodes, ".", ""), vbNewLine & Replace(Code, ".", "") & vbNewLine, CompareMethod.Text) <= 0 And InStr(Replace(TxtTextArea.Text, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 Then
                                 If Sh.Cells(A_Row1, A_Col1).Value = "" Then
                                     If TxtTextArea.Text = "" Then
                                         AddCodeMyung.Invoke(Code, A_Row1, A_Col1)
@@ -275,8 +279,9 @@ Partial Public Class Frm제증명
 
 
                     If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "ta상병코드3", "", A_Row1, A_Col1, "", False, "") Then
+                        UsedCodes &= Sh.Cells(A_Row1, A_Col1).Value & vbNewLine
                         If Sh.Cells(A_Row1, A_Col1).Value = "" Then
-                            If InStr(Replace(Sh.Cells(A_Row1, A_Col1).Value, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 And InStr(Replace(TxtTextArea.Text, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 Then
+                            If InStr(Replace(UsedCodes, ".", ""), vbNewLine & Replace(Code, ".", "") & vbNewLine, CompareMethod.Text) <= 0 And InStr(Replace(TxtTextArea.Text, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 Then
                                 If Sh.Cells(A_Row1, A_Col1).Value = "" Then
                                     If TxtTextArea.Text = "" Then
                                         AddCodeMyung.Invoke(Code, A_Row1, A_Col1)
@@ -313,7 +318,7 @@ Partial Public Class Frm제증명
 
                     If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "ta상병코드4", "", A_Row1, A_Col1, "", False, "") Then
                         If Sh.Cells(A_Row1, A_Col1).Value = "" Then
-                            If InStr(Replace(Sh.Cells(A_Row1, A_Col1).Value, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 And InStr(Replace(TxtTextArea.Text, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 Then
+                            If InStr(Replace(UsedCodes, ".", ""), vbNewLine & Replace(Code, ".", "") & vbNewLine, CompareMethod.Text) <= 0 And InStr(Replace(TxtTextArea.Text, ".", ""), Replace(Code, ".", ""), CompareMethod.Text) <= 0 Then
                                 If Sh.Cells(A_Row1, A_Col1).Value = "" Then
                                     If TxtTextArea.Text = "" Then
                                         AddCodeMyung.Invoke(Code, A_Row1, A_Col1)
