@@ -316,7 +316,7 @@ Module mod제증명
             .Suname = ""
             .Jumin = ""
             .Age = ""
-            .Birth = CDate("")
+            .Birth = Nothing
             .Post = ""
             .Juso = ""
             .Tel = ""
