@@ -174,6 +174,7 @@ Partial Public Class Frm제증명
         Dim ApnRowY As String = "", ApnRowX As Integer = 0, ApnHS As String = ""
         Dim DoctorSign As Image
 
+        Try
         Select Case e.ClickedItem.Text
             Case "약속코드조회"
                 With sprForm.Sheets(0)
@@ -298,6 +299,9 @@ Partial Public Class Frm제증명
 
             Case Else : Exit Sub
         End Select
+        Finally
+            F약속코드등록.Dispose()
+        End Try
 
     End Sub
 
