@@ -75,7 +75,7 @@ Partial Public Class CertificateController
                             _sheet.RemoveSpanCell(0, col)
                             _sheet.RemoveSpanCell(1, col)
                         Next
-                        _sheet.AddSpanCell(0, 6, 2, _sheet.ColumnCount - 1)
+                        _sheet.AddSpanCell(0, 6, 2, _sheet.ColumnCount - 6)
                         Exit Sub
 
                     Case "0214"
@@ -84,7 +84,7 @@ Partial Public Class CertificateController
                             _sheet.RemoveSpanCell(2, col)
                             _sheet.RemoveSpanCell(3, col)
                         Next
-                        _sheet.AddSpanCell(1, 4, 2, _sheet.ColumnCount - 1)
+                        _sheet.AddSpanCell(2, 4, 2, _sheet.ColumnCount - 4)
                         Exit Sub
 
                     Case "0902", "0914"
@@ -93,7 +93,7 @@ Partial Public Class CertificateController
                             _sheet.RemoveSpanCell(1, col)
                             _sheet.RemoveSpanCell(2, col)
                         Next
-                        _sheet.AddSpanCell(1, 8, 2, _sheet.ColumnCount - 1)
+                        _sheet.AddSpanCell(1, 8, 2, _sheet.ColumnCount - 8)
                         Exit Sub
 
                 End Select
@@ -206,7 +206,7 @@ Partial Public Class CertificateController
                 Dim SmartPrintRules As New FarPoint.Win.Spread.SmartPrintRulesCollection
 
                 If form = "0901" Or form = "0907" Then
-                    .PrintType = FarPoint.Win.Spread.PrintType.CurrentPage
+                    .PrintType = FarPoint.Win.Spread.PrintType.PageRange
                     .PageStart = 1             '시작페이지
                     ' Page 2 is printed only when the back side is wanted.
                     .PageEnd = If(Me.backSidePrint, 2, 1)             '끝페이지
