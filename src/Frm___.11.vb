@@ -120,6 +120,7 @@ Partial Public Class Frm제증명
         Dim EngCol1 As Integer = 0
         Dim EngRow2 As Integer = 0
         Dim EngCol2 As Integer = 0
+        Dim bPcr추가 As Boolean = False
         With sprForm.Sheets(0)
             r = .ActiveRowIndex
             c = .ActiveColumnIndex
@@ -139,6 +140,7 @@ Partial Public Class Frm제증명
                         If CertAttrRecord.Version < "20220926" Then
                             FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "txpcr검사확인서문구", "", EngRow, EngCol, "", False, "")
                         Else
+                            bPcr추가 = True
                             FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "cbpcr검사확인서문구", "", EngRow, EngCol, "", False, "")
                             FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "txpcr검사확인서문구1", "", EngRow1, EngCol1, "", False, "")
                             FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "txpcr검사확인서문구2", "", EngRow2, EngCol2, "", False, "")
@@ -146,15 +148,19 @@ Partial Public Class Frm제증명
                     End If
 
                     ' Only a negative result shows the wording in black. Any other value turns it
-                    ' white to hide it.
+                    ' white to hide it. Positions that are not looked up are not coloured.
                     If .Cells(FullRow, FullCol).Value = "음성" Then
                         .Cells(EngRow, EngCol).ForeColor = Color.Black
-                        .Cells(EngRow1, EngCol1).ForeColor = Color.Black
-                        .Cells(EngRow2, EngCol2).ForeColor = Color.Black
+                        If bPcr추가 Then
+                            .Cells(EngRow1, EngCol1).ForeColor = Color.Black
+                            .Cells(EngRow2, EngCol2).ForeColor = Color.Black
+                        End If
                     Else
                         .Cells(EngRow, EngCol).ForeColor = Color.White
-                        .Cells(EngRow1, EngCol1).ForeColor = Color.White
-                        .Cells(EngRow2, EngCol2).ForeColor = Color.White
+                        If bPcr추가 Then
+                            .Cells(EngRow1, EngCol1).ForeColor = Color.White
+                            .Cells(EngRow2, EngCol2).ForeColor = Color.White
+                        End If
                     End If
                 End If
             End If
