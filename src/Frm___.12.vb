@@ -281,7 +281,7 @@ Partial Public Class Frm제증명
                         oDataTable = My_SELECT(DbConnection, SelectQuery, WSREC.DBDir)
                         If oDataTable.Rows.Count > 0 Then
                             If FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, MyungAttr, "", MyungRow, MyungCol, "", False, "") Then
-                                Dim SkMyung As String = CStr(oDataTable.Rows(0)(SkMyungField))
+                                Dim SkMyung As String = oDataTable.Rows(0)(SkMyungField) & ""
                                 ' The match is case-insensitive. A name already in the field shows
                                 ' a message and leaves the typed text as it is.
                                 If InStr(CStr(.Cells(MyungRow, MyungCol).Value), SkMyung, CompareMethod.Text) <= 0 Then
