@@ -31,7 +31,7 @@ Partial Public Class CertificateController
                         For row1 = 0 To Me._sheet.RowCount - 1
                             ' Empty or unset cells compare equal to "", so only the first row with
                             ' text in column 1 is used.
-                            If _sheet.Cells(row1, 1).Value <> "" Then
+                            If (_sheet.Cells(row1, 1).Value & "") <> "" Then
                                 Dim span1 As Integer = _sheet.Cells(row1, 1).RowSpan
                                 Dim col1 As Integer
                                 For col1 = 0 To _sheet.ColumnCount - 1
@@ -52,7 +52,7 @@ Partial Public Class CertificateController
                         Dim cnt As Integer = 0
                         Dim row2 As Integer
                         For row2 = 0 To Me._sheet.RowCount - 1
-                            If _sheet.Cells(row2, 1).Value <> "" Then
+                            If (_sheet.Cells(row2, 1).Value & "") <> "" Then
                                 cnt = cnt + 1
                                 ' For these forms the second filled row in column 1 is merged, not
                                 ' the first.
