@@ -90,6 +90,7 @@ Public Class DialogTests
 
     ' U2 + U3 + U4 + U6 (사용자별서식관리): the admin loads a user by ID, adds 진단서 from the form list (all rights
     ' ticked), takes the delete right away and saves: the rights row, its mirror in authnew and an 'A' log are stored.
+    ' Answering No to the save prompt keeps the list as it was edited.
     ' 종료 (the dialog's own Me.Dispose(), again from its FormClosed) ends it and the main screen goes on.
     <Fact>
     Public Sub UserRightsAreGrantedAndSaved()
@@ -108,6 +109,11 @@ Public Class DialogTests
                 Assert.Equal({"0101"}, ColumnValues(List, 1))
                 List.Cells(0, 5).Value = False
                 Fire(W, "sprList_ButtonClicked", W.sprList, New EditorNotifyEventArgs(Nothing, Nothing, 0, 5))
+                Dim Yes = MsgAnswer
+                MsgAnswer = Function(text, buttons, icon, caption) DialogResult.No
+                Fire(W, "cmdSave_Click", W.cmdSave, EventArgs.Empty)
+                MsgAnswer = Yes
+                Assert.Equal({"0101"}, ColumnValues(List, 1))
                 Fire(W, "cmdSave_Click", W.cmdSave, EventArgs.Empty)
                 Fire(W, "cmdExit_Click", W.cmdExit, EventArgs.Empty)
             End Sub)

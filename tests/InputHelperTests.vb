@@ -60,7 +60,8 @@ Public Class InputHelperTests
         Return L
     End Function
 
-    ' M11: Tab in the sheet moves to the next input cell to the right (tx수진자명 -> lb주민번호), Shift+Tab back.
+    ' M11: Tab in the sheet moves to the next input cell to the right (tx수진자명 -> lb주민번호), Shift+Tab back; a
+    ' capital letter (Shift+A) stays in the cell, and Ctrl+V with no text on the clipboard does nothing.
     <Fact>
     Public Sub TabAndShiftTabMoveBetweenInputCells()
         Dim F = Open0101()
@@ -72,6 +73,10 @@ Public Class InputHelperTests
             Assert.Equal({Jumin.Row.Index, Jumin.Column.Index}, {Sh.ActiveRowIndex, Sh.ActiveColumnIndex})
             Fire(F, "sprForm_KeyUp", F.sprForm, New KeyEventArgs(Keys.Tab Or Keys.Shift))
             Assert.Equal({Name.Row.Index, Name.Column.Index}, {Sh.ActiveRowIndex, Sh.ActiveColumnIndex})
+            Fire(F, "sprForm_KeyUp", F.sprForm, New KeyEventArgs(Keys.A Or Keys.Shift))
+            Assert.Equal({Name.Row.Index, Name.Column.Index}, {Sh.ActiveRowIndex, Sh.ActiveColumnIndex})
+            My.Computer.Clipboard.Clear()
+            Fire(F, "sprForm_KeyDown", F.sprForm, New KeyEventArgs(Keys.V Or Keys.Control))
         Finally
             F.Close()
         End Try

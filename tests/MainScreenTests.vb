@@ -297,10 +297,22 @@ Public Class MainScreenTests
     End Sub
 
     ' Serials: the year then six digits, per form; the first of a year is 000001, after the highest one of the form
-    ' and year comes the next, and a voided serial is not counted.
+    ' and year comes the next, and a voided serial is not counted. A typed serial with a letter is refused; one left empty
+    ' is given the next on save.
     <Fact>
     Public Sub SerialsRunPerFormAndYear()
         Open("ADMINISTRATOR")
+        Pick("0101")
+        LoadPatient()
+        Dim R, C As Integer
+        FormAttrSeek(CertAttrRecord.Form, CertAttrRecord.Version, "lb연번호", "", R, C)
+        F.sprForm.Sheets(0).Cells(R, C).Value = Format(Now, "yyyy") & "-00000a"
+        Click("dBtnSave_Click")
+        Assert.Equal({"연번호가 기존 연번호보다 작거나 자리수가 맞지 않습니다." & vbNewLine & "연번호를 확인해주세요."}, Said)
+        Dim Num = Run("maxYeonNO", Format(Now, "yyyyMMdd"), "0101")
+        F.sprForm.Sheets(0).Cells(R, C).Value = ""
+        Click("dBtnSave_Click")
+        Assert.Equal({Num}, Saved())
         Assert.Equal("2039000001", Run("maxYeonNO", "20390101", "0101"))
         For Each Row In {"'0101','2039000007','0'", "'0101','2039000009','1'", "'9901','2039000020','0'", "'0101','2038000030','0'"}
             My_EXECUTE(DbConnection, "INSERT INTO certificatelist (cl_form, cl_num, cl_dc) VALUES (" & Row & ")", WSREC.DBDir)
