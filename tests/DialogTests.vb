@@ -2,7 +2,7 @@ Imports FarPoint.Win.Spread
 Imports pelnodexControls
 
 ''' <summary>
-''' The main screen's dialogs (jobs.md §2.2–§2.12): one job each, opened by the main screen's own handler on a try
+''' The main screen's dialogs: one job each, opened by the main screen's own handler on a try
 ''' template (0101 unless a test names another; a modal one answered from a timer once it shows), then the rules they
 ''' rest on. A test checks what the main screen reads back (cells, settings) or the rows the dialog stored; rows it
 ''' adds are removed.
@@ -88,7 +88,7 @@ Public Class DialogTests
 
     ' ---- the jobs ----
 
-    ' U2 + U3 + U4 + U6 (사용자별서식관리): the admin loads a user by ID, adds 진단서 from the form list (all rights
+    ' 사용자별서식관리: the admin loads a user by ID, adds 진단서 from the form list (all rights
     ' ticked), takes the delete right away and saves: the rights row, its mirror in authnew and an 'A' log are stored.
     ' Answering No to the save prompt keeps the list as it was edited.
     ' 종료 (the dialog's own Me.Dispose(), again from its FormClosed) ends it and the main screen goes on.
@@ -123,7 +123,7 @@ Public Class DialogTests
         Assert.Equal({"0101|A"}, Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))
     End Sub
 
-    ' U1 + U5 + U6 (일괄추가): the registered users are listed; a member double-clicked on the batch tab joins the user
+    ' 일괄추가: the registered users are listed; a member double-clicked on the batch tab joins the user
     ' list, and the forms moved with 모두이동 are given to each listed user on save, with their mirror and log rows.
     <Fact>
     Public Sub RightsAreGivenToAListOfUsers()
@@ -148,7 +148,7 @@ Public Class DialogTests
         Assert.Equal(Forms.Select(Function(x) Split(x, "|")(0) & "|A"), Rows($"SELECT CONCAT_WS('|', auth_pro, auth_gubun) FROM authlog WHERE auth_user = '{TestUser}'"))
     End Sub
 
-    ' P1 + P2 (서식별출력설정): unticking 주민번호 for 0101 and saving stores the unticked code in baselist, and the main
+    ' 서식별출력설정: unticking 주민번호 for 0101 and saving stores the unticked code in baselist, and the main
     ' screen, reading the settings again once the dialog closes, leaves 0101's resident number out.
     <Fact>
     Public Sub PrintOptionsPerFormAreSaved()
@@ -172,7 +172,7 @@ Public Class DialogTests
         End Try
     End Sub
 
-    ' P3 (서식별출력설정, 취소): boxes changed on screen are put back as saved (0401's resident number left out,
+    ' 서식별출력설정, 취소: boxes changed on screen are put back as saved (0401's resident number left out,
     ' 0101's in), nothing is written, and the main screen keeps the saved lists.
     <Fact>
     Public Sub CancelledPrintOptionsAreReloaded()
@@ -236,7 +236,7 @@ Public Class DialogTests
         End Try
     End Sub
 
-    ' M26 (진단서 불러오기): an earlier diagnosis certificate of the patient, double-clicked in the list, is copied into
+    ' 진단서 불러오기: an earlier diagnosis certificate of the patient, double-clicked in the list, is copied into
     ' the open certificate: patient, diagnosis codes and names, findings.
     <Fact>
     Public Sub AnEarlierDiagnosisIsCopiedIn()
@@ -268,7 +268,7 @@ Public Class DialogTests
         End Try
     End Sub
 
-    ' M12 right-click: a right click on ta상병코드 opens the quick search; a code with two names lists both, and the
+    ' Right-click: a right click on ta상병코드 opens the quick search; a code with two names lists both, and the
     ' one double-clicked goes into the code and name cells.
     <Fact>
     Public Sub QuickSearchWritesThePickedCodeAndName()
@@ -284,7 +284,7 @@ Public Class DialogTests
         Assert.Equal("감기", Cell("ta상병명칭"))
     End Sub
 
-    ' M12 Ctrl+F: the list editor opens with the sheet's codes; a code typed with Enter gets its name, and the save
+    ' Ctrl+F: the list editor opens with the sheet's codes; a code typed with Enter gets its name, and the save
     ' writes both lists back.
     <Fact>
     Public Sub TheListEditorWritesCodesAndNamesBack()
@@ -359,7 +359,7 @@ Public Class DialogTests
         End Try
     End Sub
 
-    ' M18 (label 전문의, forms 0956/0957): the doctor picked fills the specialist block: name, specialty, number, signature.
+    ' Label 전문의, forms 0956/0957: the doctor picked fills the specialist block: name, specialty, number, signature.
     <Fact>
     Public Sub TheSpecialistBlockIsFilled()
         Open(Form:="0956")
@@ -372,7 +372,7 @@ Public Class DialogTests
         Assert.NotNull(DirectCast(InputHelperTests.Cell(F, "txSpeDocSign").CellType, CellType.TextCellType).BackgroundImage)
     End Sub
 
-    ' M17 (click on ta용도): the usage picked from the list (kt 42xx) goes into ta용도.
+    ' Click on ta용도: the usage picked from the list (kt 42xx) goes into ta용도.
     <Fact>
     Public Sub TheUsagePickedGoesIntoItsCell()
         Open()
@@ -385,7 +385,7 @@ Public Class DialogTests
         Assert.Equal("학교 제출용", Cell("ta용도"))
     End Sub
 
-    ' M13 (상병과거력): the history of a date range is listed, all rows ticked by the header, and 체크항목이동 moves them.
+    ' 상병과거력: the history of a date range is listed, all rows ticked by the header, and 체크항목이동 moves them.
     <Fact>
     Public Sub TickedHistoryDiagnosesAreMoved()
         Open()
@@ -401,7 +401,7 @@ Public Class DialogTests
         Assert.Empty(Application.OpenForms.OfType(Of Frm병명과거력)())
     End Sub
 
-    ' M22 (입원과거력, form 0301): the admission picked gives the admission and discharge date fields.
+    ' 입원과거력, form 0301: the admission picked gives the admission and discharge date fields.
     <Fact>
     Public Sub ThePickedAdmissionGivesItsDates()
         Open(Form:="0301")
@@ -414,7 +414,7 @@ Public Class DialogTests
         Assert.Equal({"2026-12-01", ""}, {Cell("dt입원일"), Cell("dt퇴원일")})
     End Sub
 
-    ' M23 (통원조회, forms 0302/0303): the ticked visit dates (one a day) go into the findings with their count, and the
+    ' 통원조회, forms 0302/0303: the ticked visit dates (one a day) go into the findings with their count, and the
     ' first and last into their date fields.
     <Fact>
     Public Sub TickedVisitDatesAreWritten()
@@ -466,7 +466,7 @@ Public Class DialogTests
         Assert.Equal({Refused, Refused}, Said)
     End Sub
 
-    ' U4 + U6 + U7: a form removed from the grid (Delete) is revoked by the save, and 삭제 revokes every form of the
+    ' A form removed from the grid (Delete) is revoked by the save, and 삭제 revokes every form of the
     ' user: each rights row is marked cua_dc = '1', its authnew row is deleted and a 'D' is logged.
     <Fact>
     Public Sub RevokedRightsAreMarkedUnmirroredAndLogged()

@@ -152,11 +152,11 @@ Public MustInherit Class EditorFixture
     End Sub
 End Class
 
-''' <summary>The editor's jobs (jobs.md §2.15 S1–S13; print and preview are left to the printing tests), one test a job.</summary>
+''' <summary>The editor's jobs (print and preview are left to the printing tests), one test a job.</summary>
 Public Class EditorTests
     Inherits EditorFixture
 
-    ' S1: the list shows every version of a code, newest first; the 배포버전 tab only those not stopped.
+    ' The list shows every version of a code, newest first; the 배포버전 tab only those not stopped.
     <Fact>
     Public Sub TheListShowsTheVersionsAndTheDistributedTab()
         Central("INSERT INTO certificateform (cf_form, cf_version, cf_formname, cf_jungji) VALUES ('T801', '20250101', '시험서', '20251231'), ('T801', '20261201', '시험서', '99991231')")
@@ -170,7 +170,7 @@ Public Class EditorTests
         Assert.Equal({"20261201"}, Versions(1))
     End Sub
 
-    ' S2: a template double-clicked in the list comes back: its layout, its fields, its code/name/version, its seal box.
+    ' A template double-clicked in the list comes back: its layout, its fields, its code/name/version, its seal box.
     <Fact>
     Public Sub ATemplateOpensFromTheList()
         ServerTemplate("T802", "20261201", "시험 진단서")
@@ -182,7 +182,7 @@ Public Class EditorTests
         Assert.Equal(New Rectangle(120, 40, 80, 60), New Rectangle(Seal.Location, Seal.Size))
     End Sub
 
-    ' S2: 불러오기 with an .xml layout chosen in the file dialog; the editing grid lines and headers come back.
+    ' 불러오기 with an .xml layout chosen in the file dialog; the editing grid lines and headers come back.
     <Fact>
     Public Sub ALayoutOpensFromAnXmlFile()
         Answer(LayoutFile("T803.xml", "파일 서식"))
@@ -191,7 +191,7 @@ Public Class EditorTests
         Assert.True(Layout.ColumnHeader.Visible And Layout.RowHeader.Visible)
     End Sub
 
-    ' S2: 불러오기 with an Excel workbook: its texts and merged cells.
+    ' 불러오기 with an Excel workbook: its texts and merged cells.
     <Fact>
     Public Sub ALayoutOpensFromAnExcelFile()
         Dim Wb As New NPOI.XSSF.UserModel.XSSFWorkbook
@@ -208,7 +208,7 @@ Public Class EditorTests
         Assert.Equal("2,4", Span.RowCount & "," & Span.ColumnCount)
     End Sub
 
-    ' S3: a selection is merged, centred and framed.
+    ' A selection is merged, centred and framed.
     <Fact>
     Public Sub TheSelectionIsMergedCentredAndFramed()
         Layout.AddSelection(1, 1, 2, 3)
@@ -221,7 +221,7 @@ Public Class EditorTests
         Assert.Equal(Color.Black, BottomRight.Bottom.Color) : Assert.Equal(Color.Black, BottomRight.Right.Color)
     End Sub
 
-    ' S4: a catalog field is placed at the active cell; Delete on the layout or on the field list removes it again.
+    ' A catalog field is placed at the active cell; Delete on the layout or on the field list removes it again.
     <Fact>
     Public Sub ACatalogFieldIsPlacedAndRemoved()
         Place("txT8시험", 3, 2)
@@ -238,7 +238,7 @@ Public Class EditorTests
         Assert.Empty(Placed())
     End Sub
 
-    ' S5: a field clicked in the field list shows its properties; 적용 writes the changed size back.
+    ' A field clicked in the field list shows its properties; 적용 writes the changed size back.
     <Fact>
     Public Sub AFieldsPropertiesAreApplied()
         Place("txT8시험", 3, 2)
@@ -253,7 +253,7 @@ Public Class EditorTests
         Assert.Equal("3,2,12", String.Join(",", Enumerable.Range(2, 3).Select(Function(c) Spr("sprAttribute").ActiveSheet.GetText(0, c))))
     End Sub
 
-    ' S6: 계산식등록, a click on a cell for its reference, a function from the list, 입력: the cell gets the formula.
+    ' 계산식등록, a click on a cell for its reference, a function from the list, 입력: the cell gets the formula.
     <Fact>
     Public Sub AFormulaIsBuiltInThePanel()
         Layout.Cells(0, 0).Value = 2 : Layout.Cells(0, 1).Value = 3
@@ -269,7 +269,7 @@ Public Class EditorTests
         Assert.Equal({"Formula1"}, ColumnValues(Spr("sprAttribute").ActiveSheet, 0).Where(Function(v) v <> "").ToArray())
     End Sub
 
-    ' S7: 이미지추가 (Stretch) puts the picture chosen in the file dialog in the cell; 이미지초기화 clears it.
+    ' 이미지추가 (Stretch) puts the picture chosen in the file dialog in the cell; 이미지초기화 clears it.
     <Fact>
     Public Sub AnImageIsPutInACellAndCleared()
         Layout.SetActiveCell(2, 2)
@@ -282,7 +282,7 @@ Public Class EditorTests
         Assert.Null(Layout.Cells(2, 2).CellType)
     End Sub
 
-    ' S7: a right click on a check box offers its items (not the image ones); 체크이미지변경 takes the picture chosen for
+    ' A right click on a check box offers its items (not the image ones); 체크이미지변경 takes the picture chosen for
     ' "checked", 체크박스캡션추가 the caption and its place typed in its dialog.
     <Fact>
     Public Sub ACheckBoxGetsItsPictureAndCaptionFromTheCellMenu()
@@ -309,7 +309,7 @@ Public Class EditorTests
         Assert.Equal(FarPoint.Win.ButtonTextAlign.TextLeftPictureRight, Box.TextAlign)
     End Sub
 
-    ' S8: placing the hospital seal shows its box; where the box is moved to is read into the field list.
+    ' Placing the hospital seal shows its box; where the box is moved to is read into the field list.
     <Fact>
     Public Sub TheSealBoxIsPlacedAndItsPositionRead()
         Place("tx병원직인", 6, 2)
@@ -319,7 +319,7 @@ Public Class EditorTests
         Assert.Equal({"150", "60", "80", "80"}, Enumerable.Range(10, 4).Select(Function(c) Spr("sprAttribute").ActiveSheet.GetText(0, c)))
     End Sub
 
-    ' S12: 여백설정 asks for the four margins and sets them on the layout's print settings.
+    ' 여백설정 asks for the four margins and sets them on the layout's print settings.
     <Fact>
     Public Sub TheMarginsAreAskedAndSet()
         Answer("10,20,30,40")
@@ -329,7 +329,7 @@ Public Class EditorTests
         End With
     End Sub
 
-    ' S9: 저장 writes the template to the central server: the layout (cp949), its class, the fields with the seal's box.
+    ' 저장 writes the template to the central server: the layout (cp949), its class, the fields with the seal's box.
     <Fact>
     Public Sub ATemplateIsSavedToTheCentralServer()
         E.txtForm.Text = "T809" : E.txtFormName.Text = "시험 서식" : E.cmbClass.SelectedIndex = 0
@@ -346,7 +346,7 @@ Public Class EditorTests
         Assert.Contains("T809", ColumnValues(Spr("sprFormList").Sheets(0), 1))
     End Sub
 
-    ' S9 + S2 for 기타: a general form is saved in the hospital's ilbanform, listed and opened again with its Korean text.
+    ' For 기타: a general form is saved in the hospital's ilbanform, listed and opened again with its Korean text.
     <Fact>
     Public Sub AGeneralFormIsSavedInTheHospitalAndOpensAgain()
         E.cmbLClass.SelectedIndex = 1
@@ -359,7 +359,7 @@ Public Class EditorTests
         Assert.Equal("T811|시험 일반서식", E.txtForm.Text & "|" & E.txtFormName.Text)
     End Sub
 
-    ' S10: 삭제 removes the template's version shown (form and fields); its other versions stay.
+    ' 삭제 removes the template's version shown (form and fields); its other versions stay.
     <Fact>
     Public Sub TheVersionShownIsDeleted()
         ServerTemplate("T810", "20261201", "시험 삭제")
@@ -369,7 +369,7 @@ Public Class EditorTests
         Assert.Equal("20250101", CentralValue("SELECT GROUP_CONCAT(cf_version) FROM certificateform WHERE cf_form = 'T810'"))
         Assert.Equal("20250101", CentralValue("SELECT GROUP_CONCAT(DISTINCT cfa_version) FROM certificateformattr WHERE cfa_form = 'T810'"))
     End Sub
-    ' S11: 기초 > Attribute 등록 opens the registration dialog (tested in MissingFormTests); what it registered is in the
+    ' 기초 > Attribute 등록 opens the registration dialog (tested in MissingFormTests); what it registered is in the
     ' catalog once it closes.
     <Fact>
     Public Sub TheCatalogIsReloadedAfterTheRegistrationDialog()
@@ -384,7 +384,7 @@ Public Class EditorTests
         Assert.Contains("txT8추가", ColumnValues(Spr("sprAttr").ActiveSheet, 1))
     End Sub
 
-    ' S13: 취소 empties the editor (layout, fields, code); 종료 closes it.
+    ' 취소 empties the editor (layout, fields, code); 종료 closes it.
     <Fact>
     Public Sub CancelEmptiesTheEditorAndExitClosesIt()
         E.txtForm.Text = "T813"

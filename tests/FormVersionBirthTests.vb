@@ -3,7 +3,7 @@ Imports pelnodexModCommon
 Imports ralrito.InputHelperTests
 
 ''' <summary>
-''' The main screen's older template version (jobs.md §2.1 M27, form 0918) and birth-notice integration (M33, form 0401),
+''' The main screen's older template version (form 0918) and birth-notice integration (form 0401),
 ''' on the try templates of stubs/db/forms.sql, the screen opened as the program opens it (Start.OpenScreen, then a
 ''' double-click on the form's tree row).
 ''' </summary>
@@ -24,7 +24,7 @@ Public Class FormVersionBirthTests
         Return F.sprForm.Sheets(0).Cells(22, 1).Value & ""
     End Function
 
-    ' M27: 0918 opens in its newest version with the button shown; the button loads the older layout (20220119) and
+    ' 0918 opens in its newest version with the button shown; the button loads the older layout (20220119) and
     ' 취소 brings the newest back.
     <Fact>
     Public Sub OlderVersionIsLoadedAndCancelReturnsToTheNewest()
@@ -41,7 +41,7 @@ Public Class FormVersionBirthTests
         End Try
     End Sub
 
-    ' M27 rule: the older version is the newest one up to the form's cut-off (0918: 20220119), not an earlier one nor one
+    ' Rule: the older version is the newest one up to the form's cut-off (0918: 20220119), not an earlier one nor one
     ' between the cut-off and the current version; a form without a cut-off (0101) keeps its version.
     <Fact>
     Public Sub OlderVersionIsTheNewestUpToTheCutOff()
@@ -63,7 +63,7 @@ Public Class FormVersionBirthTests
         End Try
     End Sub
 
-    ' M33: with birth-notice linking on (baselist JJM/birthinfo in the try data), 0401 shows the birth-notice button. A saved
+    ' With birth-notice linking on (baselist JJM/birthinfo in the try data), 0401 shows the birth-notice button. A saved
     ' 0401 keeps its birth time on reopen, and its notice goes to the notice service (whose stand-in keeps it) with the
     ' baby's number made from the birth date and the birth time as HHmm. The main screen won't close while the notice is
     ' unsent; once it is sent from the 출산통보관리시스템 list, it closes.

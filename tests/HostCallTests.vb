@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 Imports pelnodexVarSetup
 
 ''' <summary>
-''' The calls the hospital system makes besides opening the main screen (jobs.md §1 E2–E6), made as the hospital
+''' The calls the hospital system makes besides opening the main screen, made as the hospital
 ''' system makes them, on rows these tests put in and take out again: templates 9871–9873 (no real form uses these
 ''' codes), attributes txHC*, user hctest, certificate number 2026987101.
 ''' </summary>
@@ -11,7 +11,7 @@ Public Class HostCallTests
     Private Const Central As String = "certification"
     Private Const TestUser As String = "hctest"
 
-    ' E2: the start's /list path; the register opens for the user the host hands over, and its login row names him.
+    ' The start's /list path; the register opens for the user the host hands over, and its login row names him.
     <Fact>
     Public Sub TheHostOpensTheIssueRegisterForItsUser()
         Prepare()
@@ -27,7 +27,7 @@ Public Class HostCallTests
         End Try
     End Sub
 
-    ' E3: on the manager PC the newest version of each template marked for distribution and open-ended comes down
+    ' On the manager PC the newest version of each template marked for distribution and open-ended comes down
     ' with its fields, the attribute catalog and its items; the 0501 rights are copied to 0907.
     <Fact>
     Public Sub OnTheManagerPcTheMarkedTemplatesComeDown()
@@ -92,7 +92,7 @@ Public Class HostCallTests
         End Try
     End Sub
 
-    ' E4: the hospital's template is older than the server's one in force: False with the server's version.
+    ' The hospital's template is older than the server's one in force: False with the server's version.
     <Fact>
     Public Sub CompareIsFalseWithTheServersVersionWhenTheHospitalsDiffers()
         Prepare()
@@ -133,7 +133,7 @@ Public Class HostCallTests
         End Try
     End Sub
 
-    ' E5: FrmCerUsersForm's calls: a form right goes into authnew (replacing the user's row of that form whatever its
+    ' FrmCerUsersForm's calls: a form right goes into authnew (replacing the user's row of that form whatever its
     ' index), is read back for deleting, and each change is logged in authlog.
     <Fact>
     Public Sub FormRightsAreMirroredIntoAuthnewAndLogged()
@@ -155,7 +155,7 @@ Public Class HostCallTests
         End Try
     End Sub
 
-    ' E6: a saved 0101 certificate is rebuilt on a sheet without the screen, printed to a PDF page and its print logged.
+    ' A saved 0101 certificate is rebuilt on a sheet without the screen, printed to a PDF page and its print logged.
     <Fact>
     Public Sub ASavedCertificateIsRebuiltPrintedAndLogged()
         Prepare()

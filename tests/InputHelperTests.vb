@@ -3,7 +3,7 @@ Imports FarPoint.Win.Spread
 Imports pelnodexVarSetup
 
 ''' <summary>
-''' The main screen's input helpers (jobs.md §2.1 M10–M28, M33–M38): each through the handler the screen joins, on a
+''' The main screen's input helpers: each through the handler the screen joins, on a
 ''' try template (0101 unless a test names another), opened as the program opens it (Start.OpenScreen, then a
 ''' double-click on the tree).
 ''' </summary>
@@ -60,7 +60,7 @@ Public Class InputHelperTests
         Return L
     End Function
 
-    ' M11: Tab in the sheet moves to the next input cell to the right (tx수진자명 -> lb주민번호), Shift+Tab back; a
+    ' Tab in the sheet moves to the next input cell to the right (tx수진자명 -> lb주민번호), Shift+Tab back; a
     ' capital letter (Shift+A) stays in the cell, and Ctrl+V with no text on the clipboard does nothing.
     <Fact>
     Public Sub TabAndShiftTabMoveBetweenInputCells()
@@ -82,7 +82,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M12 F9: the code typed before the caret in the overlay becomes the formatted code, and its name goes to ta상병명칭.
+    ' F9: the code typed before the caret in the overlay becomes the formatted code, and its name goes to ta상병명칭.
     <Fact>
     Public Sub F9ReplacesTheTypedCodeAndAddsItsName()
         Dim F = Open0101()
@@ -99,7 +99,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M12 disease search: the code and name picked in the hospital's search are written into the 0101 fields, the code
+    ' Disease search: the code and name picked in the hospital's search are written into the 0101 fields, the code
     ' with its dot as every other route writes it.
     <Fact>
     Public Sub DiseaseSearchWritesCodeAndName()
@@ -114,7 +114,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M12 Ctrl+F in the open code box: the diagnosis list editor opens with the box's codes, one a line (lines broken as
+    ' Ctrl+F in the open code box: the diagnosis list editor opens with the box's codes, one a line (lines broken as
     ' Mono's Enter breaks them); Delete on a code removes its row; the list it keeps replaces them.
     <Fact>
     Public Sub CtrlFListEditorRewritesTheSheetCodes()
@@ -141,7 +141,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M12 right click: a right click on ta상병코드 opens the quick search (overlay hidden); a code entered there is added.
+    ' Right click: a right click on ta상병코드 opens the quick search (overlay hidden); a code entered there is added.
     <Fact>
     Public Sub RightClickQuickSearchAddsTheCode()
         Dim F = Open0101()
@@ -161,7 +161,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M13: rows taken from the diagnosis history go into the code and name fields; the window closes.
+    ' Rows taken from the diagnosis history go into the code and name fields; the window closes.
     <Fact>
     Public Sub DiagnosesFromHistoryAreAdded()
         Dim F = Open0101()
@@ -179,7 +179,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M17: the usage picked in FrmYongdo lands in ta용도.
+    ' The usage picked in FrmYongdo lands in ta용도.
     <Fact>
     Public Sub UsageIsWrittenToItsCell()
         Dim F = Open0101()
@@ -191,7 +191,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M21: a date cell switches to text input and back to its date format (ca_basetext).
+    ' A date cell switches to text input and back to its date format (ca_basetext).
     <Fact>
     Public Sub DateCellSwitchesBetweenTextAndDate()
         Dim F = Open0101()
@@ -208,7 +208,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M22: the period picked in the admission/treatment search (입퇴원 button) is written into ta치료소견 (SubSetting).
+    ' The period picked in the admission/treatment search (입퇴원 button) is written into ta치료소견 (SubSetting).
     <Fact>
     Public Sub AdmissionPeriodIsWrittenFromTheSearch()
         Dim F = Open0101()
@@ -222,7 +222,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M28: a new issue date, typed and moved with the arrow keys, recomputes the age from the resident number and
+    ' A new issue date, typed and moved with the arrow keys, recomputes the age from the resident number and
     ' rewrites the issue-date cell.
     <Fact>
     Public Sub IssueDateChangeRecomputesAge()
@@ -261,7 +261,7 @@ Public Class InputHelperTests
         Fire(F, "MnuSub_ItemClicked", F.MnuSub, New ToolStripItemClickedEventArgs(New ToolStripMenuItem(Text)))
     End Sub
 
-    ' M14: the phrase picked in the phrase-code window goes in at the overlay's caret.
+    ' The phrase picked in the phrase-code window goes in at the overlay's caret.
     <Fact>
     Public Sub PhraseCodeIsInsertedAtTheCaret()
         Dim F = Open0101()
@@ -282,7 +282,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M15: the doctor's signature picture is put behind the sign cell, and "지우기" takes it away.
+    ' The doctor's signature picture is put behind the sign cell, and "지우기" takes it away.
     <Fact>
     Public Sub DoctorSignPictureIsSetAndCleared()
         Dim F = Open0101()
@@ -298,7 +298,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M16: a click on a combo fills its list: cb용도 with the usages of kt (42xx, not 4200), cb향후치료 with its items
+    ' A click on a combo fills its list: cb용도 with the usages of kt (42xx, not 4200), cb향후치료 with its items
     ' (certificateattrsitem).
     <Fact>
     Public Sub UsageComboIsFilledOnClick()
@@ -317,7 +317,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M26: a 0101 issued earlier, double-clicked in FrmJindanLoad, fills the patient fields of the open form (0301).
+    ' A 0101 issued earlier, double-clicked in FrmJindanLoad, fills the patient fields of the open form (0301).
     <Fact>
     Public Sub EarlierDiagnosisCertificateIsCopied()
         Dim F = FormVersionBirthTests.OpenForm("0301")
@@ -345,7 +345,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M34: the admin moves the hospital seal and saves its place; the form opens with it there; "초기화" puts it back.
+    ' The admin moves the hospital seal and saves its place; the form opens with it there; "초기화" puts it back.
     <Fact>
     Public Sub HospitalSealPlaceIsSavedAndReset()
         Dim F = Open0101()
@@ -368,7 +368,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M34 (rights): for a clerk the seal is hidden and a right click on it opens no menu.
+    ' Rights: for a clerk the seal is hidden and a right click on it opens no menu.
     <Fact>
     Public Sub ClerkCannotMoveTheSeal()
         Dim F = Open0101("clerk01")
@@ -381,7 +381,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M35: each item of the settings menu opens its screen (modal ones are closed again).
+    ' Each item of the settings menu opens its screen (modal ones are closed again).
     <Fact>
     Public Sub SettingsMenuOpensItsScreens()
         Dim F = Open0101()
@@ -408,7 +408,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M36: the options are kept: user settings in My.Settings, hospital options as baselist JJM rows.
+    ' The options are kept: user settings in My.Settings, hospital options as baselist JJM rows.
     <Fact>
     Public Sub OptionsAreKept()
         Dim F = Open0101()
@@ -447,7 +447,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M36: 병명과거력연속입력 ticked stays ticked when 상병내역불러오기제한 is then toggled and after a restart.
+    ' 병명과거력연속입력 ticked stays ticked when 상병내역불러오기제한 is then toggled and after a restart.
     <Fact>
     Public Sub DiagnosisHistoryOptionIsKept()
         Dim F = Open0101()
@@ -467,7 +467,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M37: the layout is saved and reset; 종료 closes the screen and writes the sign-out time.
+    ' The layout is saved and reset; 종료 closes the screen and writes the sign-out time.
     <Fact>
     Public Sub LayoutIsSavedAndResetAndExitCloses()
         Dim F = Open0101()
@@ -481,7 +481,7 @@ Public Class InputHelperTests
         Assert.Null(Application.OpenForms("Frm제증명"))
     End Sub
 
-    ' M38: the template editor opens from the main screen; its button is there for the super-user only.
+    ' The template editor opens from the main screen; its button is there for the super-user only.
     <Fact>
     Public Sub TemplateEditorOpensForTheAdminOnly()
         Dim F = Open0101("clerk01")
@@ -498,7 +498,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M19: a click on a "tt" look-up cell takes the post code and address picked in the post-code search into the fields its
+    ' A click on a "tt" look-up cell takes the post code and address picked in the post-code search into the fields its
     ' attribute names (tt주소검색: tx우편번호, tx주소AREA).
     <Fact>
     Public Sub AddressLookUpFillsTheAddressField()
@@ -513,7 +513,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M19 (0504): its look-up cells give the institution picked (code and name) and the period picked
+    ' 0504: its look-up cells give the institution picked (code and name) and the period picked
     ' in the loaded patient's admissions and visits, with its day count.
     <Fact>
     Public Sub InstitutionAndAdmissionLookUpsFill0504()
@@ -535,7 +535,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M23: the visit days ticked in Frm통원내역조회 are added to ta치료소견 of 0302 with their count.
+    ' The visit days ticked in Frm통원내역조회 are added to ta치료소견 of 0302 with their count.
     <Fact>
     Public Sub OutpatientDatesAreWrittenWithTheirCount()
         Dim F = FormVersionBirthTests.OpenForm("0302")
@@ -549,7 +549,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M25: the surgery code picked in the item search and its name go into the surgery fields of 0301.
+    ' The surgery code picked in the item search and its name go into the surgery fields of 0301.
     <Fact>
     Public Sub SurgeryCodeAndNameAreWritten()
         Dim F = FormVersionBirthTests.OpenForm("0301")
@@ -563,7 +563,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M18: a click on the label 전문의 (row 30 of 0956) opens the specialist window; the doctor chosen there fills the
+    ' A click on the label 전문의 (row 30 of 0956) opens the specialist window; the doctor chosen there fills the
     ' specialist block.
     <Fact>
     Public Sub SpecialistBlockIsFilledFromTheChosenDoctor()
@@ -582,7 +582,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M28: choosing another doctor in the doctor box rewrites the doctor's name and licence on the form.
+    ' Choosing another doctor in the doctor box rewrites the doctor's name and licence on the form.
     <Fact>
     Public Sub DoctorChangeRewritesTheDoctorFields()
         Dim F = Open0101()
@@ -595,7 +595,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M24: the reading chosen in the radiology-reading history (판독기록) goes into ta의사소견 of 0301.
+    ' The reading chosen in the radiology-reading history (판독기록) goes into ta의사소견 of 0301.
     <Fact>
     Public Sub RadiologyReadingIsWrittenToTheOpinion()
         Dim F = FormVersionBirthTests.OpenForm("0301")
@@ -609,7 +609,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M10: a left click on a "ta" cell opens the overlay over it; Tab (focus back to the sheet) writes the text into the cell.
+    ' A left click on a "ta" cell opens the overlay over it; Tab (focus back to the sheet) writes the text into the cell.
     <Fact>
     Public Sub LongTextIsEditedInTheOverlayAndWrittenBack()
         Dim F = Open0101()
@@ -626,7 +626,7 @@ Public Class InputHelperTests
         End Try
     End Sub
 
-    ' M10 under Mono: lines typed in the overlay reach the cell with CR LF (Mono's Enter gives a bare LF), and Tab
+    ' Under Mono: lines typed in the overlay reach the cell with CR LF (Mono's Enter gives a bare LF), and Tab
     ' leaves the overlay with all of a scrolled text selected (Ctrl+A): the text is written, no crash.
     <Fact>
     Public Sub OverlayWritesCrLfAndIsLeftWithASelectionOverScrolledText()

@@ -6,7 +6,7 @@ Imports ralrito.InputHelperTests
 ''' code formatting and the typed-code replacement in the overlay. Run through the screen on the 0101 template.
 ''' </summary>
 Public Class InputRuleTests
-    ' M20: the two check boxes of the 0101 item "coilbanadd" exclude each other and switch the title (cell (1,1)) between
+    ' The two check boxes of the 0101 item "coilbanadd" exclude each other and switch the title (cell (1,1)) between
     ' 추가진단서 and 진단서.
     <Fact>
     Public Sub CheckBoxesOfOneItemExcludeEachOtherAndSwitchThe0101Title()
@@ -32,7 +32,7 @@ Public Class InputRuleTests
         End Try
     End Sub
 
-    ' M20 (0105): the 사망 box switches the title between 사망진단서 and 사망진단서(시체검안서).
+    ' 0105: the 사망 box switches the title between 사망진단서 and 사망진단서(시체검안서).
     <Fact>
     Public Sub DeathBoxSwitchesThe0105Title()
         Dim F = FormVersionBirthTests.OpenForm("0105")
@@ -46,7 +46,7 @@ Public Class InputRuleTests
         End Try
     End Sub
 
-    ' M22: several picked periods are listed one a line, an admission without discharge by its date alone; the last
+    ' Several picked periods are listed one a line, an admission without discharge by its date alone; the last
     ' period's days count both ends, across a month end.
     <Fact>
     Public Sub PeriodsAreListedWithInclusiveDayCounts()
@@ -60,7 +60,7 @@ Public Class InputRuleTests
         End Try
     End Sub
 
-    ' M28: the age follows the issue date: a day before the birthday it is one less.
+    ' The age follows the issue date: a day before the birthday it is one less.
     <Fact>
     Public Sub AgeCountsTheBirthdayOfTheIssueYear()
         Dim F = Open0101()
@@ -110,7 +110,7 @@ Public Class InputRuleTests
         End Try
     End Sub
 
-    ' M12: codes get a dot after the third character and upper case; short codes only upper case.
+    ' Codes get a dot after the third character and upper case; short codes only upper case.
     <Fact>
     Public Sub CodesAreFormattedWithADotAfterTheThirdCharacter()
         Dim Formatter As New SkCodeFormatter
@@ -118,7 +118,7 @@ Public Class InputRuleTests
         Assert.Equal("I10", FrmSkcode.MakeSkCode("i10"))
     End Sub
 
-    ' M12 F9: only the word before the caret is replaced, the text after it is kept; an unknown code or one whose name is
+    ' F9: only the word before the caret is replaced, the text after it is kept; an unknown code or one whose name is
     ' already there leaves the text as typed.
     <Fact>
     Public Sub F9ReplacesOnlyAKnownNewCodeBeforeTheCaret()

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' The main screen's jobs (jobs.md §2.1 M01–M09, M29–M32), each through the handler its button, menu or grid calls, on
+''' The main screen's jobs, each through the handler its button, menu or grid calls, on
 ''' form 0101 of the try data and the patient 00001234; then the rules they rest on. Rows a test adds are removed.
 ''' </summary>
 Public Class MainScreenTests
@@ -44,7 +44,7 @@ Public Class MainScreenTests
         F = DirectCast(Start.OpenScreen(User, False), Frm제증명)
     End Sub
 
-    ''' <summary>Double-clicks the form tree's row of a form, as the user picks a certificate type (M02).</summary>
+    ''' <summary>Double-clicks the form tree's row of a form, as the user picks a certificate type.</summary>
     Private Sub Pick(Form As String)
         Dim List = F.sprFormList.Sheets(0)
         Dim Row = ColumnValues(List, List.Columns("Form").Index).IndexOf(Form)
@@ -52,14 +52,14 @@ Public Class MainScreenTests
         Run("sprFormList_CellDoubleClick", F.sprFormList, New CellClickEventArgs(Nothing, Row, 0, 0, 0, MouseButtons.Left, False, False))
     End Sub
 
-    ''' <summary>What the 인적 button (M09) does once its search dialog gave back chart 00001234.</summary>
+    ''' <summary>What the 인적 button does once its search dialog gave back chart 00001234.</summary>
     Private Sub LoadPatient()
         Run("InjukSetting", "00001234", "01", "정하늘", False)
         Run("JinryoSkListRead", CertAttrRecord.Chart, CertAttrRecord.Yuhyung)
         Run("BalHangCellValueChange")
     End Sub
 
-    ''' <summary>Double-clicks a row of the issue list (M08): the row of the serial, or the given row.</summary>
+    ''' <summary>Double-clicks a row of the issue list: the row of the serial, or the given row.</summary>
     Friend Shared Sub Reopen(F As Frm제증명, Optional Num As String = "", Optional Row As Integer = -1)
         Dim List = F.sprList.Sheets(0)
         If Row < 0 Then Row = Enumerable.Range(0, List.RowCount).First(Function(r) TypeOf List.Cells(r, 0).Tag Is CAttrRecord AndAlso DirectCast(List.Cells(r, 0).Tag, CAttrRecord).Num = Num)
@@ -80,7 +80,7 @@ Public Class MainScreenTests
 
     ' ---- the jobs ----
 
-    ' M01 + M02: the clerk's screen opens with her forms; a double-click on 진단서 lays out a blank certificate with the
+    ' The clerk's screen opens with her forms; a double-click on 진단서 lays out a blank certificate with the
     ' hospital's data, the next serial of the year and the type set for the issue list.
     <Fact>
     Public Sub PickAFormFromTheTree()
@@ -92,7 +92,7 @@ Public Class MainScreenTests
         Assert.False(F.bBtn새로저장.Enabled)
     End Sub
 
-    ' M03: Enter in the name box refills the tree with the forms whose name holds the text.
+    ' Enter in the name box refills the tree with the forms whose name holds the text.
     <Fact>
     Public Sub FilterTheTreeByName()
         Open("ADMINISTRATOR")
@@ -105,7 +105,7 @@ Public Class MainScreenTests
         Assert.Contains("0101", ColumnValues(List, List.Columns("Form").Index))
     End Sub
 
-    ' M04: 서식내려받기 on a form row copies that template from the central server into the hospital DB.
+    ' 서식내려받기 on a form row copies that template from the central server into the hospital DB.
     <Fact>
     Public Sub DownloadOneTemplate()
         Open("ADMINISTRATOR")
@@ -119,7 +119,7 @@ Public Class MainScreenTests
                      Scalar("SELECT MD5(cf_file) FROM certificateform" & Where))
     End Sub
 
-    ' M05: a chart number typed with Enter is padded to eight digits and becomes the list's patient filter.
+    ' A chart number typed with Enter is padded to eight digits and becomes the list's patient filter.
     <Fact>
     Public Sub ChartNumberEnterSetsThePatientFilter()
         Open("clerk01")
@@ -129,7 +129,7 @@ Public Class MainScreenTests
         Assert.Equal("정하늘", F.txtSuname.Text)
     End Sub
 
-    ' M09: loading the patient fills name, resident number (back digits hidden on screen), address and doctor.
+    ' Loading the patient fills name, resident number (back digits hidden on screen), address and doctor.
     <Fact>
     Public Sub LoadAPatientIntoTheCertificate()
         Open("clerk01")
@@ -143,7 +143,7 @@ Public Class MainScreenTests
         Assert.Equal("정하늘", F.txtSinchungUser.Text)
     End Sub
 
-    ' M29 + M08 + M06: the admin saves, the row is listed, reopens with the resident number whole, saves a change over
+    ' The admin saves, the row is listed, reopens with the resident number whole, saves a change over
     ' it, and 새로저장 adds the next serial; the issue list by period leaves it out when the period ends before today.
     <Fact>
     Public Sub SaveReopenAndSaveAsNew()
@@ -184,7 +184,7 @@ Public Class MainScreenTests
         Assert.True(F.sprList.Sheets(0).RowCount >= 2)
     End Sub
 
-    ' M30: the clerk (print right, no save right) prints: the certificate is saved and a cerlist row names the applicant.
+    ' The clerk (print right, no save right) prints: the certificate is saved and a cerlist row names the applicant.
     <Fact>
     Public Sub PrintWritesTheIssueLog()
         Open("clerk01")
@@ -196,7 +196,7 @@ Public Class MainScreenTests
         Assert.Equal("정하늘|본인|clerk01", Scalar("SELECT CONCAT_WS('|', cer_etc3, cer_etc4, cer_id) FROM cerlist WHERE cer_num = '" & Num & "' AND cer_ymd >= '" & StartStamp & "'"))
     End Sub
 
-    ' M07: the issue list goes to the printer (a PDF page).
+    ' The issue list goes to the printer (a PDF page).
     <Fact>
     Public Sub PrintTheIssueList()
         Open("ADMINISTRATOR")
@@ -214,7 +214,7 @@ Public Class MainScreenTests
         Assert.True(IO.Directory.GetFiles(Pdf).Length > Before, "no page printed")
     End Sub
 
-    ' M31 + M32: the admin voids a reopened certificate (asked first; No keeps it): the row is marked and leaves the list; cancel
+    ' The admin voids a reopened certificate (asked first; No keeps it): the row is marked and leaves the list; cancel
     ' clears what was typed.
     <Fact>
     Public Sub VoidAndCancel()

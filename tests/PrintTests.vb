@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports FarPoint.Win.Spread
 
 ''' <summary>
-''' Printing a certificate (job M30) through the program's own print path, on the PDF printer that stands in for the paper
+''' Printing a certificate through the program's own print path, on the PDF printer that stands in for the paper
 ''' one (stubs/services.sh: CUPS queue "PDF", cups-pdf), then the rules of that path (CertificateController.Print):
 ''' what the options hide, and a long text spread over pages. Form 0101 of the try data, patient 00001234; rows a test
 ''' adds are removed.
@@ -113,7 +113,7 @@ Public Class PrintTests
         Return Nothing
     End Function
 
-    ' M30: 출력 on a certificate with a patient saves it and prints it on the printer the program names (none set: the
+    ' 출력 on a certificate with a patient saves it and prints it on the printer the program names (none set: the
     ' default, the PDF queue): one portrait page holding the drawn sheet lands where cups-pdf puts it.
     <Fact>
     Public Sub ACertificatePrintedFromTheMainScreenLandsAsAPage()

@@ -1,5 +1,5 @@
--- Forms 0918 (손해보험진단서, two versions) and 0401 (출생증명서), for the main screen's older-template-version job (M27:
--- 0918's sBtn이전서식불러오기 loads the newest version <= 20220119) and its birth-notice job (M33: form 0401).
+-- Forms 0918 (손해보험진단서, two versions) and 0401 (출생증명서), for the main screen's older-template-version job
+-- (0918's sBtn이전서식불러오기 loads the newest version <= 20220119) and its birth-notice job (form 0401).
 -- 0918 20220119 (the older layout) and 20260101 (the current one) are form 0101 (stubs/db/form0101.sql, made with the
 -- template editor) copied here in SQL, its cell map unchanged and its layout with the title and the closing line
 -- replaced (the older version's own). 0401 was made with the template editor Frm서식편집 and saved by it to the central
@@ -7501,7 +7501,7 @@ REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_g
  SELECT '1', cua_id, cua_form, cua_formname, 'C', cua_seq, '1', cua_read, cua_insert, cua_insert, cua_delete, cua_print, cua_inuser
  FROM ceruserauth WHERE cua_form IN ('0918', '0401');
 
--- Forms for the main screen's jobs that act on given form codes or fields (jobs.md M18-M26): 0301 입퇴원확인서 (입원과거력,
+-- Forms for the main screen's jobs that act on given form codes or fields: 0301 입퇴원확인서 (입원과거력,
 -- 진단서조회; 수술코드 tx수술코드/tx수술명칭, 판독기록 ta의사소견), 0302 통원확인서 (통원내역: dt통원시작일, dt통원종료일,
 -- tx통원일수 with 0101's ta치료소견), 0504 교통사고환자 진료의뢰서 (look-up cells tt의료기관1 -> tx의료기관, tt진료기간 ->
 -- dt진료기간/dt진료기간1/tx진료기간), 0956 소견서 (전문의: the label 전문의 and tx전문의성명, tx전문과목, tx전문의번호,
