@@ -1,4 +1,0 @@
-Partial Class Frm서식편집
-    Inherits DevComponents.DotNetBar.OfficeForm
-
-End Class
