@@ -140,7 +140,7 @@ Public Class frmSKcodeInput
             Else
                 ' The lookup used the code as typed, but the cell gets the dotted form.
                 SS.Cells(ActiveRow, ActiveColumn).Value = ToDottedCode(SkCode)
-                Dim Myung As String = If(IsDBNull(mRec.Rows(0).Item(병상코드)), "", mRec.Rows(0).Item(병상코드))
+                Dim Myung As String = mRec.Rows(0).Item(병상코드) & ""
 
                 If RtbMyung.Text = "" Then
                     RtbMyung.Text = Myung
