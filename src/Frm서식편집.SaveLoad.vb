@@ -146,8 +146,7 @@ Partial Public Class Frm서식편집
 
                     My_EXECUTE(pelnodexModCommon.modCommon.DbConnection, sQry, WSREC.DBDir)
                 Else
-                    ' This updates only the row whose code and class both match the values being
-                    ' saved.
+                    ' This updates the row found by the code alone, so a changed class is saved too.
                     sQry = " UPDATE ilbanform SET"
                     sQry = sQry & " form_code = '" & strJin1 & "' , "
                     sQry = sQry & " form_symd = '" & strJin4 & "' , "
@@ -156,7 +155,6 @@ Partial Public Class Frm서식편집
                     sQry = sQry & " form_xml = " & Blob_To_Str(strBlobciphertext) & " , "
                     sQry = sQry & " form_eymd = '" & strJin5 & "'"
                     sQry = sQry & " WHERE form_code = '" & strJin1 & "' "
-                    sQry = sQry & " AND form_gubun = '" & strJin3 & "' "
 
                     My_EXECUTE(pelnodexModCommon.modCommon.DbConnection, sQry, WSREC.DBDir)
                 End If

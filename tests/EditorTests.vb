@@ -346,7 +346,7 @@ Public Class EditorTests
         Assert.Contains("T809", ColumnValues(Spr("sprFormList").Sheets(0), 1))
     End Sub
 
-    ' For 기타: a general form is saved in the hospital's ilbanform, listed and opened again with its Korean text.
+    ' For 기타: a general form is saved in the hospital's ilbanform, listed and opened again with its Korean text, and saved again.
     <Fact>
     Public Sub AGeneralFormIsSavedInTheHospitalAndOpensAgain()
         E.cmbLClass.SelectedIndex = 1
@@ -357,6 +357,12 @@ Public Class EditorTests
         OpenFromList("T811", "")  ' the list of 기타 forms has no version
         Assert.Equal("일반 서식 제목", Layout.GetText(2, 3))
         Assert.Equal("T811|시험 일반서식", E.txtForm.Text & "|" & E.txtFormName.Text)
+        ' Saved again under another class typed in the combo: the same row takes the class and the layout.
+        E.cmbClass.Text = "200 기 타" : Layout.Cells(2, 3).Text = "바뀐 제목"
+        Click("cmdSave_Click")
+        Assert.Equal("200", Scalar("SELECT GROUP_CONCAT(form_gubun) FROM ilbanform WHERE form_code = 'T811'"))
+        OpenFromList("T811", "")
+        Assert.Equal("바뀐 제목", Layout.GetText(2, 3))
     End Sub
 
     ' 삭제 removes the template's version shown (form and fields); its other versions stay.
