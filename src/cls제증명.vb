@@ -384,6 +384,9 @@ Public Class cls제증명
                                shouldDownload = False
                            End Sub
 
+        ' Read before the downloads, so a 0907 form brought in during this pass still gets the
+        ' 0501 permissions.
+        Dim had0907 As Boolean = ConsultationRequestCheck()
         For Each cerform In cerComp.Keys
             Dim cerVersion = cerComp(cerform)
             If Not Exists_HospitalForm(cerform, cerVersion) Then
@@ -399,9 +402,9 @@ Public Class cls제증명
             End If
         Next
 
-        ' This runs after the downloads, so a 0907 form brought in during this pass counts as
-        ' present. Permissions are copied from 0501 only while the hospital has no 0907 form.
-        If ConsultationRequestCheck() = False Then
+        ' Permissions are copied from 0501 only when the hospital had no 0907 form before this
+        ' pass.
+        If had0907 = False Then
             ConsultationRequestAuthorAdd()
         End If
 

@@ -28,12 +28,13 @@ Public Class HostCallTests
     End Sub
 
     ' On the manager PC the newest version of each template marked for distribution and open-ended comes down
-    ' with its fields, the attribute catalog and its items; the 0501 rights are copied to 0907.
+    ' with its fields, the attribute catalog and its items; the 0501 rights are copied to 0907, which comes down in the same pass.
     <Fact>
     Public Sub OnTheManagerPcTheMarkedTemplatesComeDown()
         Prepare()
         Try
             PutServerTemplates()
+            PutForm(Central, "0907", "20260101", "1", "의료급여일수연장승인신청서2")
             ParamExecute(DbConnection, WSREC.DBDir, "REPLACE INTO ceruserauth (cua_form, cua_formname, cua_id, cua_seq, cua_read, cua_insert, cua_delete, cua_print, cua_dc) VALUES ('0501', '의료급여일수연장승인신청서', @p0, 1, '1', '0', '0', '1', '0')", TestUser)
             Distribute(My.Computer.Name)
 
@@ -252,7 +253,7 @@ Public Class HostCallTests
 
     Private Sub RemoveTestRows()
         For Each Db In {Central, WSREC.DBDir}
-            For Each Stmt In {"DELETE FROM certificateform WHERE cf_form LIKE '987_'", "DELETE FROM certificateformattr WHERE cfa_form LIKE '987_'",
+            For Each Stmt In {"DELETE FROM certificateform WHERE cf_form LIKE '987_' OR cf_form = '0907'", "DELETE FROM certificateformattr WHERE cfa_form LIKE '987_'",
                              "DELETE FROM certificateattr WHERE ca_attrcode LIKE 'txHC%'", "DELETE FROM certificateattrsitem WHERE cai_attrcode LIKE 'txHC%'"}
                 My_EXECUTE(DbConnection, Stmt, Db)
             Next
